@@ -47,6 +47,8 @@ Module Common_Variable
 
 
     Public code1, code2, code3, code4, code5, code6, code7, code8 As String
+    ' Column positions and widths of the ledger book's dot-matrix printout (under its 133-character rule), and its decimals.
+    Public Const C10CPI As Integer = 16, C8CPI As Integer = 8, DecimalPoints As Integer = 2
     Public Fname As String = ""
     Public gunitCode As String = ""
     Public gUserRights As Char = Nothing
