@@ -1,0 +1,163 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports Program = GalteLix
+
+''' <summary>
+''' Runs the program as a user would, in this process: the SQL Server stand-in on a free loopback port with a fresh data
+''' folder, one thread for all windows, message boxes answered and modal dialogs handled as a user would.
+''' </summary>
+Public Module Harness
+    Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private m_Server As SqlServer.TdsServer
+    Private m_Count As Integer
+    Private WithEvents Closer As Windows.Forms.Timer
+
+    ''' <summary>The texts of the message boxes shown since the last Restart, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Answers for Yes/No message boxes, in order; with none queued the answer is Yes.</summary>
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    ''' <summary>What to do when a modal form of that type name shows; each handler runs once.</summary>
+    Public ReadOnly Dialogs As New Dictionary(Of String, Action(Of Form))
+
+    ''' <summary>Runs the test's steps on the one thread that owns every window.</summary>
+    Public Sub OnUi(ByVal steps As Action)
+        SyncLock Work
+            If Closer Is Nothing Then
+                Dim ready As New ManualResetEventSlim
+                Dim ui As New Thread(Sub()
+                                         Closer = New Windows.Forms.Timer With {.Interval = 30, .Enabled = True}
+                                         ready.Set()
+                                         For Each item In Work.GetConsumingEnumerable()
+                                             item()
+                                         Next
+                                     End Sub) With {.IsBackground = True}
+                ui.SetApartmentState(ApartmentState.STA)
+                ui.Start()
+                ready.Wait()
+            End If
+        End SyncLock
+        Dim done As New ManualResetEventSlim
+        Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
+        Work.Add(Sub()
+                     Try
+                         steps()
+                     Catch ex As Exception
+                         failure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Visible Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                Dim buttons = CType(f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), MessageBoxButtons)
+                Dim answer = DialogResult.OK
+                If buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel Then answer = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.Yes)
+                f.DialogResult = answer
+            ElseIf Dialogs.ContainsKey(f.GetType().Name) Then
+                Dim handler = Dialogs(f.GetType().Name)
+                Dialogs.Remove(f.GetType().Name)
+                handler(f)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Calls a form's own event handler, as the control's event would.</summary>
+    Public Sub Raise(ByVal target As Object, ByVal handler As String)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, {target, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' A fresh start against a new database: every window closed, both connections closed and the connection files
+    ''' removed; frm_Log_In then opens, and frm_DataBaseSetUp writes the connection files for the new database.
+    ''' </summary>
+    Public Function Restart() As Program.frm_Log_In
+        If m_Server Is Nothing Then
+            Dim data = Path.Combine(Path.GetTempPath(), "galtelix-tests-" & Process.GetCurrentProcess().Id)
+            If Directory.Exists(data) Then Directory.Delete(data, True)
+            Dim script = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "001_GalteLix", "src", "Database", "GalteLix.sql")
+            m_Server = New SqlServer.TdsServer(0, data, script)
+        End If
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        Program.Common_Variable.ConName.Close()
+        If Program.Common_Variable.ConnectionName IsNot Nothing Then Program.Common_Variable.ConnectionName.Close()
+        Dim files = Path.Combine(Application.StartupPath, "DatabaseString")
+        If Directory.Exists(files) Then Directory.Delete(files, True)
+        Messages.Clear()
+        Answers.Clear()
+        Dialogs.Clear()
+        m_Count += 1
+        Dim database = "Test" & m_Count
+        Dialogs("frm_DataBaseSetUp") = Sub(f)
+                                            Dim setup = CType(f, Program.frm_DataBaseSetUp)
+                                            setup.txtServerName.Text = "127.0.0.1," & m_Server.Port
+                                            setup.txtDataBaseName.Text = database
+                                            setup.txtUserName.Text = "sa"
+                                            setup.txtPassword.Text = "any"
+                                            setup.cmdSave.PerformClick()
+                                        End Sub
+        Dim login = Program.My.MyProject.Forms.frm_Log_In
+        login.Show()
+        Return login
+    End Function
+
+    ''' <summary>The first-run set-up panel with the seeded unit code 101; Head Office unless asked for a single unit.</summary>
+    Public Sub SetUpUnit(ByVal login As Program.frm_Log_In, Optional ByVal singleUnit As Boolean = False)
+        login.txtUnitCode.Text = "101"
+        login.txtUnitName.Text = "Main Hotel"
+        login.txtRegionCode.Text = "1"
+        login.txtRegionName.Text = "North"
+        login.optUnit.Checked = singleUnit
+        login.optRegion.Checked = Not singleUnit
+        login.cmdSaveUpdate.PerformClick()
+    End Sub
+
+    ''' <summary>Types the user name (leaving the box fills the region and unit lists) and password, and logs in.</summary>
+    Public Sub SignIn(ByVal login As Program.frm_Log_In, Optional ByVal user As String = "admin", Optional ByVal password As String = "admin123")
+        login.txtUserName.Text = user
+        Raise(login, "txtUserName_Leave")
+        login.txtUserPwd.Text = password
+        login.cmbLogIn.PerformClick()
+    End Sub
+
+    ''' <summary>A fresh database, its unit set up, and the administrator logged in: the main window.</summary>
+    Public Function StartAsAdministrator(Optional ByVal singleUnit As Boolean = False) As Program.GalteLix
+        Dim login = Restart()
+        SetUpUnit(login, singleUnit)
+        If singleUnit Then
+            ' A single unit's lists come from the control row; a new start reads the set-up type.
+            login = Restart_Same(login)
+        End If
+        SignIn(login)
+        Return Program.My.MyProject.Forms.GalteLix
+    End Function
+
+    Private Function Restart_Same(ByVal login As Program.frm_Log_In) As Program.frm_Log_In
+        login.Dispose()
+        Dim again = Program.My.MyProject.Forms.frm_Log_In
+        again.Show()
+        Return again
+    End Function
+
+    ''' <summary>A query's first value, through the program's own SqlClient connection.</summary>
+    Public Function Scalar(ByVal sql As String) As Object
+        Return New SqlClient.SqlCommand(sql, Program.Common_Variable.ConnectionName).ExecuteScalar()
+    End Function
+
+    ''' <summary>A query's rows, through the program's own SqlClient connection.</summary>
+    Public Function Rows(ByVal sql As String) As DataRowCollection
+        Dim table As New DataTable
+        Call New SqlClient.SqlDataAdapter(sql, Program.Common_Variable.ConnectionName).Fill(table)
+        Return table.Rows
+    End Function
+End Module
