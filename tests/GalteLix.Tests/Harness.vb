@@ -161,3 +161,15 @@ Public Module Harness
         Return table.Rows
     End Function
 End Module
+
+Public Module Steps
+    ''' <summary>When the search dialog opens, picks the row whose visible text contains that text (a double-click).</summary>
+    Public Sub PickInSearch(ByVal text As String)
+        Dialogs("frm_Search_Information") = Sub(f)
+                                                 Dim grid = CType(f.Controls.Find("SearchGrid", True)(0), DataGridView)
+                                                 Dim row = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells.Cast(Of DataGridViewCell)().Any(Function(c) c.Visible AndAlso CStr(c.Value).Contains(text.ToUpper())))
+                                                 grid.CurrentCell = row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+                                                 Raise(f, "SearchGrid_DoubleClick")
+                                             End Sub
+    End Sub
+End Module
