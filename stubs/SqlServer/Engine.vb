@@ -246,7 +246,7 @@ Public Class Database
 
     ''' <summary>The SQL Server type of a result column: from its declared type, else from its values.</summary>
     Private Shared Function Describe(ByVal name As String, ByVal declared As String, ByVal rows As List(Of Object()), ByVal c As Integer) As ResultColumn
-        Dim column As New ResultColumn With {.Name = If(Text.RegularExpressions.Regex.IsMatch(name, "[()\s+*/'|<>=,-]|^[\d.]+$"), "", name)}
+        Dim column As New ResultColumn With {.Name = If(Text.RegularExpressions.Regex.IsMatch(name, "[()+*/'|<>=,-]|^[\d.]+$"), "", name)}
         Dim decl = If(declared, "").ToLowerInvariant()
         Dim values = rows.Select(Function(r) r(c)).Where(Function(v) v IsNot Nothing AndAlso Not TypeOf v Is DBNull).ToList()
         If decl.Contains("date") OrElse decl.Contains("time") Then

@@ -125,4 +125,161 @@ Public Class MasterTests
                  Assert.Equal("Cochin", Scalar("Select City_Name From Master_City Where City_Code='1'"))
              End Sub)
     End Sub
+
+    ''' <summary>M6: a group under CURRENT ASSETS and a ledger under it are saved; the group can't go while it has the ledger; the ledger goes to MasterHistory.</summary>
+    <Fact>
+    Public Sub GroupAndLedgerAreSavedAndOnlyTheEmptyOneDeleted()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.GroupMasterToolStripMenuItem1.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Acc_Group_Master_Group_Wise
+                 form.cmbGroupType.SelectedValue = "2"
+                 form.cmbUnderGroup.SelectedValue = "1"
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("Please Enter Ledger Name", Messages.Last())
+                 form.txtCode1.Text = "5"
+                 form.txtGroupName.Text = "DEPOSITS"
+                 form.chkOpen.Checked = True
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("Information Saved Successfully", Messages.Last())
+                 Dim group = Rows("Select * From HeadMaster Where HeadName='DEPOSITS'")(0)
+                 Assert.Equal("41.5.000.0.00", group("CombinedCode"))
+                 Assert.Equal("ASSETS", group("HeadType"))
+                 ' A ledger at level 3 under the new group.
+                 form.cmbGroupType.SelectedValue = "3"
+                 form.cmbUnderGroup.SelectedValue = CStr(group("HeadID"))
+                 form.txtCode2.Text = "001"
+                 form.txtGroupName.Text = "RENT DEPOSIT"
+                 form.rdbLedgerAccount.Checked = True
+                 form.chkOpen.Checked = True
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("41.5.001.0.00", Scalar("Select CombinedCode From HeadMaster Where HeadName='RENT DEPOSIT'"))
+                 form.txtCode2.Text = "001"
+                 form.txtGroupName.Text = "OTHER DEPOSIT"
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("Group Code Already Exists", Messages.Last())
+                 ' The group has the ledger under it.
+                 Dim grid = form.AccountGrid
+                 form.cmbGroupType.SelectedValue = "2"
+                 form.cmbUnderGroup.SelectedValue = "1"
+                 grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(2).Value) = "DEPOSITS").Cells(0)
+                 Raise(form, "AccountGrid_DoubleClick")
+                 form.cmdDelete.PerformClick()
+                 Assert.Equal("You Cannot Delete This Item,It Has SubItems", Messages.Last())
+                 form.cmbGroupType.SelectedValue = "3"
+                 form.cmbUnderGroup.SelectedValue = CStr(group("HeadID"))
+                 grid.CurrentCell = grid.Rows(0).Cells(0)
+                 Raise(form, "AccountGrid_DoubleClick")
+                 form.cmdDelete.PerformClick()
+                 Assert.Equal("Item Deleted Successfully", Messages.Last())
+                 Assert.Equal(0, CInt(Scalar("Select Count(*) From HeadMaster Where HeadName='RENT DEPOSIT'")))
+                 Assert.Equal("D", Scalar("Select Flag From MasterHistory Where HeadName='RENT DEPOSIT'"))
+             End Sub)
+    End Sub
+
+    ''' <summary>M7: a ledger under an open group gets its generated code and its opening balance for the unit and year.</summary>
+    <Fact>
+    Public Sub LedgerGetsItsCodeAndOpeningBalance()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.LedgerMasterToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Account_Master
+                 form.cmbUnderGroup.SelectedValue = "3O"
+                 Raise(form, "cmbUnderGroup_Leave")
+                 form.txtAccountName.Text = "STATE BANK"
+                 form.txtOpeningBalance.Value = "2500"
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Account Information Saved Successfully", Messages.Last())
+                 Dim ledger = Rows("Select * From HeadMaster Where HeadName='STATE BANK'")(0)
+                 Assert.Equal("41.3.000.0.00", ledger("AccountMainCode"))
+                 Assert.Equal("S", ledger("AccountType"))
+                 Assert.Equal(2500D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where AccountID=" & ledger("HeadID").ToString)))
+                 form.cmbUnderGroup.SelectedValue = "3O"
+                 Raise(form, "cmbUnderGroup_Leave")
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Please Enter Account Name", Messages.Last())
+                 ' Changed through the search, with a new opening balance.
+                 PickInSearch("STATE BANK")
+                 form.cmdSearch.PerformClick()
+                 Assert.Equal("STATE BANK", form.txtAccountName.Text)
+                 form.txtAccountName.Text = "STATE BANK OF INDIA"
+                 form.txtOpeningBalance.Value = "3000"
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Account Information Saved Successfully", Messages.Last())
+                 Assert.Equal(1, CInt(Scalar("Select Count(*) From HeadMaster Where HeadName='STATE BANK OF INDIA'")))
+                 Assert.Equal(3000D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where AccountID=" & ledger("HeadID").ToString)))
+             End Sub)
+    End Sub
+
+    ''' <summary>M7: a reference head under a link gets the link's letter code, and is deleted into MasterHistory.</summary>
+    <Fact>
+    Public Sub ReferenceHeadIsSavedAndDeleted()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 Dim links = Program.My.MyProject.Forms.frm_Link_Master
+                 links.Show()
+                 links.txtLinkName.Text = "EMPLOYEE"
+                 links.cmdSave.PerformClick()
+                 main.LedgerMasterToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Account_Master
+                 form.cmbUnderGroup.SelectedValue = "2L"
+                 Raise(form, "cmbUnderGroup_Leave")
+                 form.txtAccountName.Text = "RAVI"
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Account Information Saved Successfully", Messages.Last())
+                 Dim reference = Rows("Select * From HeadMaster Where HeadName='RAVI'")(0)
+                 Assert.Equal("E00001", reference("CombinedCode"))
+                 Assert.Equal("Reference", reference("HeadType"))
+                 PickInSearch("RAVI")
+                 form.cmdSearch.PerformClick()
+                 form.cmdDelete.PerformClick()
+                 Assert.Equal("Reference Deleted Successfully", Messages.Last())
+                 Assert.Equal(0, CInt(Scalar("Select Count(*) From HeadMaster Where HeadName='RAVI'")))
+                 Assert.Equal(1, CInt(Scalar("Select Count(*) From MasterHistory Where HeadName='RAVI' And Flag='D'")))
+             End Sub)
+    End Sub
+
+    ''' <summary>M9: a unit's opening balance for a ledger and year is saved, and read back when they are chosen again.</summary>
+    <Fact>
+    Public Sub UnitOpeningBalanceIsSavedAndReadBack()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.UnitOpeningBalanceToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Opening_Balance
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("Please Select A Unit", Messages.Last())
+                 PickInSearch("MAIN HOTEL")
+                 form.cmdUnit.PerformClick()
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("Please Select An Account", Messages.Last())
+                 PickInSearch("CASH IN HAND")
+                 form.cmdLedger.PerformClick()
+                 form.txtOpenBal.Text = "1500.50"
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("Infomation Saved Successfully", Messages.Last())
+                 Assert.Equal(1500.5D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where UnitID=1 And AccountID=2 And FYear='" & form.cmbFYear.Text & "'")))
+                 PickInSearch("MAIN HOTEL")
+                 form.cmdUnit.PerformClick()
+                 PickInSearch("CASH IN HAND")
+                 form.cmdLedger.PerformClick()
+                 Assert.Equal(1500.5, Val(form.txtOpenBal.Text))
+             End Sub)
+    End Sub
+
+    ''' <summary>M10: the next financial year is offered, its balances viewed, and Create adds it to FYear and closes the main window.</summary>
+    <Fact>
+    Public Sub NextFinancialYearIsCreated()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 Dim year = CStr(Scalar("Select FYear From FYear"))
+                 main.CreateFinancialYearToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Acc_Forward_Balance
+                 Assert.Equal(CInt(year.Substring(0, 4)) + 1, form.DateFrom.Value.Year)
+                 form.cmdView.PerformClick()
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("Financial Year Created Successfully", Messages.Last())
+                 Assert.Equal(CStr(CInt(year.Substring(0, 4)) + 1) & CStr(CInt(year.Substring(4)) + 1), Scalar("Select FYear From FYear Where FID=2"))
+                 Assert.True(main.IsDisposed)
+             End Sub)
+    End Sub
 End Class
