@@ -54,6 +54,10 @@ Public Class frm_Receipt_Voucher
     End Sub
 
     Private Sub frm_Acc_Cash_Entry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' txtDate must hold a date before ResetForm runs, because ResetForm calls Fill_Voucher_No,
+        ' which reads txtDate (as in the payment and journal forms).
+        Cmd = New SqlCommand("Select WorkingDate From Master_Parameter Where Unit_Id=" & Current_Unit_ID, ConnectionName)
+        If Cmd.ExecuteScalar <> Nothing Then txtDate.Text = Format(Cmd.ExecuteScalar, "dd/MM/yyyy")
         ResetForm()
         Add_Columns_To_Grid()
         Local_Voucher_Type = "C"

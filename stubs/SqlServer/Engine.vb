@@ -46,7 +46,6 @@ Public Class Database
         SqliteFunction.RegisterFunction(GetType(MonthFunction))
         SqliteFunction.RegisterFunction(GetType(YearFunction))
         SqliteFunction.RegisterFunction(GetType(DayFunction))
-        SqliteFunction.RegisterFunction(GetType(IsNullFunction))
         SqliteFunction.RegisterFunction(GetType(LenFunction))
         SqliteFunction.RegisterFunction(GetType(GetDateFunction))
     End Sub
@@ -342,16 +341,6 @@ Public Class DayFunction
     Inherits SqliteFunction
     Public Overrides Function Invoke(ByVal args() As Object) As Object
         Return MonthFunction.DatePart(args(0), Function(d) d.Day)
-    End Function
-End Class
-
-''' <summary>T-SQL's IsNull(a, b).</summary>
-<SqliteFunction(Name:="isnull", Arguments:=2, FuncType:=FunctionType.Scalar)>
-Public Class IsNullFunction
-    Inherits SqliteFunction
-    Public Overrides Function Invoke(ByVal args() As Object) As Object
-        If args(0) Is Nothing OrElse TypeOf args(0) Is DBNull Then Return args(1)
-        Return args(0)
     End Function
 End Class
 

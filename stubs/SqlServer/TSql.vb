@@ -1,4 +1,4 @@
-' Carries the T-SQL that GalteLix sends over to SQLite: dbo. prefixes, N'' literals, + joining strings,
+' Carries the T-SQL that GalteLix sends over to SQLite: dbo. prefixes, N'' literals, + joining strings, IsNull,
 ' Convert(type, x), Union (Select ...), date literals ('MM/dd/yyyy', 'yyyy/MM/dd') in the stored date form, text
 ' columns of CREATE / ALTER TABLE compared without regard to case; and it reads CREATE PROCEDURE, BACKUP DATABASE,
 ' EXEC and SET statements, which the engine carries out itself.
@@ -188,6 +188,11 @@ Friend Module TSql
                 tokens.InsertRange(i, replacement)
             End If
         Loop
+        ' IsNull(a, b) -> IfNull(a, b): ISNULL is an operator in SQLite
+        For i = 0 To tokens.Count - 1
+            Dim n = NextToken(tokens, i)
+            If tokens(i).Is_("isnull") AndAlso n < tokens.Count AndAlso tokens(n).Is_("(") Then tokens(i) = New Token(Kind.Word, "ifnull")
+        Next
         ' Union [All] (Select ...) -> Union [All] Select ...
         For i = 0 To tokens.Count - 1
             If tokens(i).Is_("union") Then

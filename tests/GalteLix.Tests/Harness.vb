@@ -18,6 +18,8 @@ Public Module Harness
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>Answers for Yes/No message boxes, in order; with none queued the answer is Yes.</summary>
     Public ReadOnly Answers As New Queue(Of DialogResult)
+    ''' <summary>Exceptions that reached Windows Forms (in a Load handler, say) during the current steps.</summary>
+    Private ReadOnly Unhandled As New List(Of Exception)
     ''' <summary>What to do when a modal form of that type name shows; each handler runs once.</summary>
     Public ReadOnly Dialogs As New Dictionary(Of String, Action(Of Form))
 
@@ -28,6 +30,7 @@ Public Module Harness
                 Dim ready As New ManualResetEventSlim
                 Dim ui As New Thread(Sub()
                                          Closer = New Windows.Forms.Timer With {.Interval = 30, .Enabled = True}
+                                         AddHandler Application.ThreadException, Sub(sender, e) Unhandled.Add(e.Exception)
                                          ready.Set()
                                          For Each item In Work.GetConsumingEnumerable()
                                              item()
@@ -42,7 +45,9 @@ Public Module Harness
         Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
         Work.Add(Sub()
                      Try
+                         Unhandled.Clear()
                          steps()
+                         If Unhandled.Count > 0 Then Throw New AggregateException("The program raised an exception that Windows Forms caught", Unhandled)
                      Catch ex As Exception
                          failure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
                      Finally
@@ -71,8 +76,8 @@ Public Module Harness
     End Sub
 
     ''' <summary>Calls a form's own event handler, as the control's event would.</summary>
-    Public Sub Raise(ByVal target As Object, ByVal handler As String)
-        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, {target, EventArgs.Empty})
+    Public Sub Raise(ByVal target As Object, ByVal handler As String, Optional ByVal args As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, {target, If(args, EventArgs.Empty)})
     End Sub
 
     ''' <summary>
