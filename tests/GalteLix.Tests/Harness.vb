@@ -165,6 +165,30 @@ Public Module Harness
         Call New SqlClient.SqlDataAdapter(sql, Program.Common_Variable.ConnectionName).Fill(table)
         Return table.Rows
     End Function
+
+    ''' <summary>When the run-time's input box opens, types the text and presses OK.</summary>
+    Public Sub AnswerInput(ByVal text As String)
+        Dialogs("Form") = Sub(f)
+                              f.Controls.OfType(Of TextBox)().First().Text = text
+                              f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                          End Sub
+    End Sub
+
+    ''' <summary>When the report viewer opens as a dialog, keeps the report it shows and closes it.</summary>
+    Public Function CatchReport() As Func(Of CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim shown As CrystalDecisions.CrystalReports.Engine.ReportDocument = Nothing
+        Dialogs("frm_Crystal_Report_Viewer") = Sub(f)
+                                                    shown = CType(CType(f, Program.frm_Crystal_Report_Viewer).CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+                                                    f.Close()
+                                                End Sub
+        Return Function() shown
+    End Function
+
+    ''' <summary>What the printer stand-in has printed on PRN so far.</summary>
+    Public Function Printed() As String
+        Dim spool = Path.Combine(Application.StartupPath, "Spool", "PRN.txt")
+        Return If(File.Exists(spool), File.ReadAllText(spool), "")
+    End Function
 End Module
 
 Public Module Steps

@@ -50,4 +50,153 @@ Public Class VoucherTests
                  Assert.Equal("2", form.txtVoucherNo.Text)
              End Sub)
     End Sub
+
+    ''' <summary>V1 printing: after saving, the Laser print shows the receipt in the viewer and the Dot Matrix print reaches the printer.</summary>
+    <Fact>
+    Public Sub ReceiptPrintsOnLaserAndDotMatrix()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.ReceiptVoucherToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Receipt_Voucher
+                 AddLine(form, "BANK", "deposit returned", "450")
+                 form.chkBoxLaser.Checked = True
+                 form.chkBoxDos.Checked = True
+                 Dim before = Printed().Length
+                 Dim report = CatchReport()
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.IsType(Of Program.rptReceiptVoucherPrint)(report())
+                 Assert.Equal("Receipt Voucher", report().ParameterValues("Voucher_Type"))
+                 Assert.Equal(450D, CDec(report().DataSource.Rows(0)("Credit")))
+                 Dim page = Printed().Substring(before)
+                 Assert.Contains("Receipt Voucher", page)
+                 Assert.Contains("deposit returned", page)
+                 Assert.Contains("450.00", page)
+             End Sub)
+    End Sub
+
+    ''' <summary>V2: a payment of two lines is saved as type C/P debits, and the toolbar opens the same form.</summary>
+    <Fact>
+    Public Sub PaymentIsSaved()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.pAYMENTToolStripButton1.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Payment_Voucher
+                 AddLine(form, "BANK", "cheque one", "100")
+                 AddLine(form, "BANK", "cheque two", "250.50")
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Voucher Saved Successfully", Messages.Last())
+                 Dim lines = Rows("Select * From Voucher_Entry Order By Voucher_Sr_No")
+                 Assert.Equal(2, lines.Count)
+                 Assert.All(lines.Cast(Of DataRow)(), Sub(r)
+                                                          Assert.Equal("P", r("Voucher_Type1"))
+                                                          Assert.Equal("D", r("Voucher_Amount_Type"))
+                                                      End Sub)
+                 Assert.Equal(350.5D, CDec(Scalar("Select Sum(Voucher_Amount) From Voucher_Entry")))
+             End Sub)
+    End Sub
+
+    ''' <summary>V3: a journal must balance; a balanced one is saved as type J.</summary>
+    <Fact>
+    Public Sub JournalMustBalance()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.JOURNALStripMenuItem.PerformClick()
+                 Dim form = Program.Form_Objects.Object_Acc_Journal_Voucher
+                 form.cmbAmounttype.Text = "Debit"
+                 AddLine(form, "BANK", "transfer", "300")
+                 form.cmbAmounttype.Text = "Credit"
+                 AddLine(form, "CASH IN HAND", "transfer", "200")
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Debit And Credit Amount Do Not Match", Messages.Last())
+                 form.cmbAmounttype.Text = "Credit"
+                 AddLine(form, "CASH IN HAND", "transfer", "100")
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Voucher Saved Successfully", Messages.Last())
+                 Assert.Equal(3, CInt(Scalar("Select Count(*) From Voucher_Entry Where Voucher_Type='J' And Voucher_Type1='J'")))
+                 Assert.Equal(300D, CDec(Scalar("Select Sum(Voucher_Amount) From Voucher_Entry Where Voucher_Amount_Type='C'")))
+             End Sub)
+    End Sub
+
+    ''' <summary>Numbering: daily numbering starts again on a new day, monthly only in a new month.</summary>
+    <Fact>
+    Public Sub NumberingFollowsTheUnitsSetting()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 Dim working = CDate(Scalar("Select WorkingDate From Master_Parameter"))
+                 Scalar("Insert Into Voucher_Entry (Voucher_Id, Voucher_No, Voucher_Date, Voucher_Unit_ID, Voucher_Type, Voucher_Type1) Values (1, 7, '" & Format(working.AddDays(-1), "MM/dd/yyyy") & "', 1, 'C', 'R')")
+                 Scalar("Update Master_Parameter Set ChangeTimeReceipt=0")
+                 main.ReceiptVoucherToolStripMenuItem.PerformClick()
+                 Assert.Equal("1", Program.My.MyProject.Forms.frm_Receipt_Voucher.txtVoucherNo.Text)
+                 Program.My.MyProject.Forms.frm_Receipt_Voucher.Close()
+                 Scalar("Update Master_Parameter Set ChangeTimeReceipt=2")
+                 main.ReceiptVoucherToolStripMenuItem.PerformClick()
+                 Assert.Equal("8", Program.My.MyProject.Forms.frm_Receipt_Voucher.txtVoucherNo.Text)
+                 Program.My.MyProject.Forms.frm_Receipt_Voucher.Close()
+                 Scalar("Update Master_Parameter Set ChangeTimeReceipt=1")
+                 main.ReceiptVoucherToolStripMenuItem.PerformClick()
+                 Assert.Equal(If(working.AddDays(-1).Month = working.Month, "8", "1"), Program.My.MyProject.Forms.frm_Receipt_Voucher.txtVoucherNo.Text)
+             End Sub)
+    End Sub
+
+    ''' <summary>U2/V6: Search Voucher finds a receipt, prints it and the list, modifies it (History M) and deletes it (History D).</summary>
+    <Fact>
+    Public Sub SearchFindsPrintsModifiesAndDeletes()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.ReceiptVoucherToolStripMenuItem.PerformClick()
+                 Dim receipt = Program.My.MyProject.Forms.frm_Receipt_Voucher
+                 AddLine(receipt, "BANK", "rent received", "900")
+                 receipt.cmdSaveUpdate.PerformClick()
+                 main.SearchVoucherToolStripMenuItem.PerformClick()
+                 Dim search = Program.My.MyProject.Forms.frm_Search_Voucher
+                 search.cmbSearch.Text = "Narration"
+                 search.txtEnterText.Text = "RENT"
+                 search.btnSearch.PerformClick()
+                 Assert.Equal(1, search.lstSearchVoucher.Items.Count)
+                 Assert.Equal("Receipt", search.lstSearchVoucher.Items(0).SubItems(2).Text)
+                 search.cmdPrint.PerformClick()
+                 Assert.Equal("Please Select Voucher from List to print", Messages.Last())
+                 search.lstSearchVoucher.Items(0).Selected = True
+                 Raise(search, "lstSearchVoucher_Click")
+                 Dim report = CatchReport()
+                 search.cmdPrint.PerformClick()
+                 Assert.IsType(Of Program.rptReceiptVoucherPrint)(report())
+                 search.Button1.PerformClick()
+                 Dim list = CType(Program.My.MyProject.Forms.frm_Crystal_Report_Viewer.CrystalReportViewer1.ReportSource, Program.rptSearchVoucherList)
+                 Assert.Equal(1, list.DataSource.Rows.Count)
+                 ' Modify: the receipt opens in its editor; Save rewrites it and keeps the old lines in History.
+                 Raise(search, "ToolStripMenuItem1_Click")
+                 Assert.Equal(1, receipt.lstVoucher.Items.Count)
+                 receipt.lstVoucher.Items(0).Selected = True
+                 receipt.txtNarration.Text = "rent received in full"
+                 receipt.txtAmount.Value = "950"
+                 receipt.cmdAddEntry.PerformClick()
+                 receipt.cmdSaveUpdate.PerformClick()
+                 Assert.Equal(950D, CDec(Scalar("Select Voucher_Amount From Voucher_Entry")))
+                 Assert.Equal(900D, CDec(Scalar("Select Voucher_Amount From History Where Flag='M'")))
+                 ' Delete.
+                 search.btnSearch.PerformClick()
+                 search.lstSearchVoucher.Items(0).Selected = True
+                 Raise(search, "lstSearchVoucher_Click")
+                 Raise(search, "DeleteVoucherToolStripMenuItem_Click")
+                 Assert.Equal("Voucher Deleted Successfully", Messages.Last())
+                 Assert.Equal(0, CInt(Scalar("Select Count(*) From Voucher_Entry")))
+                 Assert.Equal(950D, CDec(Scalar("Select Voucher_Amount From History Where Flag='D'")))
+             End Sub)
+    End Sub
+
+    ''' <summary>U3: only "Yes Please" closes the day: the working date moves one day on.</summary>
+    <Fact>
+    Public Sub CloseDayMovesTheWorkingDate()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 Dim working = CDate(Scalar("Select WorkingDate From Master_Parameter"))
+                 AnswerInput("yes")
+                 main.CloseDayToolStripMenuItem.PerformClick()
+                 Assert.Equal(working, CDate(Scalar("Select WorkingDate From Master_Parameter")))
+                 AnswerInput("Yes Please")
+                 main.CloseDayToolStripMenuItem.PerformClick()
+                 Assert.Equal(working.AddDays(1), CDate(Scalar("Select WorkingDate From Master_Parameter")))
+             End Sub)
+    End Sub
 End Class
