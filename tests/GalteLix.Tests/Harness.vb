@@ -91,9 +91,7 @@ Public Module Harness
             Dim script = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "001_GalteLix", "src", "Database", "GalteLix.sql")
             m_Server = New SqlServer.TdsServer(0, data, script)
         End If
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Dispose()
-        Next
+        CloseAll()
         Program.Common_Variable.ConName.Close()
         If Program.Common_Variable.ConnectionName IsNot Nothing Then Program.Common_Variable.ConnectionName.Close()
         Dim files = Path.Combine(Application.StartupPath, "DatabaseString")
@@ -111,6 +109,22 @@ Public Module Harness
                                             setup.txtPassword.Text = "any"
                                             setup.cmdSave.PerformClick()
                                         End Sub
+        Dim login = Program.My.MyProject.Forms.frm_Log_In
+        login.Show()
+        Return login
+    End Function
+
+    ''' <summary>Every window closed, as when the program ends; the quit that closing the main window posts ends here.</summary>
+    Public Sub CloseAll()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A new start of the program on the same database: the login form reads the connection files back.</summary>
+    Public Function StartAgain() As Program.frm_Log_In
+        CloseAll()
         Dim login = Program.My.MyProject.Forms.frm_Log_In
         login.Show()
         Return login
