@@ -4,6 +4,10 @@ Public Class StartTests
     ''' <summary>The start makes frm_Log_In the main form, and the login form and main window get their images.</summary>
     <Fact>
     Public Sub StartFormIsTheLoginWithItsImage()
+        OnUi(AddressOf StartFormSteps)
+    End Sub
+
+    Private Sub StartFormSteps()
         Dim app As New Global.GalteLix.My.MyApplication
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         GetType(Global.GalteLix.My.MyApplication).GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
