@@ -134,8 +134,9 @@ Public Class GalteLix
     End Sub
 
     Private Sub LedgerBookToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerBookToolStripMenuItem.Click
-        frm_Acc_Ledger_Book.Show()
+        ' A tool window is made an MDI child before it shows: Mono's MDI can't take one that already shows.
         frm_Acc_Ledger_Book.MdiParent = Me
+        frm_Acc_Ledger_Book.Show()
     End Sub
 
     Private Sub TradingAccountToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TradingAccountToolStripMenuItem.Click
@@ -513,7 +514,8 @@ Public Class GalteLix
     End Sub
 
     Private Sub AuditingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AuditingToolStripMenuItem.Click
-        frmAuditing.Show()
+        ' A tool window is made an MDI child before it shows: Mono's MDI can't take one that already shows.
         frmAuditing.MdiParent = Me
+        frmAuditing.Show()
     End Sub
 End Class

@@ -196,7 +196,7 @@ Public Class frm_Acc_Balance_Sheet
         Table_Opening = New DataTable
         Adapter_Opening.Fill(Table_Opening)
         If Table_Opening.Rows.Count > 0 Then
-            Total_Opening = Val(Table_Opening.Rows(0).Item("OBalance"))
+            Total_Opening = Val(Table_Opening.Rows(0).Item("OBalance").ToString)
 
         Else
             Total_Opening = 0
