@@ -224,4 +224,41 @@ Public Class ReportTests
                  Assert.Equal(300D, Shown().DataSource.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r("Credit"))))
              End Sub)
     End Sub
+
+    ''' <summary>R7: the reference report lists a voucher line made for an employee's reference head, and prints it.</summary>
+    <Fact>
+    Public Sub ReferenceReportListsTheEmployeesVoucher()
+        OnUi(Sub()
+                 Dim main = StartWithBooks()
+                 Scalar("Insert Into LinkMaster Values (2, 'EMPLOYEE')")
+                 Scalar("Update HeadMaster Set LinkedTo=2 Where HeadID=8")
+                 Scalar("Insert Into HeadMaster (HeadID, HeadName, HeadType, ParentID, GroupType, CombinedCode, Child, AccountType, AutoID, UnitID, LedgerType, LinkedTo) Values (9, 'RAVI', 'Reference', 2, 'S', 'E00001', 0, 'R', 1, 1, 'R', 0)")
+                 Scalar("Update Voucher_Entry Set ReferenceID=9 Where Narration='salary paid'")
+                 main.ReferenceReportToolStripMenuItem1.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Reference_Report
+                 form.cmdShow.PerformClick()
+                 Dim row = RowWith(form.GridReferenceReport, "RAVI")
+                 Assert.True(row.Any(Function(c) Val(c) = 200), String.Join("|", row))
+                 form.cmdPrint.PerformClick()
+                 Assert.IsType(Of Program.rptReferenceReport)(Shown())
+                 Assert.True(Shown().DataSource.Rows.Count > 0)
+             End Sub)
+    End Sub
+
+    ''' <summary>R9: the group information of STAFF COST shows its ledger's 500 in the schedule report.</summary>
+    <Fact>
+    Public Sub GroupInformationShowsTheGroupsLedgers()
+        OnUi(Sub()
+                 Dim main = StartWithBooks()
+                 main.GroupInformationToolStripMenuItem1.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Group_Wise_Detail
+                 PickInSearch("STAFF COST")
+                 form.cmdSearch.PerformClick()
+                 form.chkSubDetail.Checked = True
+                 form.cmdView.PerformClick()
+                 Assert.IsType(Of Program.Group_Wise_Infomation)(Shown())
+                 Dim text = String.Join("|", Shown().DataSource.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(",", r.ItemArray)))
+                 Assert.True(text.Contains("SALARY") AndAlso text.Contains("500.00"), text)
+             End Sub)
+    End Sub
 End Class
