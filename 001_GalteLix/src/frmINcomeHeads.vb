@@ -43,9 +43,9 @@ Public Class frmINcomeHeads
             ' characters: "COMMISSION EARNED" gives "Commissio". CheckedItems follows list order,
             ' not the order the boxes were ticked.
             frmPerfRpt.Grid.Columns("colINcome1").HeaderText = Mid(lvIncomes.CheckedItems(0).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(0).SubItems(0).Text, 2, 8).ToLower
-            frmPerfRpt.Grid.Columns("colINcome2").HeaderText = Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 2, 8).ToLower
-            frmPerfRpt.Grid.Columns("colINcome3").HeaderText = Mid(lvIncomes.CheckedItems(2).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(2).SubItems(0).Text, 2, 8).ToLower
-            frmPerfRpt.Grid.Columns("colINcome4").HeaderText = Mid(lvIncomes.CheckedItems(3).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(3).SubItems(0).Text, 2, 8).ToLower
+            frmPerfRpt.Grid.Columns("colIncome2").HeaderText = Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 2, 8).ToLower
+            frmPerfRpt.Grid.Columns("colIncome3").HeaderText = Mid(lvIncomes.CheckedItems(2).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(2).SubItems(0).Text, 2, 8).ToLower
+            frmPerfRpt.Grid.Columns("colIncome4").HeaderText = Mid(lvIncomes.CheckedItems(3).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(3).SubItems(0).Text, 2, 8).ToLower
             code1 = lvIncomes.CheckedItems(0).SubItems(1).Text
             code2 = lvIncomes.CheckedItems(1).SubItems(1).Text
             code3 = lvIncomes.CheckedItems(2).SubItems(1).Text
@@ -54,9 +54,9 @@ Public Class frmINcomeHeads
         ElseIf lvIncomes.CheckedItems.Count = 3 Then
 
             frmPerfRpt.Grid.Columns("colINcome1").HeaderText = Mid(lvIncomes.CheckedItems(0).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(0).SubItems(0).Text, 2, 8).ToLower
-            frmPerfRpt.Grid.Columns("colINcome2").HeaderText = Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 2, 8).ToLower
-            frmPerfRpt.Grid.Columns("colINcome3").HeaderText = Mid(lvIncomes.CheckedItems(2).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(2).SubItems(0).Text, 2, 8).ToLower
-            frmPerfRpt.Grid.Columns("colINcome4").Visible = False
+            frmPerfRpt.Grid.Columns("colIncome2").HeaderText = Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 2, 8).ToLower
+            frmPerfRpt.Grid.Columns("colIncome3").HeaderText = Mid(lvIncomes.CheckedItems(2).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(2).SubItems(0).Text, 2, 8).ToLower
+            frmPerfRpt.Grid.Columns("colIncome4").Visible = False
             code1 = lvIncomes.CheckedItems(0).SubItems(1).Text
             code2 = lvIncomes.CheckedItems(1).SubItems(1).Text
             code3 = lvIncomes.CheckedItems(2).SubItems(1).Text
@@ -65,9 +65,9 @@ Public Class frmINcomeHeads
         ElseIf lvIncomes.CheckedItems.Count = 2 Then
 
             frmPerfRpt.Grid.Columns("colINcome1").HeaderText = Mid(lvIncomes.CheckedItems(0).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(0).SubItems(0).Text, 2, 8).ToLower
-            frmPerfRpt.Grid.Columns("colINcome2").HeaderText = Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 2, 8).ToLower
-            frmPerfRpt.Grid.Columns("colINcome3").Visible = False
-            frmPerfRpt.Grid.Columns("colINcome4").Visible = False
+            frmPerfRpt.Grid.Columns("colIncome2").HeaderText = Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(1).SubItems(0).Text, 2, 8).ToLower
+            frmPerfRpt.Grid.Columns("colIncome3").Visible = False
+            frmPerfRpt.Grid.Columns("colIncome4").Visible = False
             code1 = lvIncomes.CheckedItems(0).SubItems(1).Text
             code2 = lvIncomes.CheckedItems(1).SubItems(1).Text
             code3 = ""
@@ -75,9 +75,9 @@ Public Class frmINcomeHeads
         ElseIf lvIncomes.CheckedItems.Count = 1 Then
 
             frmPerfRpt.Grid.Columns("colINcome1").HeaderText = Mid(lvIncomes.CheckedItems(0).SubItems(0).Text, 1, 1).ToUpper & Mid(lvIncomes.CheckedItems(0).SubItems(0).Text, 2, 8).ToLower
-            frmPerfRpt.Grid.Columns("colINcome2").Visible = False
-            frmPerfRpt.Grid.Columns("colINcome3").Visible = False
-            frmPerfRpt.Grid.Columns("colINcome4").Visible = False
+            frmPerfRpt.Grid.Columns("colIncome2").Visible = False
+            frmPerfRpt.Grid.Columns("colIncome3").Visible = False
+            frmPerfRpt.Grid.Columns("colIncome4").Visible = False
             code1 = lvIncomes.CheckedItems(0).SubItems(1).Text
             code2 = ""
             code3 = ""

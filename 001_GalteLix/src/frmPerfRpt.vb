@@ -101,7 +101,7 @@ Public Class frmPerfRpt
             rptPerformance.SetParameterValue(1, "Performance of The Hotel/Motel(Prov & As per Cash Book) From Dated : " & Format(DateValue(dtpFrom.Text), "dd/MM/yyyy") & "-" & Format(DateValue(dtpTo.Text), "dd/MM/yyyy"))
             rptPerformance.SetParameterValue(2, "NORTHWIND HOSPITALITY GROUP")
             If code1 <> "" Then
-                rptPerformance.SetParameterValue("income1", Me.Grid.Columns("colIncome1").HeaderText)
+                rptPerformance.SetParameterValue("income1", Me.Grid.Columns("colINcome1").HeaderText)
             Else
                 rptPerformance.SetParameterValue("income1", "")
             End If
@@ -437,7 +437,7 @@ Public Class frmPerfRpt
         ' 146, and the last one ends at 157, inside the 165-dash rule.
         J = 45
         If code1 <> "" Then
-            Call pStr(ctr, J, Me.Grid.Columns("colIncome1").HeaderText)
+            Call pStr(ctr, J, Me.Grid.Columns("colINcome1").HeaderText)
             J = J + 15
         End If
         If code2 <> "" Then
@@ -526,7 +526,7 @@ Public Class frmPerfRpt
                 Call pStr(ctr, 6, "Unit")
                 J = 45
                 If code1 <> "" Then
-                    Call pStr(ctr, J, Me.Grid.Columns("colIncome1").HeaderText)
+                    Call pStr(ctr, J, Me.Grid.Columns("colINcome1").HeaderText)
                     J = J + 15
                 End If
                 If code2 <> "" Then
