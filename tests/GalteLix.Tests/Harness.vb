@@ -119,7 +119,17 @@ Public Module Harness
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
-        Application.DoEvents()
+        ' Closing the main window calls Application.Exit, which leaves quits for the next modal loops: dialogs that
+        ' close themselves take them up here, until one stays up until it closes itself.
+        Dim shown As Boolean
+        Do
+            Using drain As New Form, closer As New Windows.Forms.Timer With {.Interval = 20}
+                AddHandler drain.Shown, Sub() shown = True
+                AddHandler closer.Tick, Sub() drain.Close()
+                closer.Start()
+                drain.ShowDialog()
+            End Using
+        Loop Until shown
     End Sub
 
     ''' <summary>A new start of the program on the same database: the login form reads the connection files back.</summary>

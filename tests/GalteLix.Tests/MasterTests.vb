@@ -280,8 +280,6 @@ Public Class MasterTests
                  Assert.Equal("Financial Year Created Successfully", Messages.Last())
                  Assert.Equal(CStr(CInt(year.Substring(0, 4)) + 1) & CStr(CInt(year.Substring(4)) + 1), Scalar("Select FYear From FYear Where FID=2"))
                  Assert.True(main.IsDisposed)
-                 ' The quit that the closing main window posts ends here, as a new start of the program would.
-                 Application.DoEvents()
              End Sub)
     End Sub
 End Class
