@@ -1,0 +1,158 @@
+Imports System.IO
+Imports Program = GalteLix
+
+''' <summary>Utilities (jobs U5-U13).</summary>
+Public Class UtilityTests
+    ''' <summary>U5: the report heading is saved and reaches the reports' Heading1-3.</summary>
+    <Fact>
+    Public Sub ReportHeadingReachesTheReports()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.ReportHeadingToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Report_Heading
+                 form.SearchGrid(1, 0).Value = "GALTE HOTELS"
+                 form.SearchGrid(1, 1).Value = "Main Road"
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Report Heading Saved Successfully", Messages.Last())
+                 Assert.Equal("GALTE HOTELS", Scalar("Select Heading1 From ReportHeading"))
+                 Assert.Equal("GALTE HOTELS", Program.Common_Variable.Heading1)
+                 Assert.Equal("Main Road", Program.Common_Variable.Heading2)
+             End Sub)
+    End Sub
+
+    ''' <summary>U6: the report scope is all regions, one region or one unit.</summary>
+    <Fact>
+    Public Sub ReportTypeSetsTheScope()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 Scalar("Insert Into Master_Region_Unit (Unit_ID, Unit_Name, Unit_Code, Unit_Region_ID) Values (2, 'Lake Hotel', '102', 1)")
+                 main.ReportyTypeToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_Report_Type
+                 form.optAllRegion.Checked = True
+                 Raise(form, "LinkOK_LinkClicked")
+                 Assert.Equal("All Region Selected", Messages.Last())
+                 Assert.Equal({"1", "2"}, Program.Common_Variable.Report_Unit_ID.Split(","c).Select(Function(u) u.Trim()).OrderBy(Function(u) u).ToArray())
+                 form.optSelectedUnit.Checked = True
+                 form.cmbRegionName.SelectedValue = "2"
+                 Raise(form, "LinkOK_LinkClicked")
+                 Assert.Equal("2", Program.Common_Variable.Report_Unit_ID.Trim())
+             End Sub)
+    End Sub
+
+    ''' <summary>U7: the backup writes a copy of the database that holds its rows.</summary>
+    <Fact>
+    Public Sub BackUpWritesTheDatabase()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.BackUpDatabaseToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frm_BackUp
+                 Dim target = Path.Combine(Path.GetTempPath(), "galtelix-backup-" & Process.GetCurrentProcess().Id & ".bak")
+                 If File.Exists(target) Then File.Delete(target)
+                 form.txtFileName.Text = target
+                 form.cmdBackUp.PerformClick()
+                 Assert.Equal("BackUp Completed Successfully", Messages.Last())
+                 Assert.True(New FileInfo(target).Length > 0)
+                 Assert.Contains("Main Hotel", File.ReadAllText(target, Text.Encoding.ASCII))
+             End Sub)
+    End Sub
+
+    ''' <summary>U8: the control form opens only for the right password; it saves the unit's numbering, cash account and working date.</summary>
+    <Fact>
+    Public Sub ControlFormSavesTheUnitsParameters()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 Dim saved As Boolean
+                 Dialogs("frm_Pwd") = Sub(f)
+                                          Dim pwd = CType(f, Program.frm_Pwd)
+                                          pwd.txtPassword.Text = "wrong"
+                                          pwd.cmdOk.PerformClick()
+                                          Dialogs("frm_Parameter_Initilization") = Sub(p)
+                                                                                       Dim parameters = CType(p, Program.frm_Parameter_Initilization)
+                                                                                       parameters.cmbUnit.SelectedValue = "1"
+                                                                                       parameters.txtCashAccountCode.Text = "41.1.000.0.00"
+                                                                                       parameters.optRMonthly.Checked = True
+                                                                                       parameters.cmdSaveUpdate.PerformClick()
+                                                                                       saved = True
+                                                                                       parameters.cmdExit.PerformClick()
+                                                                                   End Sub
+                                          pwd.txtPassword.Text = "admin123"
+                                          pwd.cmdOk.PerformClick()
+                                      End Sub
+                 main.ControlFormToolStripMenuItem.PerformClick()
+                 Assert.True(saved)
+                 Assert.Contains("Password is not correct", Messages)
+                 Assert.Equal("Information Saved Successfully", Messages.Last())
+                 Dim unit = Rows("Select * From Master_Parameter Where Unit_ID=1")
+                 Assert.Equal(1, unit.Count)
+                 Assert.Equal("41.1.000.0.00", unit(0)("CashAccountCode"))
+                 Assert.Equal(1, CInt(unit(0)("ChangeTimeReceipt")))
+             End Sub)
+    End Sub
+
+    ''' <summary>U9: the period's vouchers go to ExportImport.mdb; a period already exported is refused.</summary>
+    <Fact>
+    Public Sub ExportWritesTheVouchersOnce()
+        OnUi(Sub()
+                 Dim main = ReportTests.StartWithBooks()
+                 main.ExportDataToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.ExportData
+                 form.cmdView.PerformClick()
+                 Assert.Equal(4, form.GridVoucher.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("Data Export Completed", Messages.Last())
+                 Dim access As New ADODB.Connection
+                 access.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.Combine(Application.StartupPath, "ExportImport.mdb"))
+                 Dim data As New ADODB.Recordset
+                 data.Open("Select * From Data Where Narration='room sales'", access)
+                 Assert.Equal(700D, CDec(data.Fields("Voucher_Amount").Value))
+                 access.Close()
+                 form.cmdView.PerformClick()
+                 Assert.Equal("Data already exported for the specified period", Messages.Last())
+             End Sub)
+    End Sub
+
+    ''' <summary>U11: last year's closing balances become this year's openings; only an administrator may transfer.</summary>
+    <Fact>
+    Public Sub BalanceTransferCarriesLastYearsClosing()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 Dim last = (Year(Program.Common_Variable.FYearDateFrom) - 1) & (Year(Program.Common_Variable.FYearDateTo) - 1)
+                 Scalar("Insert Into UnitOpeningBalance Values (1, 4, 5000, '" & last & "')")
+                 Scalar("Insert Into Voucher_Entry (Voucher_Id, Voucher_No, Voucher_Sr_No, Voucher_Type, Voucher_Date, Voucher_Account_Id, Voucher_Amount, Voucher_Amount_Type, Voucher_Unit_ID, Voucher_Account_Code, Voucher_Type1, VNo1) " &
+                        "Values (1, 1, 1, 'J', '" & Format(Program.Common_Variable.FYearDateFrom.AddMonths(-2), "MM/dd/yyyy") & "', 4, 1200, 'D', 1, '41.3.001.0.00', 'J', '')")
+                 main.BalanceTransferToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frmBalanaceTransfer
+                 form.btnView.PerformClick()
+                 form.btnSelectall.PerformClick()
+                 form.btnTransfer.PerformClick()
+                 Assert.Equal("Balance Transfered Successfully ", Messages.Last())
+                 Assert.Equal(6200D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where AccountID=4 And FYear='" & Program.Common_Variable.FinacialYear & "'")))
+             End Sub)
+    End Sub
+
+    ''' <summary>U13: the password changes only when the old one is right and the new one is typed twice alike.</summary>
+    <Fact>
+    Public Sub PasswordChanges()
+        OnUi(Sub()
+                 Dim main = StartAsAdministrator()
+                 main.ChangePasswordToolStripMenuItem.PerformClick()
+                 Dim form = Program.My.MyProject.Forms.frmChgPassword
+                 form.txtUserPwd.Text = "admin123"
+                 form.txtNewPwd1.Text = "new1"
+                 form.txtNewPwd2.Text = "new2"
+                 form.btnChange.PerformClick()
+                 Assert.Equal("Retype password not match with new password; pl try again", Messages.Last())
+                 form.txtUserPwd.Text = "bad"
+                 form.txtNewPwd1.Text = "new1"
+                 form.txtNewPwd2.Text = "new1"
+                 form.btnChange.PerformClick()
+                 Assert.Equal("Password is not correct; pl try again", Messages.Last())
+                 form.txtUserPwd.Text = "admin123"
+                 form.txtNewPwd1.Text = "new1"
+                 form.txtNewPwd2.Text = "new1"
+                 form.btnChange.PerformClick()
+                 Assert.Equal("User password changed successfully", Messages.Last())
+                 Assert.Equal("new1", Scalar("Select User_Pwd From Master_User Where User_Name='admin'"))
+             End Sub)
+    End Sub
+End Class
