@@ -197,21 +197,21 @@ Partial Class frmBalanaceTransfer
         'check
         '
         Me.check.HeaderText = "Transfer"
-        Me.check.Name = "check"
+        Me.check.Name = "Check"
         Me.check.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.check.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
         '
         'GroupID
         '
         Me.GroupID.HeaderText = "GroupID"
-        Me.GroupID.Name = "GroupID"
+        Me.GroupID.Name = "GroupId"
         Me.GroupID.ReadOnly = True
         Me.GroupID.Visible = False
         '
         'SrNO
         '
         Me.SrNO.HeaderText = "SrNo"
-        Me.SrNO.Name = "SrNO"
+        Me.SrNO.Name = "SrNo"
         Me.SrNO.ReadOnly = True
         Me.SrNO.Width = 50
         '
@@ -290,7 +290,7 @@ Partial Class frmBalanaceTransfer
         'HeadType
         '
         Me.HeadType.HeaderText = "HeadType"
-        Me.HeadType.Name = "HeadType"
+        Me.HeadType.Name = "HEADTYPE"
         Me.HeadType.ReadOnly = True
         Me.HeadType.Visible = False
         '

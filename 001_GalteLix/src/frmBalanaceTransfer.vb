@@ -181,7 +181,7 @@ Public Class frmBalanaceTransfer
                 GridTrialBalance.Item("ClosingCredit", rowcount).Value = Format(Math.Abs(TClAdd), "0.00")
             End If
            
-            GridTrialBalance.Item("Sno", rowcount).Value = rowcount + 1
+            GridTrialBalance.Item("SNo", rowcount).Value = rowcount + 1
             GridTrialBalance.Item("HEADTYPE", rowcount).Value = Drow("headType")
 
             TDrAdd = 0
@@ -438,7 +438,7 @@ Public Class frmBalanaceTransfer
                         GridTrialBalance.Item("ClosingCredit", GridTrialBalance.RowCount - 1).Value = Format(Math.Abs(TClAdd), "0.00")
                     End If
 
-                    GridTrialBalance.Item("Sno", GridTrialBalance.RowCount - 1).Value = rowcount + 1
+                    GridTrialBalance.Item("SNo", GridTrialBalance.RowCount - 1).Value = rowcount + 1
                     GridTrialBalance.Item("HEADTYPE", GridTrialBalance.RowCount - 1).Value = Drow("headType")
                     GridTrialBalance.Item("colUnitId", GridTrialBalance.RowCount - 1).Value = gUnitId(ii)
                     sQry = "select unit_name from master_region_unit where unit_id=" & gUnitId(ii) & ""

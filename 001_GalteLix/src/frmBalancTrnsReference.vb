@@ -117,7 +117,7 @@ Public Class frmBalancTrnsReference
                                 ' Zero never reaches here. For example, debits of 500 and credits
                                 ' of 800 give -300, shown as Credit 300.00.
                                 If Total_Amount > 0 Then GridTrialBalance.Item("ClosingDebit", GridTrialBalance.RowCount - 1).Value = Format(Total_Amount, "0.00") Else GridTrialBalance.Item("ClosingCredit", GridTrialBalance.RowCount - 1).Value = Format(Math.Abs(Total_Amount), "0.00")
-                                GridTrialBalance.Item("Sno", GridTrialBalance.RowCount - 1).Value = CountGridRow + 1
+                                GridTrialBalance.Item("SNo", GridTrialBalance.RowCount - 1).Value = CountGridRow + 1
                                 GridTrialBalance.Item("HEADTYPE", GridTrialBalance.RowCount - 1).Value = ""
                                 GridTrialBalance.Item("colUnitId", GridTrialBalance.RowCount - 1).Value = gUnitId(UnitIndex)
 

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Control Form asks for the logged-in user's password again before frm_Parameter_Initilization opens;
-''' that form's Close closes this one too.
+''' this one closes with it.
 ''' </summary>
 Public Class frm_Pwd
     Private Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
@@ -16,6 +16,7 @@ Public Class frm_Pwd
         End If
         txtPassword.Text = ""
         frm_Parameter_Initilization.ShowDialog()
+        Me.Close()
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

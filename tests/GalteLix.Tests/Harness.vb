@@ -20,6 +20,7 @@ Public Module Harness
     Public ReadOnly Answers As New Queue(Of DialogResult)
     ''' <summary>Exceptions that reached Windows Forms (in a Load handler, say) during the current steps.</summary>
     Private ReadOnly Unhandled As New List(Of Exception)
+    Private ReadOnly Waiting As New Dictionary(Of Form, Date)
     ''' <summary>What to do when a modal form of that type name shows; each handler runs once.</summary>
     Public ReadOnly Dialogs As New Dictionary(Of String, Action(Of Form))
 
@@ -36,6 +37,7 @@ Public Module Harness
                                              item()
                                          Next
                                      End Sub) With {.IsBackground = True}
+                AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() OnUi(AddressOf CloseAll)
                 ui.SetApartmentState(ApartmentState.STA)
                 ui.Start()
                 ready.Wait()
@@ -70,7 +72,20 @@ Public Module Harness
             ElseIf Dialogs.ContainsKey(f.GetType().Name) Then
                 Dim handler = Dialogs(f.GetType().Name)
                 Dialogs.Remove(f.GetType().Name)
+                ' A timer does not tick again while its tick runs: a new one answers a dialog the handler opens in turn.
+                Dim current = Closer
+                current.Stop()
+                Closer = New Windows.Forms.Timer With {.Interval = 30, .Enabled = True}
                 handler(f)
+                current.Dispose()
+            ElseIf f.Modal Then
+                ' A dialog that no step answers fails the test instead of waiting for ever.
+                If Not Waiting.ContainsKey(f) Then Waiting(f) = Date.Now
+                If Date.Now - Waiting(f) > TimeSpan.FromSeconds(5) Then
+                    Waiting.Remove(f)
+                    Unhandled.Add(New Exception("A dialog stayed open: " & f.GetType().Name & " " & f.Text))
+                    f.DialogResult = DialogResult.Cancel
+                End If
             End If
         Next
     End Sub
@@ -93,6 +108,7 @@ Public Module Harness
         End If
         CloseAll()
         Program.Common_Variable.ConName.Close()
+        ForgetState()
         If Program.Common_Variable.ConnectionName IsNot Nothing Then Program.Common_Variable.ConnectionName.Close()
         Dim files = Path.Combine(Application.StartupPath, "DatabaseString")
         If Directory.Exists(files) Then Directory.Delete(files, True)
@@ -114,9 +130,28 @@ Public Module Harness
         Return login
     End Function
 
+    Private m_Initial As Dictionary(Of FieldInfo, Object)
+
+    ''' <summary>The program's module variables back at the values they had at its first start, as after a restart.</summary>
+    Private Sub ForgetState()
+        Dim fields = GetType(Program.frm_Log_In).Assembly.GetTypes().Where(Function(t) t.GetCustomAttributes(GetType(Microsoft.VisualBasic.CompilerServices.StandardModuleAttribute), False).Any()).
+            SelectMany(Function(t) t.GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)).Where(Function(f) Not f.IsLiteral AndAlso Not f.IsInitOnly)
+        If m_Initial Is Nothing Then
+            m_Initial = fields.ToDictionary(Function(f) f, Function(f) If(TypeOf f.GetValue(Nothing) Is Array, CType(f.GetValue(Nothing), Array).Clone(), f.GetValue(Nothing)))
+        End If
+        For Each pair In m_Initial
+            pair.Key.SetValue(Nothing, If(TypeOf pair.Value Is Array, CType(pair.Value, Array).Clone(), pair.Value))
+        Next
+    End Sub
+
     ''' <summary>Every window closed, as when the program ends; the quit that closing the main window posts ends here.</summary>
     Public Sub CloseAll()
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+        ' The open windows, and the default instances that were closed but not disposed (a form left to the finalizer
+        ' would be disposed on its thread).
+        Dim forms = Program.My.MyProject.Forms
+        Dim instances = forms.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).
+            Where(Function(f) GetType(Form).IsAssignableFrom(f.FieldType)).Select(Function(f) CType(f.GetValue(forms), Form))
+        For Each f In Application.OpenForms.Cast(Of Form)().Concat(instances).Where(Function(x) x IsNot Nothing).Distinct().ToList()
             f.Dispose()
         Next
         ' Closing the main window calls Application.Exit, which leaves quits for the next modal loops: dialogs that

@@ -29,12 +29,12 @@ Public Class UtilityTests
                  main.ReportyTypeToolStripMenuItem.PerformClick()
                  Dim form = Program.My.MyProject.Forms.frm_Report_Type
                  form.optAllRegion.Checked = True
-                 Raise(form, "LinkOK_LinkClicked")
+                 Raise(form, "LinkOK_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
                  Assert.Equal("All Region Selected", Messages.Last())
                  Assert.Equal({"1", "2"}, Program.Common_Variable.Report_Unit_ID.Split(","c).Select(Function(u) u.Trim()).OrderBy(Function(u) u).ToArray())
                  form.optSelectedUnit.Checked = True
                  form.cmbRegionName.SelectedValue = "2"
-                 Raise(form, "LinkOK_LinkClicked")
+                 Raise(form, "LinkOK_LinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
                  Assert.Equal("2", Program.Common_Variable.Report_Unit_ID.Trim())
              End Sub)
     End Sub
@@ -68,6 +68,7 @@ Public Class UtilityTests
                                           pwd.cmdOk.PerformClick()
                                           Dialogs("frm_Parameter_Initilization") = Sub(p)
                                                                                        Dim parameters = CType(p, Program.frm_Parameter_Initilization)
+                                                                                       parameters.cmbUnit.SelectedIndex = -1
                                                                                        parameters.cmbUnit.SelectedValue = "1"
                                                                                        parameters.txtCashAccountCode.Text = "41.1.000.0.00"
                                                                                        parameters.optRMonthly.Checked = True
@@ -76,10 +77,10 @@ Public Class UtilityTests
                                                                                        parameters.cmdExit.PerformClick()
                                                                                    End Sub
                                           pwd.txtPassword.Text = "admin123"
-                                          pwd.cmdOk.PerformClick()
+                                          Raise(pwd, "cmdOk_Click")
                                       End Sub
                  main.ControlFormToolStripMenuItem.PerformClick()
-                 Assert.True(saved)
+                 Assert.True(saved, String.Join("|", Messages))
                  Assert.Contains("Password is not correct", Messages)
                  Assert.Equal("Information Saved Successfully", Messages.Last())
                  Dim unit = Rows("Select * From Master_Parameter Where Unit_ID=1")

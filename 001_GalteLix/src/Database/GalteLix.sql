@@ -36,9 +36,10 @@ CREATE TABLE Master_Region_Unit (Unit_ID int, Unit_Name varchar(100), Unit_Code 
     Unit_Remarks varchar(200), Unit_Company_ID int, Address1 varchar(100), Address2 varchar(100), CityID int,
     DateFrom datetime, DateTo datetime)
 GO
-CREATE TABLE Master_Parameter (Parameter_ID int, Unit_ID int, Region_ID int, WorkingDate datetime, CashAccountCode varchar(20),
-    CashVoucherNo int, JournalVoucherNo int, PaymentVoucherNo int, ReceiptVoucherNo int, ChangeTimeCash int,
-    ChangeTimeJournal int, ChangeTimeReceipt int, ChangeTimePayment int, MonthlyDateCash datetime, MonthlyDateJournal datetime)
+CREATE TABLE Master_Parameter (Parameter_ID int, Unit_ID int, Region_ID int, WorkingDate datetime, CashAccountCode varchar(20) DEFAULT '',
+    CashVoucherNo int DEFAULT 0, JournalVoucherNo int DEFAULT 0, PaymentVoucherNo int DEFAULT 0, ReceiptVoucherNo int DEFAULT 0,
+    ChangeTimeCash int DEFAULT 0, ChangeTimeJournal int DEFAULT 0, ChangeTimeReceipt int DEFAULT 0, ChangeTimePayment int DEFAULT 0,
+    MonthlyDateCash datetime, MonthlyDateJournal datetime)
 GO
 CREATE TABLE Master_Country (Country_ID int, Country_Code varchar(10), Country_Name varchar(50), Country_Remarks varchar(200),
     Country_Company_ID int)
