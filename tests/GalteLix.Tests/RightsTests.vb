@@ -54,6 +54,8 @@ Public Class RightsTests
                  Assert.False(main.MastersToolStripMenuItem.Enabled)
                  Assert.False(main.PerformanceReportToolStripMenuItem.Enabled)
                  Assert.True(main.ReceiptVoucherToolStripMenuItem.Enabled)
+                 main.BalanceTransferToolStripMenuItem.PerformClick()
+                 Assert.Equal("Access Denied", Messages.Last())
 
                  login = StartAgain()
                  SignIn(login, "viewer", "viewerpw")
