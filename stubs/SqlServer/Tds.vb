@@ -147,8 +147,7 @@ Friend Class TdsWriter
             Case SqlType.Decimal
                 Dim scaled = Math.Round(CDec(value), column.Scale, MidpointRounding.AwayFromZero)
                 Dim bits = Decimal.GetBits(scaled)
-                Dim digits As New System.Numerics.BigInteger(0)
-                digits = (New System.Numerics.BigInteger(CUInt(bits(2))) << 64) + (New System.Numerics.BigInteger(CUInt(bits(1))) << 32) + New System.Numerics.BigInteger(CUInt(bits(0)))
+                Dim digits = (New System.Numerics.BigInteger(CUInt(bits(2))) << 64) + (New System.Numerics.BigInteger(CUInt(bits(1))) << 32) + New System.Numerics.BigInteger(CUInt(bits(0)))
                 Dim scale = (bits(3) >> 16) And 255
                 While scale < column.Scale
                     digits *= 10
@@ -159,7 +158,6 @@ Friend Class TdsWriter
                 Dim raw = digits.ToByteArray()
                 Dim fixed(15) As Byte
                 Array.Copy(raw, fixed, Math.Min(16, raw.Length))
-                If raw.Length = 17 AndAlso raw(16) = 0 Then Array.Copy(raw, fixed, 16)
                 Bytes(fixed)
             Case SqlType.DateTime
                 Dim moment = CDate(value)
