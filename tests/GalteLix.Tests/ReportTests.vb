@@ -85,7 +85,7 @@ Public Class ReportTests
         Return row.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Convert.ToString(c.Value).Trim()).ToList()
     End Function
 
-    ''' <summary>R2: the day book lists the vouchers of each type, and prints the Crystal day book.</summary>
+    ''' <summary>R2: the day book lists the vouchers of each type, opens one for changing, and prints the Crystal day book.</summary>
     <Fact>
     Public Sub DayBookListsEachVoucherType()
         OnUi(Sub()
@@ -97,6 +97,12 @@ Public Class ReportTests
                  Dim text = String.Join("|", Cells(form.CashGrid))
                  Assert.Contains("room sales", text.ToLower())
                  Assert.DoesNotContain("salary", text.ToLower())
+                 ' Right-click Modify Voucher opens the clicked receipt in its editor.
+                 form.CashGrid.CurrentCell = form.CashGrid.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(0).Value) = "1").Cells(0)
+                 Raise(form, "CashGrid_Click")
+                 form.ModifyVoucherToolStripMenuItem.PerformClick()
+                 Assert.Equal(1, Program.My.MyProject.Forms.frm_Receipt_Voucher.lstVoucher.Items.Count)
+                 Program.My.MyProject.Forms.frm_Receipt_Voucher.Close()
                  form.cmbVoucherType.Text = "All"
                  form.cmdView.PerformClick()
                  text = String.Join("|", Cells(form.CashGrid)).ToLower()
@@ -109,7 +115,7 @@ Public Class ReportTests
              End Sub)
     End Sub
 
-    ''' <summary>R3: the trial balance of the year's transactions agrees on both sides; with opening balances cash closes at 1500; it prints and shows a ledger.</summary>
+    ''' <summary>R3: the trial balance of the year's transactions agrees on both sides; with opening balances cash closes at 1500; it shows and prints a ledger, and prints.</summary>
     <Fact>
     Public Sub TrialBalanceAgrees()
         OnUi(Sub()
@@ -126,6 +132,16 @@ Public Class ReportTests
                  form.cmdView.PerformClick()
                  Dim cash = RowWith(form.GridTrialBalance, "Cash In Hand")
                  Assert.True(cash.Contains("1500.00"), String.Join("|", cash))
+                 ' Right-click Show Ledger on the bank lists its book, and Print Ledger shows it.
+                 form.GridTrialBalance.CurrentCell = form.GridTrialBalance.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(3).Value) = "BANK").Cells(3)
+                 Raise(form, "ContextMenuStrip3_Click")
+                 Dim ledger = String.Join("|", Cells(form.GridLedger))
+                 Assert.True(ledger.Contains("bank charges") AndAlso ledger.Contains("4700"), ledger)
+                 form.ContextMenuStrip2.Show(form, 0, 0)
+                 form.ContextMenuStrip2.Items(0).Select()
+                 Raise(form, "ContextMenuStrip2_Click")
+                 Assert.IsType(Of Program.rpt_Ledger_Book)(Shown())
+                 form.cmdBack.PerformClick()
                  form.cmdPrint.PerformClick()
                  ChoosePrint(False)
                  form.cmdPrintOption.PerformClick()
