@@ -1,5 +1,5 @@
 ' The SQL Server stand-in's engine: each database is one SQLite file, and T-SQL is carried over to SQLite (TSql.vb).
-' Text columns compare without regard to case (COLLATE NOCASE, as SQL Server's default collation does); dates are
+' Text columns compare as SQL Server's default collation does, without regard to case or trailing spaces; dates are
 ' kept as 'yyyy-MM-dd HH:mm:ss' text, so that =, <, BETWEEN and ORDER BY work, and come back as datetime.
 Imports Mono.Data.Sqlite
 
@@ -48,6 +48,7 @@ Public Class Database
         SqliteFunction.RegisterFunction(GetType(DayFunction))
         SqliteFunction.RegisterFunction(GetType(LenFunction))
         SqliteFunction.RegisterFunction(GetType(GetDateFunction))
+        SqliteFunction.RegisterFunction(GetType(SqlServerCollation))
     End Sub
 
     ''' <summary>The database of that name in the folder; a new one is made, and the script run in it.</summary>
@@ -360,5 +361,14 @@ Public Class GetDateFunction
     Inherits SqliteFunction
     Public Overrides Function Invoke(ByVal args() As Object) As Object
         Return Date.Now.ToString(TSql.StoredDate, Globalization.CultureInfo.InvariantCulture)
+    End Function
+End Class
+
+''' <summary>SQL Server's default comparison of text: without regard to case, and trailing spaces ignored.</summary>
+<SqliteFunction(Name:="SQLSERVER", FuncType:=FunctionType.Collation)>
+Public Class SqlServerCollation
+    Inherits SqliteFunction
+    Public Overrides Function Compare(ByVal param1 As String, ByVal param2 As String) As Integer
+        Return String.Compare(param1.TrimEnd(" "c), param2.TrimEnd(" "c), StringComparison.OrdinalIgnoreCase)
     End Function
 End Class

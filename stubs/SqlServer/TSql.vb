@@ -1,6 +1,6 @@
 ' Carries the T-SQL that GalteLix sends over to SQLite: dbo. prefixes, N'' literals, + joining strings, IsNull,
 ' Convert(type, x), Union (Select ...), date literals ('MM/dd/yyyy', 'yyyy/MM/dd') in the stored date form, text
-' columns of CREATE / ALTER TABLE compared without regard to case; and it reads CREATE PROCEDURE, BACKUP DATABASE,
+' columns of CREATE / ALTER TABLE compared as SQL Server compares them; and it reads CREATE PROCEDURE, BACKUP DATABASE,
 ' EXEC and SET statements, which the engine carries out itself.
 Imports System.Text.RegularExpressions
 
@@ -241,7 +241,7 @@ Friend Module TSql
         Return False
     End Function
 
-    ''' <summary>CREATE TABLE and ALTER TABLE ... ADD: text columns get COLLATE NOCASE; bracketed type names lose their brackets.</summary>
+    ''' <summary>CREATE TABLE and ALTER TABLE ... ADD: text columns get SQL Server's collation; bracketed type names lose their brackets.</summary>
     Private Sub TextColumnsIgnoreCase(ByVal tokens As List(Of Token))
         Dim first = NextToken(tokens, -1)
         If first >= tokens.Count Then Return
@@ -273,7 +273,7 @@ Friend Module TSql
             If Not TextTypes.Contains(tokens(typeAt).Text) Then Continue For
             Dim after = NextToken(tokens, typeAt)
             If after < tokens.Count AndAlso tokens(after).Is_("(") Then after = NextToken(tokens, Closing(tokens, after))
-            tokens.Insert(after, New Token(Kind.Word, " COLLATE NOCASE "))
+            tokens.Insert(after, New Token(Kind.Word, " COLLATE SQLSERVER "))
         Next
     End Sub
 
