@@ -213,6 +213,13 @@ Public Module Harness
         Return again
     End Function
 
+    ''' <summary>The SQL Server stand-in's port.</summary>
+    Public ReadOnly Property ServerPort As Integer
+        Get
+            Return m_Server.Port
+        End Get
+    End Property
+
     ''' <summary>A query's first value, through the program's own SqlClient connection.</summary>
     Public Function Scalar(ByVal sql As String) As Object
         Return New SqlClient.SqlCommand(sql, Program.Common_Variable.ConnectionName).ExecuteScalar()
