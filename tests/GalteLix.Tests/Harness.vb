@@ -200,17 +200,10 @@ Public Module Harness
         SetUpUnit(login, singleUnit)
         If singleUnit Then
             ' A single unit's lists come from the control row; a new start reads the set-up type.
-            login = Restart_Same(login)
+            login = StartAgain()
         End If
         SignIn(login)
         Return Program.My.MyProject.Forms.GalteLix
-    End Function
-
-    Private Function Restart_Same(ByVal login As Program.frm_Log_In) As Program.frm_Log_In
-        login.Dispose()
-        Dim again = Program.My.MyProject.Forms.frm_Log_In
-        again.Show()
-        Return again
     End Function
 
     ''' <summary>The SQL Server stand-in's port.</summary>
