@@ -325,7 +325,7 @@ Partial Public Class frm_Acc_Cash_Voucher
         ' The reference list is filled before SelectedValue is set, so the stored ReferenceID can
         ' be found in it.
         Fill_Reference_Code()
-        cmbReferenceHead.SelectedValue = Val(e.Item.SubItems(8).Text)
+        cmbReferenceHead.SelectedValue = Val(e.Item.SubItems(8).Text).ToString
         cmbCostCenter.SelectedValue = e.Item.SubItems(9).Text
         sQry = "Select HeadId as Account_ID From HeadMaster Where CombinedCode=@CombinedCode"
         Cmd = New SqlClient.SqlCommand(sQry, ConnectionName)

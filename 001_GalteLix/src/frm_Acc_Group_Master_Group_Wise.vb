@@ -76,8 +76,8 @@ Public Class frm_Acc_Group_Master_Group_Wise
 
         ' If no item has value 0, setting 0 first makes the assignment of 1 count as a change. The
         ' parent details and the grid then reload even when 1 was already selected.
-        cmbUnderGroup.SelectedValue = 0
-        cmbUnderGroup.SelectedValue = 1
+        cmbUnderGroup.SelectedValue = "0"
+        cmbUnderGroup.SelectedValue = "1"
         cmbUnderGroup.Focus()
     End Sub
 
@@ -182,8 +182,8 @@ Public Class frm_Acc_Group_Master_Group_Wise
     Private Sub Fill_Header_Group()
         Object_Common_Function = New Common_Function
         Object_Common_Function.Fill_Combo("CodeMaster", "CodeName", "SrNo", cmbGroupType, "")
-        cmbGroupType.SelectedValue = 0
-        cmbGroupType.SelectedValue = 1
+        cmbGroupType.SelectedValue = "0"
+        cmbGroupType.SelectedValue = "1"
     End Sub
 
     Private Sub frm_Acc_Group_Master_Group_Wise_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -252,7 +252,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
                 txtGroupCode.Text = rsTemp.Fields("HeadCode5").Value.ToString
                 HeaderGroup = rsTemp.Fields("HeadType").Value.ToString
 
-                cmbLinkedTo.SelectedValue = Val(rsTemp.Fields("LinkedTo").Value.ToString)
+                cmbLinkedTo.SelectedValue = Val(rsTemp.Fields("LinkedTo").Value.ToString).ToString
 
             Else
                 ' When the parent row is not found, the form starts from zero segments and no
@@ -622,7 +622,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
 
     Private Sub cmdReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReset.Click
         ResetForm()
-        cmbGroupType.SelectedValue = 1
+        cmbGroupType.SelectedValue = "1"
 
 
         HeaderGroup = ""
@@ -670,11 +670,11 @@ Public Class frm_Acc_Group_Master_Group_Wise
             ' Order matters here. Setting the level refills the parent list, and re-selecting the
             ' parent copies the parent's code segments into the boxes. The record's own segments
             ' are written only after both steps, so they replace the inherited ones.
-            cmbGroupType.SelectedValue = DS_Common.Tables(0).Rows(0)("SrNo") + 1
+            cmbGroupType.SelectedValue = CStr(DS_Common.Tables(0).Rows(0)("SrNo") + 1)
 
-            cmbUnderGroup.SelectedValue = 0
+            cmbUnderGroup.SelectedValue = "0"
 
-            cmbUnderGroup.SelectedValue = DS_Common.Tables(0).Rows(0)("ParentID")
+            cmbUnderGroup.SelectedValue = DS_Common.Tables(0).Rows(0)("ParentID").ToString
 
             txtGroupName.Text = DS_Common.Tables(0).Rows(0)("HeadName").ToString
             txtCode.Text = DS_Common.Tables(0).Rows(0)("HeadCode1").ToString
@@ -693,7 +693,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
                 chkOpen.Checked = True
             Else
                 chkLinkedTo.Checked = True
-                cmbLinkedTo.SelectedValue = DS_Common.Tables(0).Rows(0)("LinkedTo")
+                cmbLinkedTo.SelectedValue = DS_Common.Tables(0).Rows(0)("LinkedTo").ToString
             End If
             ' Any LedgerType other than 'L' or 'G' is shown as cost centre.
             If DS_Common.Tables(0).Rows(0)("LedgerType").ToString() = "L" Then

@@ -194,7 +194,7 @@ Public Class frm_City_Master
                 txtCityCode.Text = RS_City_Temp.Fields("City_Code").Value
                 txtCityName.Text = RS_City_Temp.Fields("City_Name").Value
                 txtRemarks.Text = RS_City_Temp.Fields("City_Remarks").Value
-                cmbState.SelectedValue = RS_City_Temp.Fields("City_State_ID").Value
+                cmbState.SelectedValue = RS_City_Temp.Fields("City_State_ID").Value.ToString
                 cmdSaveUpdate.Text = "&Update"
                 ActionType = True
 

@@ -553,9 +553,9 @@ Public Class frm_Payment_Voucher
         End If
         txtNarration.Text = e.Item.SubItems(5).Text
         Fill_Reference_Code()
-        cmbReferenceHead.SelectedValue = Val(e.Item.SubItems(8).Text)
+        cmbReferenceHead.SelectedValue = Val(e.Item.SubItems(8).Text).ToString
         Fill_Cost_Center()
-        cmbCostCenter.SelectedValue = Val(e.Item.SubItems(10).Text)
+        cmbCostCenter.SelectedValue = e.Item.SubItems(9).Text
 
         ' The account ID is looked up again by code, and it replaces the hidden AccountID column's
         ' value whenever the code exists.

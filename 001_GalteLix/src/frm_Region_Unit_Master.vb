@@ -131,7 +131,7 @@ Public Class frm_Region_Unit_Master
         txtRemarks.Text = ""
         txtAddress1.Text = ""
         txtAddress2.Text = ""
-        cmbCity.SelectedValue = 0
+        cmbCity.SelectedValue = "0"
         ActionType = False
         cmdSaveUpdate.Text = "&Save"
         Fill_City_List()
@@ -218,7 +218,7 @@ Public Class frm_Region_Unit_Master
             txtRemarks.Text = RS_Region_Temp.Fields("Unit_Remarks").Value.ToString
             txtAddress1.Text = IIf(IsDBNull(RS_Region_Temp.Fields("Address1").Value), "", RS_Region_Temp.Fields("Address1").Value)
             txtAddress2.Text = IIf(IsDBNull(RS_Region_Temp.Fields("Address2").Value), "", RS_Region_Temp.Fields("Address2").Value)
-            cmbCity.SelectedValue = IIf(IsDBNull(RS_Region_Temp.Fields("CityID").Value), 0, RS_Region_Temp.Fields("CityID").Value)
+            cmbCity.SelectedValue = IIf(IsDBNull(RS_Region_Temp.Fields("CityID").Value), 0, RS_Region_Temp.Fields("CityID").Value).ToString
             ' When the stored dates are null, both pickers fall back to today.
             DateFrom.Value = IIf(IsDBNull(RS_Region_Temp.Fields("DateFrom").Value), Date.Now, RS_Region_Temp.Fields("DateFrom").Value)
             DateTo.Value = IIf(IsDBNull(RS_Region_Temp.Fields("DateTo").Value), Date.Now, RS_Region_Temp.Fields("DateTo").Value)

@@ -151,7 +151,7 @@ Public Class frm_State_Master
             txtRemarks.Text = CStr(RS_State_Temp.Fields("State_Remarks").Value)
             ' The country is chosen here by its ID value, while Fill_State_List chooses it by its
             ' displayed name.
-            cmbCountry.SelectedValue = RS_State_Temp.Fields("State_Country_ID").Value
+            cmbCountry.SelectedValue = RS_State_Temp.Fields("State_Country_ID").Value.ToString
             cmdSaveUpdate.Text = "&Update"
             ActionType = True
         End If

@@ -121,7 +121,6 @@ Public Class CrossUnitTests
     Public Sub ReferenceHeadListListsTheLinksHeads()
         OnUi(Sub()
                  Dim main = StartWithTwoUnits()
-                 Scalar("Insert Into LinkMaster Values (2, 'EMPLOYEE')")
                  Scalar("Insert Into HeadMaster (HeadID, HeadName, HeadType, ParentID, GroupType, CombinedCode, AccountType, UnitID, LedgerType) Values (9, 'RAVI', 'Reference', 2, 'S', 'E00001', 'R', 1, 'R')")
                  main.ReferenceHeadListToolStripMenuItem.PerformClick()
                  Dim form = Program.My.MyProject.Forms.frmRefreceHead

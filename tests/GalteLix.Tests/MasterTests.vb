@@ -110,6 +110,7 @@ Public Class MasterTests
                  state.cmdSaveUpdate.PerformClick()
                  Assert.Equal("State Information Updated Successfully", Messages.Last())
                  Assert.Equal("Keralam", Scalar("Select State_Name From Master_State Where State_Code='7'"))
+                 Assert.Equal(1, CInt(Scalar("Select State_Country_ID From Master_State Where State_Code='7'")))
 
                  main.CityMasaterToolStripMenuItem.PerformClick()
                  Dim city = Program.My.MyProject.Forms.frm_City_Master
@@ -123,6 +124,7 @@ Public Class MasterTests
                  city.cmdSaveUpdate.PerformClick()
                  Assert.Equal("City Information Updated Successfully", Messages.Last())
                  Assert.Equal("Cochin", Scalar("Select City_Name From Master_City Where City_Code='1'"))
+                 Assert.Equal(1, CInt(Scalar("Select City_State_ID From Master_City Where City_Code='1'")))
              End Sub)
     End Sub
 
@@ -133,18 +135,18 @@ Public Class MasterTests
                  Dim main = StartAsAdministrator()
                  main.GroupMasterToolStripMenuItem1.PerformClick()
                  Dim form = Program.My.MyProject.Forms.frm_Acc_Group_Master_Group_Wise
-                 form.cmbGroupType.SelectedValue = "2"
-                 form.cmbUnderGroup.SelectedValue = "1"
+                 ' Picking level 2 makes the form select the first parent, CURRENT ASSETS, and take its link.
+                 form.cmbGroupType.SelectedIndex = 1
                  form.cmdSave.PerformClick()
                  Assert.Equal("Please Enter Ledger Name", Messages.Last())
                  form.txtCode1.Text = "5"
                  form.txtGroupName.Text = "DEPOSITS"
-                 form.chkOpen.Checked = True
                  form.cmdSave.PerformClick()
                  Assert.Equal("Information Saved Successfully", Messages.Last())
                  Dim group = Rows("Select * From HeadMaster Where HeadName='DEPOSITS'")(0)
                  Assert.Equal("41.5.000.0.00", group("CombinedCode"))
                  Assert.Equal("ASSETS", group("HeadType"))
+                 Assert.Equal(1, CInt(group("LinkedTo")))
                  ' A ledger at level 3 under the new group.
                  form.cmbGroupType.SelectedValue = "3"
                  form.cmbUnderGroup.SelectedValue = CStr(group("HeadID"))
@@ -177,7 +179,7 @@ Public Class MasterTests
              End Sub)
     End Sub
 
-    ''' <summary>M7: a ledger under an open group gets its generated code and its opening balance for the unit and year.</summary>
+    ''' <summary>M7: a ledger under an open group gets its generated code and its opening balance for the unit and year, and takes a receipt line.</summary>
     <Fact>
     Public Sub LedgerGetsItsCodeAndOpeningBalance()
         OnUi(Sub()
@@ -208,6 +210,13 @@ Public Class MasterTests
                  Assert.Equal("Account Information Saved Successfully", Messages.Last())
                  Assert.Equal(1, CInt(Scalar("Select Count(*) From HeadMaster Where HeadName='STATE BANK OF INDIA'")))
                  Assert.Equal(3000D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where AccountID=" & ledger("HeadID").ToString)))
+                 ' A receipt takes a line on it.
+                 main.ReceiptVoucherToolStripMenuItem.PerformClick()
+                 Dim receipt = Program.My.MyProject.Forms.frm_Receipt_Voucher
+                 VoucherTests.AddLine(receipt, "STATE BANK OF INDIA", "counter", "90")
+                 receipt.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Voucher Saved Successfully", Messages.Last())
+                 Assert.Equal(CInt(ledger("HeadID")), CInt(Scalar("Select Voucher_Account_Id From Voucher_Entry")))
              End Sub)
     End Sub
 
@@ -216,10 +225,6 @@ Public Class MasterTests
     Public Sub ReferenceHeadIsSavedAndDeleted()
         OnUi(Sub()
                  Dim main = StartAsAdministrator()
-                 Dim links = Program.My.MyProject.Forms.frm_Link_Master
-                 links.Show()
-                 links.txtLinkName.Text = "EMPLOYEE"
-                 links.cmdSave.PerformClick()
                  main.LedgerMasterToolStripMenuItem.PerformClick()
                  Dim form = Program.My.MyProject.Forms.frm_Account_Master
                  form.cmbUnderGroup.SelectedValue = "2L"

@@ -246,7 +246,6 @@ Public Class ReportTests
     Public Sub ReferenceReportListsTheEmployeesVoucher()
         OnUi(Sub()
                  Dim main = StartWithBooks()
-                 Scalar("Insert Into LinkMaster Values (2, 'EMPLOYEE')")
                  Scalar("Update HeadMaster Set LinkedTo=2 Where HeadID=8")
                  Scalar("Insert Into HeadMaster (HeadID, HeadName, HeadType, ParentID, GroupType, CombinedCode, Child, AccountType, AutoID, UnitID, LedgerType, LinkedTo) Values (9, 'RAVI', 'Reference', 2, 'S', 'E00001', 0, 'R', 1, 1, 'R', 0)")
                  Scalar("Update Voucher_Entry Set ReferenceID=9 Where Narration='salary paid'")

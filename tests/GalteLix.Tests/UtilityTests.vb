@@ -162,7 +162,6 @@ Public Class UtilityTests
     Public Sub ReferenceBalanceTransferCarriesLastYearsClosing()
         OnUi(Sub()
                  Dim main = StartAsAdministrator()
-                 Scalar("Insert Into LinkMaster Values (2, 'EMPLOYEE')")
                  Scalar("Insert Into HeadMaster (HeadID, HeadName, HeadType, ParentID, GroupType, CombinedCode, AccountType, UnitID, LedgerType) Values (9, 'RAVI', 'Reference', 2, 'S', 'E00001', 'R', 1, 'R')")
                  Scalar("Insert Into Voucher_Entry (Voucher_Id, Voucher_No, Voucher_Sr_No, Voucher_Type, Voucher_Date, Voucher_Account_Id, Voucher_Amount, Voucher_Amount_Type, Voucher_Unit_ID, Voucher_Account_Code, ReferenceID, Voucher_Type1, VNo1) " &
                         "Values (1, 1, 1, 'J', '" & Format(Program.Common_Variable.FYearDateFrom.AddMonths(-2), "MM/dd/yyyy") & "', 4, 150, 'D', 1, '41.3.001.0.00', 9, 'J', '')")

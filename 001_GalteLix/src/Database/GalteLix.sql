@@ -8,7 +8,7 @@ CREATE TABLE HeadMaster (HeadID decimal(18, 0), HeadName varchar(100), HeadCode1
     ParentID decimal(18, 0), GroupType varchar(50), CombinedCode varchar(20), Child int, Opening_Balance decimal(18, 2),
     CityID int, CreditLimit decimal(18, 2), CreditDays int, CSTNo varchar(15), CSTDate datetime, TinNo varchar(15),
     TinDate datetime, PartyType bit, CompanyID int, AccountType varchar(2), AutoID int, AccountMainCode varchar(20),
-    PANNO varchar(50), Address varchar(100), Status int, LinkedTo int, UnitID int, LedgerType char(1), ManualCode char(10))
+    PANNO varchar(50), Address varchar(100), Status int, LinkedTo int DEFAULT 0, UnitID int, LedgerType char(1), ManualCode char(10))
 GO
 CREATE TABLE Voucher_Entry (Voucher_Id int, Voucher_No int, Voucher_Sr_No int, Voucher_Type varchar(2), Voucher_Date datetime,
     Voucher_Account_Id int, Voucher_Amount decimal(18, 2), Voucher_Amount_Type varchar(1), Voucher_Cheque_No varchar(15),
@@ -38,7 +38,7 @@ CREATE TABLE Master_Region_Unit (Unit_ID int, Unit_Name varchar(100), Unit_Code 
 GO
 CREATE TABLE Master_Parameter (Parameter_ID int, Unit_ID int, Region_ID int, WorkingDate datetime, CashAccountCode varchar(20) DEFAULT '',
     CashVoucherNo int DEFAULT 0, JournalVoucherNo int DEFAULT 0, PaymentVoucherNo int DEFAULT 0, ReceiptVoucherNo int DEFAULT 0,
-    ChangeTimeCash int DEFAULT 0, ChangeTimeJournal int DEFAULT 0, ChangeTimeReceipt int DEFAULT 0, ChangeTimePayment int DEFAULT 0,
+    ChangeTimeCash int DEFAULT 2, ChangeTimeJournal int DEFAULT 2, ChangeTimeReceipt int DEFAULT 2, ChangeTimePayment int DEFAULT 2,
     MonthlyDateCash datetime, MonthlyDateJournal datetime)
 GO
 CREATE TABLE Master_Country (Country_ID int, Country_Code varchar(10), Country_Name varchar(50), Country_Remarks varchar(200),
@@ -154,6 +154,8 @@ INSERT INTO CodeMaster VALUES (3, 'Sub Group');
 INSERT INTO CodeMaster VALUES (4, 'Ledger');
 INSERT INTO CodeMaster VALUES (5, 'Sub Ledger');
 INSERT INTO LinkMaster VALUES (1, 'OPEN');
+INSERT INTO LinkMaster VALUES (2, 'EMPLOYEE');
+INSERT INTO LinkMaster VALUES (3, 'ADVANCE');
 INSERT INTO HeadMaster (HeadID, HeadName, HeadCode1, HeadCode2, HeadCode3, HeadCode4, HeadCode5, HeadType, SrNo, ParentID,
     GroupType, CombinedCode, Child, Opening_Balance, Status, LinkedTo, AccountType, UnitID, LedgerType)
 VALUES (1, 'CURRENT ASSETS', '41', '0', '000', '0', '00', 'ASSETS', 0, 1, 'M', '41', 0, 0, 1, 1, 'G', 0, 'G');
