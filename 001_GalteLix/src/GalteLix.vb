@@ -475,8 +475,8 @@ Public Class GalteLix
     End Sub
 
     Private Sub WorkingStatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkingStatusToolStripMenuItem.Click
-        frmWorkingStatus.Show()
         frmWorkingStatus.MdiParent = Me
+        frmWorkingStatus.Show()
     End Sub
 
     Private Sub ChangePasswordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangePasswordToolStripMenuItem.Click

@@ -283,12 +283,12 @@ Public Class frmBalanaceTransfer
             Dim TCrAdd As Double = 0
             Dim TClAdd As Double = 0
             Dim ODP As Double = 0
-            ' The first entry equal to Nothing ends the whole method: later units are skipped, the
-            ' progress bar is reset and the cash-in-hand row is never added.
+            ' The first entry equal to Nothing ends the units: later units are skipped and the
+            ' progress bar is reset.
             If gUnitId(ii) = Nothing Then
                 PG.Value = 0
 
-                Exit Sub
+                Exit For
             Else
 
                 PG.Maximum = gUnitId.Length
@@ -457,7 +457,7 @@ Public Class frmBalanaceTransfer
             End If
         Next
         ' The cash-in-hand row is added once, after all units. It is computed for Current_Unit_ID,
-        ' not for the units in gUnitId, and its colUnitId stays empty.
+        ' not for the units in gUnitId.
         If rdbOthers.Checked = True Then
             Dim Cr As Double
             Dim Dr As Double
@@ -496,6 +496,7 @@ Public Class frmBalanaceTransfer
             GridTrialBalance.Item("SrNo", rowcount).Value = rowcount + 1
             GridTrialBalance.Item("GroupCode", rowcount).Value = "41.1.000.0.00"
             GridTrialBalance.Item("HeadName", rowcount).Value = "Cash In Hand"
+            GridTrialBalance.Item("colUnitId", rowcount).Value = Current_Unit_ID
             If CR > 0 Then
                 GridTrialBalance.Item("ClosingDebit", rowcount).Value = Format(CR, "0.00")
             Else

@@ -93,6 +93,7 @@ Public Class frmHeadSelect
         If rdbIncome.Checked = True Then gHeadType = rdbIncome.Text
         If rdbExp.Checked = True Then gHeadType = rdbExp.Text
         If rdbLib.Checked = True Then gHeadType = rdbLib.Text
+        code7 = "" : code8 = ""
         ' CheckedItems follows list order (combinedcode, then headname), not the order in which
         ' heads were ticked, so column 1 is the earliest ticked head in the list.
         If lvHeads.CheckedItems.Count = 8 Then

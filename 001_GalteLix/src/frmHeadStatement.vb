@@ -1,13 +1,13 @@
 ''' <summary>
 ''' The head-wise statement that frmHeadSelect opens after setting code1 to code8, gHeadType and the column
 ''' headers: one row per unit with each chosen head's balance for the financial year (opening balance plus
-''' the year's vouchers), worked out as frmPerfRpt does. Income and liability heads count credits up,
-''' asset and expenditure heads count debits up.
+''' the year's vouchers). Income and liability heads count credits up, asset and expenditure heads count
+''' debits up.
 ''' </summary>
 Public Class frmHeadStatement
     Private Sub frmHeadStatement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Codes() As String = {code1, code2, code3, code4, code5, code6, code7, code8}
-        Dim Sign As Integer = If(gHeadType = "INCOME" Or gHeadType = "LIABILITIES", 1, -1)
+        Dim Sign As Integer = If(gHeadType = "INCOME" Or gHeadType = "LIABILITIES", -1, 1)
         For Column As Integer = 0 To 7
             If Codes(Column) = "" Then Grid.Columns("colINcome" & Column + 1).Visible = False
         Next
@@ -32,7 +32,9 @@ Public Class frmHeadStatement
         Next
     End Sub
 
-    ''' <summary>Credits less debits of the head in the unit: its opening balance and the financial year's vouchers.</summary>
+    ''' <summary>Debits less credits of the head in the unit: its opening balance and the financial year's vouchers. Receipts
+    ''' and payments carry no line on the cash head, so its vouchers are the other side of the unit's cash vouchers, as
+    ''' Cash_Balance works it out.</summary>
     Private Function Head_Balance(ByVal Code As String, ByVal UnitID As Object) As Double
         Cmd = New SqlClient.SqlCommand("Select HeadID From HeadMaster Where CombinedCode=@Code", ConnectionName)
         Cmd.Parameters.AddWithValue("@Code", Code)
@@ -42,7 +44,9 @@ Public Class frmHeadStatement
         Cmd.Parameters.AddWithValue("@AccountID", AccountID)
         Cmd.Parameters.AddWithValue("@FYear", DateValue(FDateFrom).Year & DateValue(FDateTo).Year)
         Dim Balance As Double = Val(Cmd.ExecuteScalar.ToString)
-        Cmd = New SqlClient.SqlCommand("Select Voucher_Amount_Type, Sum(Voucher_Amount) From Voucher_Entry Where Voucher_Unit_ID=@UnitID And Voucher_Account_ID=@AccountID And Voucher_Date Between @FromDate And @ToDate Group By Voucher_Amount_Type", ConnectionName)
+        Dim Side As Integer = If(Code = "41.1.000.0.00", 1, -1)
+        Dim Lines As String = If(Side = 1, "Voucher_Type='C'", "Voucher_Account_ID=@AccountID")
+        Cmd = New SqlClient.SqlCommand("Select Voucher_Amount_Type, Sum(Voucher_Amount) From Voucher_Entry Where Voucher_Unit_ID=@UnitID And " & Lines & " And Voucher_Date Between @FromDate And @ToDate Group By Voucher_Amount_Type", ConnectionName)
         Cmd.Parameters.AddWithValue("@UnitID", UnitID)
         Cmd.Parameters.AddWithValue("@AccountID", AccountID)
         Cmd.Parameters.AddWithValue("@FromDate", DateValue(FDateFrom))
@@ -51,8 +55,8 @@ Public Class frmHeadStatement
         ADP = New SqlClient.SqlDataAdapter(Cmd)
         ADP.Fill(ds)
         For Each dr As DataRow In ds.Tables(0).Rows
-            If dr(0).ToString = "C" Then Balance += Val(dr(1).ToString)
-            If dr(0).ToString = "D" Then Balance -= Val(dr(1).ToString)
+            If dr(0).ToString = "C" Then Balance += Side * Val(dr(1).ToString)
+            If dr(0).ToString = "D" Then Balance -= Side * Val(dr(1).ToString)
         Next
         Return Balance
     End Function

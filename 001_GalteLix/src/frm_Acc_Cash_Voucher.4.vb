@@ -139,8 +139,8 @@ Partial Public Class frm_Acc_Cash_Voucher
             End If
         Next
         MsgBox("Voucher Saved Successfully", MsgBoxStyle.Information)
-        ' strPrint is always "J" here, so both print routines receive "J" as the voucher type.
-        strPrint = "J"
+        strPrint = Mid(lblVoucherType.Text, 1, 1)
+        If strPrint <> "C" And strPrint <> "J" Then strPrint = "S"
         If chkBoxLaser.Checked = True Then
             Print_Voucher(txtVoucherNo.Text, txtDate.Text, Mid(strPrint, 1, 1), rptName, txtVNo1.Text)
         End If

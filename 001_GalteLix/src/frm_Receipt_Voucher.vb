@@ -705,6 +705,7 @@ Public Class frm_Receipt_Voucher
     Private Sub GridAccountList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridAccountList.KeyDown
         If GridAccountList.Rows.Count = 0 Then
             GroupBox5.Visible = False
+            Exit Sub
         End If
         If GridAccountList.CurrentRow.Index <> 0 And GridAccountList.CurrentRow.Index <> GridAccountList.Rows.Count - 1 Then
             Selected_Account_Id = Val(GridAccountList(1, GridAccountList.CurrentRow.Index).Value)

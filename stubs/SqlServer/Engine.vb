@@ -147,7 +147,8 @@ Public Class Database
             Select Case special(0)
                 Case "SET" : Return New StatementResult
                 Case "BACKUP"
-                    Dim target = Convert.ToString(Resolve(special(2), parameters))
+                    ' SQL Server takes a Windows path: its backslashes are folder separators.
+                    Dim target = Convert.ToString(Resolve(special(2), parameters)).Replace("\"c, IO.Path.DirectorySeparatorChar)
                     If IO.File.Exists(target) Then IO.File.Delete(target)
                     Using cmd As New SqliteCommand("VACUUM INTO @target", m_Connection)
                         cmd.Parameters.AddWithValue("@target", target)

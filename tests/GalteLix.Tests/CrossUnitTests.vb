@@ -38,7 +38,7 @@ Public Class CrossUnitTests
              End Sub)
     End Sub
 
-    ''' <summary>R11: a head-wise income statement needs a head; with ROOM SALES it gives one row per unit.</summary>
+    ''' <summary>R11: a head-wise income statement needs a head; with ROOM SALES it gives one row per unit; the assets statement gives cash and bank.</summary>
     <Fact>
     Public Sub HeadWiseStatementPerUnit()
         OnUi(Sub()
@@ -53,6 +53,17 @@ Public Class CrossUnitTests
                  Assert.Equal(2, statement.Grid.Rows.Count)
                  Assert.Equal("700", ReportTests.RowWith(statement.Grid, "Main Hotel")(2))
                  Assert.Equal("400", ReportTests.RowWith(statement.Grid, "Lake Hotel")(2))
+                 ' The assets statement: cash is its opening with the cash vouchers' other side, as in the trial balance.
+                 statement.btnExit.PerformClick()
+                 main.HeadWiseStatementToolStripMenuItem.PerformClick()
+                 form = Program.My.MyProject.Forms.frmHeadSelect
+                 form.rdbAssets.PerformClick()
+                 For Each item As ListViewItem In form.lvHeads.Items
+                     item.Checked = True
+                 Next
+                 form.btnView.PerformClick()
+                 statement = Program.My.MyProject.Forms.frmHeadStatement
+                 Assert.Equal({"1500", "4700"}, ReportTests.RowWith(statement.Grid, "Main Hotel").Skip(2).Take(2))
              End Sub)
     End Sub
 
@@ -83,7 +94,7 @@ Public Class CrossUnitTests
                  Dim main = StartWithTwoUnits()
                  main.WorkingStatusToolStripMenuItem.PerformClick()
                  Dim form = Program.My.MyProject.Forms.frmWorkingStatus
-                 Dim lake = form.ListView1.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Lake Hotel")
+                 Dim lake = form.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Lake Hotel")
                  Assert.Equal(Format(CDate(Scalar("Select WorkingDate From Master_Parameter Where Unit_ID=2")), "dd/MM/yyyy"), lake.SubItems(1).Text)
                  form.btnPrint.PerformClick()
                  Assert.IsType(Of Program.cryRptWorkingStatu)(ReportTests.Shown())

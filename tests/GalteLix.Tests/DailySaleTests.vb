@@ -48,7 +48,7 @@ Public Class DailySaleTests
         Next
     End Sub
 
-    ''' <summary>V5: the day's sales fill the voucher, Save posts them as type C/S, and a second run says the sale is in.</summary>
+    ''' <summary>V5: the day's sales fill the voucher, Save posts them as type C/S and prints them, and a second run says the sale is in.</summary>
     <Fact>
     Public Sub DailySaleIsPostedOnce()
         OnUi(Sub()
@@ -61,9 +61,18 @@ Public Class DailySaleTests
                  Assert.Contains("61.0.001.0.00=1000", lines)
                  Assert.Contains("61.0.002.0.00=200", lines)
                  Assert.Contains("41.1.000.0.00=400", lines)
+                 form.chkBoxLaser.Checked = True
+                 form.chkBOxDos.Checked = True
+                 Dim before = Printed().Length
+                 Dim report = CatchReport()
                  form.cmdSaveUpdate.PerformClick()
-                 Assert.Equal("Voucher Saved Successfully", Messages.Last())
+                 Assert.Contains("Voucher Saved Successfully", Messages)
                  Assert.Equal(1600D, CDec(Scalar("Select Sum(Voucher_Amount) From Voucher_Entry Where Voucher_Type='C' And Voucher_Type1='S'")))
+                 ' The saved voucher prints with its lines.
+                 Assert.Equal(3, report().DataSource.Rows.Count)
+                 Dim page = Printed().Substring(before)
+                 Assert.Contains("Daily Sale Updation", page)
+                 Assert.Contains("1000.00", page)
                  main.DailySaleUpdationToolStripMenuItem1.PerformClick()
                  Assert.Equal("Sale Already Updated", Messages.Last())
              End Sub)

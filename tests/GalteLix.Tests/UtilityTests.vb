@@ -46,9 +46,9 @@ Public Class UtilityTests
                  Dim main = StartAsAdministrator()
                  main.BackUpDatabaseToolStripMenuItem.PerformClick()
                  Dim form = Program.My.MyProject.Forms.frm_BackUp
-                 Dim target = Path.Combine(Path.GetTempPath(), "galtelix-backup-" & Process.GetCurrentProcess().Id & ".bak")
+                 ' The file name offered lies in the program's BackUp folder.
+                 Dim target = Path.Combine(Application.StartupPath, "BackUp", Path.GetFileName(form.txtFileName.Text.Replace("\", "/")))
                  If File.Exists(target) Then File.Delete(target)
-                 form.txtFileName.Text = target
                  form.cmdBackUp.PerformClick()
                  Assert.Equal("BackUp Completed Successfully", Messages.Last())
                  Assert.True(New FileInfo(target).Length > 0)
@@ -112,7 +112,7 @@ Public Class UtilityTests
              End Sub)
     End Sub
 
-    ''' <summary>U11: last year's closing balances become this year's openings; only an administrator may transfer.</summary>
+    ''' <summary>U11: last year's closing balances, cash in hand included, become this year's openings; only an administrator may transfer.</summary>
     <Fact>
     Public Sub BalanceTransferCarriesLastYearsClosing()
         OnUi(Sub()
@@ -121,13 +121,17 @@ Public Class UtilityTests
                  Scalar("Insert Into UnitOpeningBalance Values (1, 4, 5000, '" & last & "')")
                  Scalar("Insert Into Voucher_Entry (Voucher_Id, Voucher_No, Voucher_Sr_No, Voucher_Type, Voucher_Date, Voucher_Account_Id, Voucher_Amount, Voucher_Amount_Type, Voucher_Unit_ID, Voucher_Account_Code, Voucher_Type1, VNo1) " &
                         "Values (1, 1, 1, 'J', '" & Format(Program.Common_Variable.FYearDateFrom.AddMonths(-2), "MM/dd/yyyy") & "', 4, 1200, 'D', 1, '41.3.001.0.00', 'J', '')")
+                 ' Last year's receipt of 300 in cash.
+                 Scalar("Insert Into Voucher_Entry (Voucher_Id, Voucher_No, Voucher_Sr_No, Voucher_Type, Voucher_Date, Voucher_Account_Id, Voucher_Amount, Voucher_Amount_Type, Voucher_Unit_ID, Voucher_Account_Code, Voucher_Type1, VNo1) " &
+                        "Values (2, 1, 1, 'C', '" & Format(Program.Common_Variable.FYearDateFrom.AddMonths(-2), "MM/dd/yyyy") & "', 4, 300, 'C', 1, '41.3.001.0.00', 'R', '')")
                  main.BalanceTransferToolStripMenuItem.PerformClick()
                  Dim form = Program.My.MyProject.Forms.frmBalanaceTransfer
                  form.btnView.PerformClick()
                  form.btnSelectall.PerformClick()
                  form.btnTransfer.PerformClick()
                  Assert.Equal("Balance Transfered Successfully ", Messages.Last())
-                 Assert.Equal(6200D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where AccountID=4 And FYear='" & Program.Common_Variable.FinacialYear & "'")))
+                 Assert.Equal(5900D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where AccountID=4 And FYear='" & Program.Common_Variable.FinacialYear & "'")))
+                 Assert.Equal(300D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where UnitID=1 And AccountID=(Select HeadID From HeadMaster Where CombinedCode='41.1.000.0.00') And FYear='" & Program.Common_Variable.FinacialYear & "'")))
              End Sub)
     End Sub
 
