@@ -731,8 +731,8 @@ Public Class frm_Acc_Balance_Sheet
                 Exit Sub
             End If
 
-        ElseIf ContextMenuStrip1.Items(2).Selected = True Then
-            ScheduleName = "Liabilities"
+        ElseIf ContextMenuStrip1.Items(3).Selected = True Then 'Only Assets
+            ScheduleName = "Assets"
             Dim GIndex As Integer
             For J = 0 To SearchGrid.Rows.Count - 1
                 If Not SearchGrid.Item(0, J).Value Is Nothing Then
@@ -763,8 +763,8 @@ Public Class frm_Acc_Balance_Sheet
                 End If
             Next I
 
-        ElseIf ContextMenuStrip1.Items(3).Selected = True Then 'Only Assets
-            ScheduleName = "Assets"
+        ElseIf ContextMenuStrip1.Items(2).Selected = True Then 'Only Liabilities
+            ScheduleName = "Liabilities"
             Dim TotIndex As Integer
             For J = 0 To SearchGrid.Rows.Count - 1
                 If SearchGrid.Item(0, J).Value.ToString.ToUpper = "Total".ToUpper Then

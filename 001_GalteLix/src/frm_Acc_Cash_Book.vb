@@ -173,9 +173,9 @@ Public Class frm_Acc_Cash_Book
             ' type.
             If VType <> "Opening Balance" Then VType = CashGrid.Item(6, I).Value
 
-            ' A new header starts after 62 lines or at any Opening Balance row. A form feed is
-            ' sent only from the second page on.
-            If Line1 > 62 Or VType = "Opening Balance" Then
+            ' A new header starts at the first row, after 62 lines or at any Opening Balance row. A
+            ' form feed is sent only from the second page on.
+            If Line1 > 62 Or VType = "Opening Balance" Or I = 0 Then
                 Detail = True
                 If PageCount > 1 Then pStr(VNo, 1, vbFormFeed, "Yes", "", "")
                 PageCount = PageCount + 1
@@ -337,10 +337,10 @@ Public Class frm_Acc_Cash_Book
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         FileName = "PrintReport.txt"
         frm_Print_Option.ShowDialog()
-        ' The print option dialog appears before the row check. The DOS choice prints nothing
-        ' here.
+        ' The print option dialog appears before the row check.
         If CashGrid.Rows.Count > 0 Then
             If PrintingType = "DOS" Then
+                Call DOS_Report_Printing()
             ElseIf PrintingType = "Crystal" Then
                 Call Crystal_Report_Printing()
             End If

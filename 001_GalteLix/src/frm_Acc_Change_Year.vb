@@ -914,7 +914,7 @@ Public Class frm_Acc_Change_Year
             Common_Variable.sQry = Common_Variable.sQry & " And CombinedCode<>'" & Common_Variable.Cash_Account_Code & "'"
             Common_Variable.sQry = Common_Variable.sQry & " group by HeadID,HeadName,HeadCode1,CombinedCode,OBalance "
             Common_Variable.sQry = Common_Variable.sQry & " Union All "
-            Common_Variable.sQry = Common_Variable.sQry & " Select Group_ID,Group_Name,Group_Code,CombinedCode,Debit-Credit as OBalance,0 as Debit,0 as Credit"
+            Common_Variable.sQry = Common_Variable.sQry & " Select Group_ID,Group_Name,Group_Code,CombinedCode,isnull(Debit,0)-isnull(Credit,0) as OBalance,0 as Debit,0 as Credit"
             Common_Variable.sQry = Common_Variable.sQry & " From ("
             Common_Variable.sQry = Common_Variable.sQry & " Select HeadID as Group_ID,HeadName as Group_Name,HeadCode1 as Group_Code,CombinedCode,"
             Common_Variable.sQry = Common_Variable.sQry & " Case Voucher_Amount_Type When 'C' then sum(Voucher_Amount) end as Credit,"

@@ -85,7 +85,7 @@ Public Class ReportTests
         Return row.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Convert.ToString(c.Value).Trim()).ToList()
     End Function
 
-    ''' <summary>R2: the day book lists the vouchers of each type, opens one for changing, and prints the Crystal day book.</summary>
+    ''' <summary>R2: the day book lists the vouchers of each type, opens one for changing, and prints on Laser and Dot Matrix.</summary>
     <Fact>
     Public Sub DayBookListsEachVoucherType()
         OnUi(Sub()
@@ -112,10 +112,16 @@ Public Class ReportTests
                  form.cmdPrint.PerformClick()
                  Assert.IsType(Of Program.Day_Book)(Shown())
                  Assert.True(Shown().DataSource.Rows.Count > 0)
+                 Dim before = Printed().Length
+                 ChoosePrint(True)
+                 form.cmdPrint.PerformClick()
+                 Dim page = Printed().Substring(before)
+                 Assert.Contains(Program.Common_Variable.Global_Unit_Name, page)
+                 Assert.Contains("salary paid", page.ToLower())
              End Sub)
     End Sub
 
-    ''' <summary>R3: the trial balance of the year's transactions agrees on both sides; with opening balances cash closes at 1500; it shows and prints a ledger, and prints.</summary>
+    ''' <summary>R3: the trial balance of the year's transactions agrees on both sides; with opening balances cash closes at 1500, from any date; it shows and prints a ledger, and prints.</summary>
     <Fact>
     Public Sub TrialBalanceAgrees()
         OnUi(Sub()
@@ -132,6 +138,13 @@ Public Class ReportTests
                  form.cmdView.PerformClick()
                  Dim cash = RowWith(form.GridTrialBalance, "Cash In Hand")
                  Assert.True(cash.Contains("1500.00"), String.Join("|", cash))
+                 ' From a later date the vouchers before it join the openings, and the closings stay.
+                 Dim closings = Function() String.Join("/", {8, 9}.Select(Function(c) form.GridTrialBalance.Rows.Cast(Of DataGridViewRow)().Sum(Function(r) Val(Convert.ToString(r.Cells(c).Value)))))
+                 Dim yearClosings = closings()
+                 form.DateFrom.Value = Program.Common_Variable.FYearDateFrom.AddMonths(1)
+                 form.cmdView.PerformClick()
+                 Assert.Equal(yearClosings, closings())
+                 Assert.Equal("700.00", RowWith(form.GridTrialBalance, "ROOM SALES")(5))
                  ' Right-click Show Ledger on the bank lists its book, and Print Ledger shows it.
                  form.GridTrialBalance.CurrentCell = form.GridTrialBalance.Rows.Cast(Of DataGridViewRow)().First(Function(r) Convert.ToString(r.Cells(3).Value) = "BANK").Cells(3)
                  Raise(form, "ContextMenuStrip3_Click")
@@ -204,7 +217,7 @@ Public Class ReportTests
              End Sub)
     End Sub
 
-    ''' <summary>R6: the balance sheet shows the assets and the year's result, in both layouts (portrait, then landscape).</summary>
+    ''' <summary>R6: the balance sheet shows the assets and the year's result, in both layouts (portrait, then landscape), and prints each side's schedules.</summary>
     <Fact>
     Public Sub BalanceSheetShowsAssetsAndResult()
         OnUi(Sub()
@@ -223,6 +236,21 @@ Public Class ReportTests
                  ChoosePrint(False)
                  form.cmdPrintOption.PerformClick()
                  Assert.IsType(Of Program.rpt_Balance_Sheet)(Shown())
+                 ' The schedules of one side: a capital of 6000 is the liabilities'.
+                 Dim head = "Insert Into HeadMaster (HeadID, HeadName, HeadCode1, HeadCode2, HeadCode3, HeadCode4, HeadCode5, HeadType, SrNo, ParentID, GroupType, CombinedCode, Child, Opening_Balance, Status, LinkedTo, AccountType, UnitID, LedgerType) Values "
+                 Scalar(head & "(9, 'CAPITAL FUNDS', '11', '0', '000', '0', '00', 'LIABILITIES', 0, 2, 'M', '11', 0, 0, 1, 1, 'G', 0, 'G')")
+                 Scalar(head & "(10, 'CAPITAL', '11', '1', '000', '0', '00', 'LIABILITIES', 1, 9, 'S', '11.1.000.0.00', 0, 0, 1, 1, 'G', 0, 'L')")
+                 Scalar("Insert Into UnitOpeningBalance Values (1, 10, -6000, '" & Year(Program.Common_Variable.FYearDateFrom) & Year(Program.Common_Variable.FYearDateTo) & "')")
+                 form.cmdReset.PerformClick()
+                 For Each item In {form.OnlyExpensesToolStripMenuItem, form.OnlyIncomesToolStripMenuItem}
+                     form.ContextMenuStrip1.Show(form, 0, 0)
+                     item.Select()
+                     Raise(form, "ContextMenuStrip1_Click")
+                     Dim schedule = String.Join("|", Shown().DataSource.Rows.Cast(Of DataRow)().Select(Function(r) r(0)))
+                     Assert.Equal(item.Text.Substring(5), Shown().ParameterValues("ScheduleName"))
+                     Assert.Equal(item Is form.OnlyExpensesToolStripMenuItem, schedule.Contains("CAPITAL (11.1.000.0.00)"))
+                     Assert.Equal(item Is form.OnlyIncomesToolStripMenuItem, schedule.Contains("BANK (41.3.001.0.00)"))
+                 Next
              End Sub)
     End Sub
 
