@@ -43,12 +43,11 @@ Public Class ImportData
         RsImport = New Recordset
         RsImport.Open(sQry, ConAccess)
 
-        ' The min and max dates use the OleDb connection opened on Load, not ConAccess. They are
-        ' kept for the delete range in cmdSave_Click.
-        cmdOledb = New OleDbCommand("select max(Voucher_Date) from data", conOleDb)
-        maxDate = cmdOledb.ExecuteScalar
-        cmdOledb = New OleDbCommand("select min(Voucher_Date) from data", conOleDb)
-        minDate = cmdOledb.ExecuteScalar
+        ' The min and max dates are kept for the delete range in cmdSave_Click.
+        Dim RsDates As New Recordset
+        RsDates.Open("select max(Voucher_Date),min(Voucher_Date) from data", ConAccess)
+        maxDate = RsDates.Fields(0).Value
+        minDate = RsDates.Fields(1).Value
         GridVoucher.Rows.Clear()
         If RsImport.EOF = False Then
             sQry = "Select * From Master_Region_Unit Where Unit_Code=@UnitCode"
@@ -143,9 +142,9 @@ Public Class ImportData
                 If DSExport.Tables(0).Rows.Count > 0 Then
                     Object_Common_Function = New Common_Function
                     CMDMAIN = New SqlCommand("sELECT MAX(VOUCHER_ID) FROM VOUCHER_ENTRY", ConnectionName)
-                    ' The next id is read from the table before each insert, so each row takes the
+                    ' The next id is read from the table before each insert (1 in an empty table), so each row takes the
                     ' id one above the previous insert.
-                    Voucher_ID = CMDMAIN.ExecuteScalar + 1
+                    Voucher_ID = Val(CMDMAIN.ExecuteScalar.ToString) + 1
                     Dim InsertParams As New List(Of SqlParameter)
                     sSql = "Insert Into Voucher_Entry (Voucher_Id,Voucher_No,Voucher_Sr_No,Voucher_Type,Voucher_Date,Voucher_Account_ID,Voucher_Amount,Voucher_Amount_Type,"
                     sSql = sSql & " Narration,Voucher_Unit_ID,Voucher_Account_Code,Region_ID,ReferenceID,Voucher_Type1,CostCenterCode,CostCenterName,Vno1) Values ("
@@ -274,14 +273,12 @@ Public Class ImportData
     End Sub
 
     ''' <summary>
-    ''' Opens the SQL and OleDb connections that cmdView_Click relies on.
+    ''' Opens the SQL connection that cmdView_Click relies on.
     ''' </summary>
     Private Sub ExportData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ConnectionName = New SqlClient.SqlConnection
         ConnectionName.ConnectionString = Global_DataSet_Connection
         ConnectionName.Open()
-        conOleDb = New System.Data.OleDb.OleDbConnection(ConStr)
-        conOleDb.Open()
         ResetForm()
     End Sub
 End Class

@@ -49,6 +49,10 @@ End Enum
 Public Class Connection
     Private m_Db As DbConnection
 
+    Shared Sub New()
+        SqliteFunction.RegisterFunction(GetType(JetDate))
+    End Sub
+
     Public Property ConnectionString As String = ""
 
     Public ReadOnly Property State As Integer
@@ -105,6 +109,21 @@ Public Class Connection
             adapter.Fill(table)
         End Using
         Return table
+    End Function
+End Class
+
+''' <summary>
+''' Jet keeps text written into a Date/Time column as a date, read with the regional settings. A SQLite file that stands
+''' in for a .mdb calls jetdate() from a trigger on such a column, so that it holds the date as ISO text: it reads back
+''' as a date and sorts by date.
+''' </summary>
+<SqliteFunction(Name:="jetdate", Arguments:=1, FuncType:=FunctionType.Scalar)>
+Public Class JetDate
+    Inherits SqliteFunction
+    Public Overrides Function Invoke(ByVal args() As Object) As Object
+        Dim value As Date
+        If Date.TryParse(Convert.ToString(args(0)), value) Then Return value.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+        Return args(0)
     End Function
 End Class
 

@@ -90,7 +90,7 @@ Public Class UtilityTests
              End Sub)
     End Sub
 
-    ''' <summary>U9: the period's vouchers go to ExportImport.mdb; a period already exported is refused.</summary>
+    ''' <summary>U9/U10: the period's vouchers go to ExportImport.mdb; a period already exported is refused; Import puts them back.</summary>
     <Fact>
     Public Sub ExportWritesTheVouchersOnce()
         OnUi(Sub()
@@ -109,6 +109,21 @@ Public Class UtilityTests
                  access.Close()
                  form.cmdView.PerformClick()
                  Assert.Equal("Data already exported for the specified period", Messages.Last())
+                 ' Import puts a deleted voucher back; a line whose head is unknown here is listed instead.
+                 Dim day = CDate(Scalar("Select Voucher_Date From Voucher_Entry Where Narration='room sales'"))
+                 Scalar("Delete From Voucher_Entry Where Narration='room sales'")
+                 access.Open()
+                 access.Execute("Update Data Set HeadName='GONE' Where Narration='salary paid'")
+                 access.Close()
+                 main.ImportDataToolStripMenuItem.PerformClick()
+                 Dim import = Program.My.MyProject.Forms.ImportData
+                 import.cmdView.PerformClick()
+                 Assert.Equal("Main Hotel", import.Label2.Text)
+                 Assert.Equal(Format(day, "dd/MM/yyyy"), ReportTests.RowWith(import.GridVoucher, "room sales")(4))
+                 import.cmdSave.PerformClick()
+                 Assert.Equal("Data Imported Completed", Messages.Last())
+                 Assert.Equal(day, CDate(Scalar("Select Voucher_Date From Voucher_Entry Where Narration='room sales' And Voucher_Amount=700")))
+                 Assert.Equal("GONE", ReportTests.RowWith(import.GridCode, "GONE")(0))
              End Sub)
     End Sub
 
