@@ -21,9 +21,6 @@ Public Class ImportData
     Dim maxDate As String
     Dim minDate As String
 
-    Dim conOleDb As System.Data.OleDb.OleDbConnection
-    Dim cmdOledb As System.Data.OleDb.OleDbCommand
-
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
     End Sub
@@ -142,8 +139,8 @@ Public Class ImportData
                 If DSExport.Tables(0).Rows.Count > 0 Then
                     Object_Common_Function = New Common_Function
                     CMDMAIN = New SqlCommand("sELECT MAX(VOUCHER_ID) FROM VOUCHER_ENTRY", ConnectionName)
-                    ' The next id is read from the table before each insert (1 in an empty table), so each row takes the
-                    ' id one above the previous insert.
+                    ' The next id is read from the table before each insert (1 in an empty table), so
+                    ' each row takes the id one above the previous insert.
                     Voucher_ID = Val(CMDMAIN.ExecuteScalar.ToString) + 1
                     Dim InsertParams As New List(Of SqlParameter)
                     sSql = "Insert Into Voucher_Entry (Voucher_Id,Voucher_No,Voucher_Sr_No,Voucher_Type,Voucher_Date,Voucher_Account_ID,Voucher_Amount,Voucher_Amount_Type,"
