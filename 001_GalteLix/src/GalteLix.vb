@@ -10,8 +10,8 @@ Imports System.Data.SqlClient
 Public Class GalteLix
 
     Private Sub RegionMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegionMaster.Click
-        frm_Region_Master.Show()
         frm_Region_Master.MdiParent = Me
+        frm_Region_Master.Show()
     End Sub
 
     ''' <summary>
@@ -73,23 +73,23 @@ Public Class GalteLix
     End Sub
 
     Private Sub UnitMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnitMaster.Click
-        frm_Region_Unit_Master.Show()
         frm_Region_Unit_Master.MdiParent = Me
+        frm_Region_Unit_Master.Show()
     End Sub
 
     Private Sub LedgerMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerMasterToolStripMenuItem.Click
-        frm_Account_Master.Show()
         frm_Account_Master.MdiParent = Me
+        frm_Account_Master.Show()
     End Sub
 
     Private Sub CountryMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CountryMasterToolStripMenuItem.Click
-        frm_Country_Master.Show()
         frm_Country_Master.MdiParent = Me
+        frm_Country_Master.Show()
     End Sub
 
     Private Sub StateMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StateMasterToolStripMenuItem.Click
-        frm_State_Master.Show()
         frm_State_Master.MdiParent = Me
+        frm_State_Master.Show()
     End Sub
 
     ''' <summary>
@@ -109,28 +109,28 @@ Public Class GalteLix
     End Sub
 
     Private Sub CityMasaterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CityMasaterToolStripMenuItem.Click
-        frm_City_Master.Show()
         frm_City_Master.MdiParent = Me
+        frm_City_Master.Show()
     End Sub
 
     Private Sub UserMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserMasterToolStripMenuItem.Click
-        frm_User_Master.Show()
         frm_User_Master.MdiParent = Me
+        frm_User_Master.Show()
     End Sub
 
     Private Sub CashBookToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CashBookToolStripMenuItem.Click
-        frm_Acc_Cash_Book.Show()
         frm_Acc_Cash_Book.MdiParent = Me
+        frm_Acc_Cash_Book.Show()
     End Sub
 
     Private Sub SearchVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchVoucherToolStripMenuItem.Click
-        frm_Search_Voucher.Show()
         frm_Search_Voucher.MdiParent = Me
+        frm_Search_Voucher.Show()
     End Sub
 
     Private Sub TrialBalanceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrialBalanceToolStripMenuItem.Click
-        frm_Acc_Change_Year.Show()
         frm_Acc_Change_Year.MdiParent = Me
+        frm_Acc_Change_Year.Show()
     End Sub
 
     Private Sub LedgerBookToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerBookToolStripMenuItem.Click
@@ -140,13 +140,13 @@ Public Class GalteLix
     End Sub
 
     Private Sub TradingAccountToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TradingAccountToolStripMenuItem.Click
-        frm_Acc_Trading_Account.Show()
         frm_Acc_Trading_Account.MdiParent = Me
+        frm_Acc_Trading_Account.Show()
     End Sub
 
     Private Sub BalanceSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BalanceSheetToolStripMenuItem.Click
-        frm_Acc_Balance_Sheet.Show()
         frm_Acc_Balance_Sheet.MdiParent = Me
+        frm_Acc_Balance_Sheet.Show()
     End Sub
 
     Private Sub CloseDay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseDayToolStripMenuItem.Click
@@ -164,18 +164,18 @@ Public Class GalteLix
     End Sub
 
     Private Sub BtAccountMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtAccountMaster.Click
-        frm_Account_Master.Show()
         frm_Account_Master.MdiParent = Me
+        frm_Account_Master.Show()
     End Sub
 
     Private Sub GroupMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupMaster.Click
-        frm_Acc_Group_Master_Group_Wise.Show()
         frm_Acc_Group_Master_Group_Wise.MdiParent = Me
+        frm_Acc_Group_Master_Group_Wise.Show()
     End Sub
 
     Private Sub CashVoucher_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CashVoucher.Click
-        frm_Receipt_Voucher.Show()
         frm_Receipt_Voucher.MdiParent = Me
+        frm_Receipt_Voucher.Show()
     End Sub
 
     ''' <summary>
@@ -196,13 +196,13 @@ Public Class GalteLix
     End Sub
 
     Private Sub AuthenticationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AuthenticationToolStripMenuItem.Click
-        frm_User_Authorization.Show()
         frm_User_Authorization.MdiParent = Me
+        frm_User_Authorization.Show()
     End Sub
 
     Private Sub LinkLedgerMaster_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        frm_Account_Master.Show()
         frm_Account_Master.MdiParent = Me
+        frm_Account_Master.Show()
     End Sub
 
     Private Sub LinkCashVoucher_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
@@ -228,26 +228,26 @@ Public Class GalteLix
     End Sub
 
     Private Sub AccountList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AccountList.Click
-        frm_Account_List.Show()
         frm_Account_List.MdiParent = Me
+        frm_Account_List.Show()
     End Sub
 
     Private Sub ReportHeadingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportHeadingToolStripMenuItem.Click
-        frm_Report_Heading.Show()
         frm_Report_Heading.MdiParent = Me
+        frm_Report_Heading.Show()
     End Sub
 
     Private Sub GroupMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frm_Acc_Group_Master_Group_Wise.Show()
         frm_Acc_Group_Master_Group_Wise.MdiParent = Me
+        frm_Acc_Group_Master_Group_Wise.Show()
     End Sub
 
     Private Sub ReceiptVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReceiptVoucherToolStripMenuItem.Click
         ' When Check_User_Right returns False, the form is not opened and the user is asked to
         ' select a unit.
         If Check_User_Right() = True Then
-            frm_Receipt_Voucher.Show()
             frm_Receipt_Voucher.MdiParent = Me
+            frm_Receipt_Voucher.Show()
         Else
             MsgBox("Please Select Unit", MsgBoxStyle.Information)
         End If
@@ -255,8 +255,8 @@ Public Class GalteLix
 
     Private Sub PaymentVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PaymentVoucherToolStripMenuItem.Click
         If Check_User_Right() = True Then
-            frm_Payment_Voucher.Show()
             frm_Payment_Voucher.MdiParent = Me
+            frm_Payment_Voucher.Show()
         Else
             MsgBox("Please Select Unit", MsgBoxStyle.Information)
         End If
@@ -312,23 +312,23 @@ Public Class GalteLix
     End Sub
 
     Private Sub GroupMasterToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupMasterToolStripMenuItem1.Click
-        frm_Acc_Group_Master_Group_Wise.Show()
         frm_Acc_Group_Master_Group_Wise.MdiParent = Me
+        frm_Acc_Group_Master_Group_Wise.Show()
     End Sub
 
     Private Sub BackUpDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackUpDatabaseToolStripMenuItem.Click
-        frm_BackUp.Show()
         frm_BackUp.MdiParent = Me
+        frm_BackUp.Show()
     End Sub
 
     Private Sub ReferenceReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frm_Reference_Report.Show()
         frm_Reference_Report.MdiParent = Me
+        frm_Reference_Report.Show()
     End Sub
 
     Private Sub LinkMasterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkMasterToolStripMenuItem.Click
-        frm_Link_Master.Show()
         frm_Link_Master.MdiParent = Me
+        frm_Link_Master.Show()
     End Sub
 
     ''' <summary>
@@ -336,21 +336,21 @@ Public Class GalteLix
     ''' item.
     ''' </summary>
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pAYMENTToolStripButton1.Click
-        frm_Payment_Voucher.Show()
         frm_Payment_Voucher.MdiParent = Me
+        frm_Payment_Voucher.Show()
     End Sub
 
     Private Sub ChangeCompanyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeCompanyToolStripMenuItem.Click
-        frm_Change_Company.Show()
         frm_Change_Company.MdiParent = Me
+        frm_Change_Company.Show()
         ' Location is set after the form has been made an MDI child, so the window sits at the
         ' top-left of the client area.
         frm_Change_Company.Location = New Point(0, 0)
     End Sub
 
     Private Sub ReportyTypeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportyTypeToolStripMenuItem.Click
-        frm_Report_Type.Show()
         frm_Report_Type.MdiParent = Me
+        frm_Report_Type.Show()
         frm_Report_Type.Location = New Point(0, 82)
     End Sub
 
@@ -361,8 +361,8 @@ Public Class GalteLix
     End Sub
 
     Private Sub UnitOpeningBalanceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnitOpeningBalanceToolStripMenuItem.Click
-        frm_Opening_Balance.Show()
         frm_Opening_Balance.MdiParent = Me
+        frm_Opening_Balance.Show()
     End Sub
 
     Private Sub LedgerPrintingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerPrintingToolStripMenuItem.Click
@@ -370,8 +370,8 @@ Public Class GalteLix
     End Sub
 
     Private Sub JournalPrintingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frmJournalRegistor.Show()
         frmJournalRegistor.MdiParent = Me
+        frmJournalRegistor.Show()
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -382,45 +382,45 @@ Public Class GalteLix
     End Sub
 
     Private Sub GroupInformationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frm_Group_Wise_Detail.Show()
         frm_Group_Wise_Detail.MdiParent = Me
+        frm_Group_Wise_Detail.Show()
     End Sub
 
     Private Sub DayBook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DayBook.Click
-        frm_Acc_Day_Book.Show()
         frm_Acc_Day_Book.MdiParent = Me
+        frm_Acc_Day_Book.Show()
     End Sub
 
     Private Sub CreateFinancialYearToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateFinancialYearToolStripMenuItem.Click
-        frm_Acc_Forward_Balance.Show()
         frm_Acc_Forward_Balance.MdiParent = Me
+        frm_Acc_Forward_Balance.Show()
     End Sub
 
   
     Private Sub ExportDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportDataToolStripMenuItem.Click
-        ExportData.Show()
         ExportData.MdiParent = Me
+        ExportData.Show()
     End Sub
 
 
     Private Sub ImportDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportDataToolStripMenuItem.Click
-        ImportData.Show()
         ImportData.MdiParent = Me
+        ImportData.Show()
     End Sub
 
     Private Sub ReferenceReportToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReferenceReportToolStripMenuItem1.Click
-        frm_Reference_Report.Show()
         frm_Reference_Report.MdiParent = Me
+        frm_Reference_Report.Show()
     End Sub
 
     Private Sub JournalPrintingToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JournalPrintingToolStripMenuItem1.Click
-        frmJournalRegistor.Show()
         frmJournalRegistor.MdiParent = Me
+        frmJournalRegistor.Show()
     End Sub
 
     Private Sub GroupInformationToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupInformationToolStripMenuItem1.Click
-        frm_Group_Wise_Detail.Show()
         frm_Group_Wise_Detail.MdiParent = Me
+        frm_Group_Wise_Detail.Show()
     End Sub
 
     Private Sub PerformanceReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PerformanceReportToolStripMenuItem.Click
@@ -470,8 +470,8 @@ Public Class GalteLix
     End Sub
 
     Private Sub IncomeExpenditureCompareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IncomeExpenditureCompareToolStripMenuItem.Click
-        frmIncomeExpense.Show()
         frmIncomeExpense.MdiParent = Me
+        frmIncomeExpense.Show()
     End Sub
 
     Private Sub WorkingStatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkingStatusToolStripMenuItem.Click
@@ -480,23 +480,23 @@ Public Class GalteLix
     End Sub
 
     Private Sub ChangePasswordToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangePasswordToolStripMenuItem.Click
-        frmChgPassword.Show()
         frmChgPassword.MdiParent = Me
+        frmChgPassword.Show()
     End Sub
 
     Private Sub BalanceTransferReferenceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BalanceTransferReferenceToolStripMenuItem.Click
         ' The same "A"-only rule as the main-heads balance transfer applies here.
         If gUserRights = "A" Then
-            frmBalancTrnsReference.Show()
             frmBalancTrnsReference.MdiParent = Me
+            frmBalancTrnsReference.Show()
         Else
             MsgBox("Access Denied", MsgBoxStyle.Information)
         End If
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
-        frmDeleteList.Show()
         frmDeleteList.MdiParent = Me
+        frmDeleteList.Show()
     End Sub
 
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -504,13 +504,13 @@ Public Class GalteLix
     End Sub
 
     Private Sub VoucherHistoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VoucherHistoryToolStripMenuItem.Click
-        frmHistory.Show()
         frmHistory.MdiParent = Me
+        frmHistory.Show()
     End Sub
 
     Private Sub ReferenceHeadListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReferenceHeadListToolStripMenuItem.Click
-        frmRefreceHead.Show()
         frmRefreceHead.MdiParent = Me
+        frmRefreceHead.Show()
     End Sub
 
     Private Sub AuditingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AuditingToolStripMenuItem.Click

@@ -90,7 +90,7 @@ Partial Class frmAvailableNo
         DataGridViewCellStyle21.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle21.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.GridAvailableNo.RowsDefaultCellStyle = DataGridViewCellStyle21
-        Me.GridAvailableNo.RowTemplate.Height = 18
+        Me.GridAvailableNo.RowTemplate.Height = 22
         Me.GridAvailableNo.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.GridAvailableNo.Size = New System.Drawing.Size(206, 214)
         Me.GridAvailableNo.TabIndex = 4

@@ -92,7 +92,7 @@ Partial Class frmRefreceHead
         DataGridViewCellStyle12.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle12.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.GridReferenceReport.RowsDefaultCellStyle = DataGridViewCellStyle12
-        Me.GridReferenceReport.RowTemplate.Height = 18
+        Me.GridReferenceReport.RowTemplate.Height = 22
         Me.GridReferenceReport.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.GridReferenceReport.Size = New System.Drawing.Size(357, 439)
         Me.GridReferenceReport.TabIndex = 52

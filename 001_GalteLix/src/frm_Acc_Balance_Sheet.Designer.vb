@@ -178,7 +178,7 @@ Partial Class frm_Acc_Balance_Sheet
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle4.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.SearchGrid.RowsDefaultCellStyle = DataGridViewCellStyle4
-        Me.SearchGrid.RowTemplate.Height = 18
+        Me.SearchGrid.RowTemplate.Height = 22
         Me.SearchGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.SearchGrid.Size = New System.Drawing.Size(990, 501)
         Me.SearchGrid.TabIndex = 37

@@ -226,7 +226,7 @@ Partial Class frm_Acc_Cash_Book
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle4.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.CashGrid.RowsDefaultCellStyle = DataGridViewCellStyle4
-        Me.CashGrid.RowTemplate.Height = 18
+        Me.CashGrid.RowTemplate.Height = 22
         Me.CashGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.CashGrid.Size = New System.Drawing.Size(861, 468)
         Me.CashGrid.TabIndex = 3

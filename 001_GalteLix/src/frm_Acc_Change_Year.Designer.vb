@@ -215,7 +215,7 @@ Partial Class frm_Acc_Change_Year
         DataGridViewCellStyle3.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.GridTrialBalance.RowsDefaultCellStyle = DataGridViewCellStyle3
-        Me.GridTrialBalance.RowTemplate.Height = 18
+        Me.GridTrialBalance.RowTemplate.Height = 22
         Me.GridTrialBalance.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.GridTrialBalance.Size = New System.Drawing.Size(893, 387)
         Me.GridTrialBalance.TabIndex = 37
@@ -470,7 +470,7 @@ Partial Class frm_Acc_Change_Year
         DataGridViewCellStyle6.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle6.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.GridLedger.RowsDefaultCellStyle = DataGridViewCellStyle6
-        Me.GridLedger.RowTemplate.Height = 18
+        Me.GridLedger.RowTemplate.Height = 22
         Me.GridLedger.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.GridLedger.Size = New System.Drawing.Size(861, 281)
         Me.GridLedger.TabIndex = 38

@@ -208,7 +208,7 @@ Partial Class frm_Acc_Day_Book
         DataGridViewCellStyle2.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.CashGrid.RowsDefaultCellStyle = DataGridViewCellStyle2
-        Me.CashGrid.RowTemplate.Height = 18
+        Me.CashGrid.RowTemplate.Height = 22
         Me.CashGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.CashGrid.Size = New System.Drawing.Size(954, 468)
         Me.CashGrid.TabIndex = 3

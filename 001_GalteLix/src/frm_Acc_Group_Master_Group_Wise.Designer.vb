@@ -412,7 +412,7 @@ Partial Class frm_Acc_Group_Master_Group_Wise
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle4.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.AccountGrid.RowsDefaultCellStyle = DataGridViewCellStyle4
-        Me.AccountGrid.RowTemplate.Height = 18
+        Me.AccountGrid.RowTemplate.Height = 22
         Me.AccountGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.AccountGrid.Size = New System.Drawing.Size(305, 365)
         Me.AccountGrid.TabIndex = 20

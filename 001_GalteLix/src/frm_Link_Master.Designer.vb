@@ -179,7 +179,7 @@ Partial Class frm_Link_Master
         DataGridViewCellStyle8.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle8.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.LinkGrid.RowsDefaultCellStyle = DataGridViewCellStyle8
-        Me.LinkGrid.RowTemplate.Height = 18
+        Me.LinkGrid.RowTemplate.Height = 22
         Me.LinkGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.LinkGrid.Size = New System.Drawing.Size(361, 148)
         Me.LinkGrid.TabIndex = 4

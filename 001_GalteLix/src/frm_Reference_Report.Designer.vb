@@ -178,7 +178,7 @@ Partial Class frm_Reference_Report
         DataGridViewCellStyle8.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle8.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.GridReferenceReport.RowsDefaultCellStyle = DataGridViewCellStyle8
-        Me.GridReferenceReport.RowTemplate.Height = 18
+        Me.GridReferenceReport.RowTemplate.Height = 22
         Me.GridReferenceReport.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.GridReferenceReport.Size = New System.Drawing.Size(796, 327)
         Me.GridReferenceReport.TabIndex = 38

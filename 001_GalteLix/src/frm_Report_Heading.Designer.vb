@@ -82,7 +82,7 @@ Partial Class frm_Report_Heading
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle4.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.SearchGrid.RowsDefaultCellStyle = DataGridViewCellStyle4
-        Me.SearchGrid.RowTemplate.Height = 18
+        Me.SearchGrid.RowTemplate.Height = 22
         Me.SearchGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.SearchGrid.Size = New System.Drawing.Size(411, 154)
         Me.SearchGrid.TabIndex = 2

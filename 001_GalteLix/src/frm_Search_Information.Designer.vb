@@ -70,7 +70,7 @@ Partial Class frm_Search_Information
         DataGridViewCellStyle8.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle8.SelectionBackColor = System.Drawing.Color.LightCoral
         Me.SearchGrid.RowsDefaultCellStyle = DataGridViewCellStyle8
-        Me.SearchGrid.RowTemplate.Height = 18
+        Me.SearchGrid.RowTemplate.Height = 22
         Me.SearchGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.SearchGrid.Size = New System.Drawing.Size(575, 490)
         Me.SearchGrid.TabIndex = 1

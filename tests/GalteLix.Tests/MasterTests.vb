@@ -87,10 +87,11 @@ Public Class MasterTests
                  Assert.Equal("Please Enter Country Code", Messages.Last())
                  country.txtCountryCode.Text = "91"
                  country.txtCountryName.Text = "India"
+                 country.txtCountryName.Select()
                  country.cmdSaveUpdate.PerformClick()
                  Assert.Equal("Country Information Saved Successfully", Messages.Last())
                  country.txtCountryCode.Text = "91"
-                 Raise(country, "txtCountryCode_LostFocus")
+                 country.txtCountryName.Select()
                  country.txtCountryName.Text = "Bharat"
                  country.cmdSaveUpdate.PerformClick()
                  Assert.Equal("Country Information Updated Successfully", Messages.Last())
@@ -116,10 +117,11 @@ Public Class MasterTests
                  Dim city = Program.My.MyProject.Forms.frm_City_Master
                  city.txtCityCode.Text = "1"
                  city.txtCityName.Text = "Kochi"
+                 city.txtCityName.Select()
                  city.cmdSaveUpdate.PerformClick()
                  Assert.Equal("City Information Saved Successfully", Messages.Last())
                  city.txtCityCode.Text = "1"
-                 Raise(city, "txtCityCode_LostFocus")
+                 city.txtCityName.Select()
                  city.txtCityName.Text = "Cochin"
                  city.cmdSaveUpdate.PerformClick()
                  Assert.Equal("City Information Updated Successfully", Messages.Last())
