@@ -28,11 +28,9 @@ Public Class Common_Function
         RsCommon.Open(Qry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         cmbTable = New DataTable
         I = 0
-        Do While RsCommon.EOF = False
+        For I = 0 To RsCommon.Fields.Count - 1
             cmbTable.Columns.Add(RsCommon.Fields(I).Name)
-            I += 1
-            RsCommon.MoveNext()
-        Loop
+        Next
         Do While RsCommon.EOF = False
             DR = cmbTable.NewRow
             For I = 0 To cmbTable.Columns.Count - 1
@@ -41,16 +39,20 @@ Public Class Common_Function
             cmbTable.Rows.Add(DR)
             RsCommon.MoveNext()
         Loop
+        RsCommon.Close()
+        Dim Ds As New DataSet
+        Ds.Tables.Add(cmbTable)
+        Return Ds
     End Function
     Function Return_DataTable(ByVal Qry As String) As DataTable
         RsCommon = Nothing : RsCommon = New ADODB.Recordset
         RsCommon.Open(Qry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         cmbTable = New DataTable
         I = 0
-        If RsCommon.EOF = True Then Exit Function
         For I = 0 To RsCommon.Fields.Count - 1
             cmbTable.Columns.Add(RsCommon.Fields(I).Name)
         Next
+        If RsCommon.EOF = True Then RsCommon.Close() : Return cmbTable
         RsCommon.MoveFirst()
         Do While RsCommon.EOF = False
             DR = cmbTable.NewRow
@@ -60,6 +62,7 @@ Public Class Common_Function
             cmbTable.Rows.Add(DR)
             RsCommon.MoveNext()
         Loop
+        RsCommon.Close()
         Return cmbTable
     End Function
     Public Sub Fill_Combo(ByVal TblName As String, ByVal DisplayMem As String, ByVal IDMem As String, ByVal cmb As ComboBox, Optional ByVal Cond As String = "")

@@ -134,6 +134,7 @@ End Class
 Public Class Recordset
     Private m_Table As New DataTable()
     Private m_Position As Integer
+    Private m_Open As Boolean
 
     Public Sub Open(ByVal Source As Object, ByVal ActiveConnection As Object,
                     Optional ByVal CursorType As CursorTypeEnum = CursorTypeEnum.adOpenUnspecified,
@@ -143,6 +144,19 @@ Public Class Recordset
             m_Table = con.Fill(cmd)
         End Using
         m_Position = 0
+        m_Open = True
+    End Sub
+
+    Public ReadOnly Property State As Integer
+        Get
+            Return If(m_Open, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+        End Get
+    End Property
+
+    Public Sub Close()
+        If Not m_Open Then Throw New InvalidOperationException("Operation is not allowed when the object is closed.")
+        m_Open = False
+        m_Table = New DataTable()
     End Sub
 
     Public ReadOnly Property EOF As Boolean
