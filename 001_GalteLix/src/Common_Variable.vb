@@ -202,7 +202,7 @@ Module Common_Variable
 
         sQry = "Select CashAccountCode From Master_Parameter Where Unit_Id=" & Global_Unit_ID
         Cmd = New SqlCommand(sQry, ConnectionName)
-        Dim A As String = Cmd.ExecuteScalar.ToString
+        Dim A As String = Convert.ToString(Cmd.ExecuteScalar)
 
         If A = "" Then
             Return False
@@ -244,7 +244,7 @@ Module Common_Variable
         Cmd.Connection = con
         Cmd.CommandType = CommandType.StoredProcedure
 
-        Cmd.Parameters.AddWithValue("@ReturnAmount", 0)
+        Cmd.Parameters.AddWithValue("@ReturnAmount", 0.0).Direction = ParameterDirection.Output
         Cmd.Parameters.AddWithValue("@HeadType", HeadType)
         Cmd.Parameters.AddWithValue("@Unit_ID", Global_Unit_ID)
         Cmd.Parameters.AddWithValue("@Cash_Account_Code", Global_Cash_Account_Code)
@@ -252,6 +252,8 @@ Module Common_Variable
         Cmd.Parameters.AddWithValue("@DateTo", FYearDateTo)
 
         Cmd.ExecuteNonQuery()
+        Amount = Val(Cmd.Parameters("@ReturnAmount").Value.ToString)
+        con.Close()
         Return Amount
 
     End Function
@@ -433,6 +435,7 @@ Module Common_Variable
                     RS.MoveNext()
                 End If
             End While
+            RS.Close()
 
 
             For I = 0 To DSvoucher.Rows.Count - 1
@@ -464,9 +467,10 @@ Module Common_Variable
                 Rpt1.SetParameterValue("Voucher_Type", "Daily Sale Updation")
             End If
             frm_Crystal_Report_Viewer.CrystalReportViewer1.ReportSource = Rpt1
-            frm_Crystal_Report_Viewer.ShowDialog()
             frm_Crystal_Report_Viewer.WindowState = FormWindowState.Maximized
+            frm_Crystal_Report_Viewer.ShowDialog()
         Else
+            RS.Close()
             MsgBox("No Record To Print", MsgBoxStyle.Information)
             Exit Sub
         End If
@@ -476,6 +480,7 @@ Module Common_Variable
         Dim ADP As SqlDataAdapter
         Dim Index As Integer = 0
 
+        Dim PrevConnection As SqlConnection = ConnectionName
         ConnectionName = New SqlConnection
         ConnectionName.ConnectionString = Global_DataSet_Connection
         ConnectionName.Open()
@@ -515,6 +520,8 @@ Module Common_Variable
             LastYeorAmount = 0
         Next
 
+        ConnectionName.Close()
+        ConnectionName = PrevConnection
     End Sub
     Private Sub ReturnAmount(ByVal CombinedCode As String, ByVal GroupID As Integer, ByVal DateFrom As Date, ByVal DateTo As Date, ByVal GOB As Double, ByVal FYearFrom As Date, ByVal FYearTo As Date)
 
@@ -661,8 +668,8 @@ NextRecord:
         OpeningBalance = Val(Cmd.ExecuteScalar.ToString)
 
         sQry = " Select sum(isnull(Debit,0))-Sum(isnull(Credit,0)) as Credit From "
-        sQry = sQry & " (Select Case Voucher_Amount_Type When 'C' then sum(Voucher_Amount) end as Debit,"
-        sQry = sQry & "	Case Voucher_Amount_Type When 'D' then sum(Voucher_Amount) end as Credit"
+        sQry = sQry & " (Select Case Voucher_Amount_Type When 'C' then sum(Voucher_Amount) end as Credit,"
+        sQry = sQry & "	Case Voucher_Amount_Type When 'D' then sum(Voucher_Amount) end as Debit"
         sQry = sQry & " From Voucher_Entry "
         sQry = sQry & " Where voucher_account_code='" & "41.3.001.0.00" & "' And Voucher_Unit_Id IN (" & Current_Unit_ID & ") "
         sQry = sQry & " And Voucher_Date Between '" & Format(FYearDateFrom, "MM/dd/yyyy") & "' And '" & Format(FYearDateTo, "MM/dd/yyyy") & "'"
