@@ -24,9 +24,9 @@ Public Class ExportData
             MsgBox("Date Is Out-Of Financial Year", MsgBoxStyle.Information)
             Exit Sub
         End If
-        ' A stored export period whose start or end falls inside the chosen range blocks viewing.
+        ' A stored export period that overlaps the chosen range blocks viewing.
         ' Dates are sent as yyyy/MM/dd text.
-        cmdMain = New SqlCommand("select count(*) from control where (expFrom between '" & Format(DateFrom.Value, "yyyy/MM/dd") & "' and '" & Format(dtpTo.Value, "yyyy/MM/dd") & "') or (expTo between '" & Format(DateFrom.Value, "yyyy/MM/dd") & "' and '" & Format(dtpTo.Value, "yyyy/MM/dd") & "')", ConnectionName)
+        cmdMain = New SqlCommand("select count(*) from control where (expFrom between '" & Format(DateFrom.Value, "yyyy/MM/dd") & "' and '" & Format(dtpTo.Value, "yyyy/MM/dd") & "') or (expTo between '" & Format(DateFrom.Value, "yyyy/MM/dd") & "' and '" & Format(dtpTo.Value, "yyyy/MM/dd") & "') or (expFrom <= '" & Format(DateFrom.Value, "yyyy/MM/dd") & "' and expTo >= '" & Format(dtpTo.Value, "yyyy/MM/dd") & "')", ConnectionName)
         If cmdMain.ExecuteScalar > 0 Then
             MsgBox("Data already exported for the specified period")
             Exit Sub
@@ -71,6 +71,7 @@ Public Class ExportData
         ConAccess = New ADODB.Connection
         ConAccess.ConnectionString = ConStr
         ConAccess.Open()
+        Try
         ' Clears the transfer table first, so the file holds only this export's rows.
         ConAccess.Execute("Delete From Data")
         ProgressBar1.Minimum = 0
@@ -108,7 +109,9 @@ Public Class ExportData
         MsgBox("Data Export Completed", MsgBoxStyle.Information)
         ProgressBar1.Value = 0
         Call ResetForm()
-        ConAccess.Close()
+        Finally
+            ConAccess.Close()
+        End Try
     End Sub
     Private Function SqlText(ByVal Value As Object) As String
         ' Appending "" turns a null value into empty text. Doubling each quote keeps the value
@@ -120,7 +123,8 @@ Public Class ExportData
         PrevDate = DateAdd(DateInterval.Day, -1, DateValue(Global_Working_Date))
         ' The latest end date is the day before the working date, so the working day itself is
         ' never exported.
-        dtpTo.MaxDate = Format(PrevDate, "dd/MM/yyyy")
+        dtpTo.MaxDate = PrevDate
+        If ConnectionName IsNot Nothing Then ConnectionName.Close()
         ConnectionName = New SqlConnection
         ConnectionName.ConnectionString = Global_DataSet_Connection
         ConnectionName.Open()
