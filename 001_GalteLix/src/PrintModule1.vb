@@ -15,12 +15,12 @@ Module PrintModule1
         Public pDriverName As String
         Public pComment As String
         Public pLocation As String
-        Public pDevMode As Int32
+        Public pDevMode As IntPtr
         Public pSepFile As String
         Public pPrintProcessor As String
         Public pDatatype As String
         Public pParameters As String
-        Public pSecurityDescriptor As Int32
+        Public pSecurityDescriptor As IntPtr
         Public Attributes As Int32
         Public Priority As Int32
         Public DefaultPriority As Int32
