@@ -249,9 +249,13 @@ Public Class cls_Account_Master
             ' The parent row HeadID = Group_ID must exist. If it does not, reading its HeadType
             ' from the empty recordset fails.
             RsGroupType.Open("Select * From HeadMaster Where HeadID=" & Group_ID, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
-            ' These six values fill PANNO, GroupType, Child, HeadType, UnitID and LedgerType. Both
-            ' branches write GroupType 'S', Child 0 and the current unit.
-            sQry = sQry & ",'" & Replace(PANNO, "'", "''") & "','" & "S" & "'," & 0 & ",'" & Replace(RsGroupType.Fields("HeadType").Value.ToString, "'", "''") & "'," & Current_Unit_ID & ",'" & "L'"
+            Try
+                ' These six values fill PANNO, GroupType, Child, HeadType, UnitID and LedgerType. Both
+                ' branches write GroupType 'S', Child 0 and the current unit.
+                sQry = sQry & ",'" & Replace(PANNO, "'", "''") & "','" & "S" & "'," & 0 & ",'" & Replace(RsGroupType.Fields("HeadType").Value.ToString, "'", "''") & "'," & Current_Unit_ID & ",'" & "L'"
+            Finally
+                RsGroupType.Close()
+            End Try
         Else
             sQry = sQry & ",'" & Replace(PANNO, "'", "''") & "','" & "S" & "'," & 0 & ",'" & "Reference'," & Current_Unit_ID & ",'" & "R'"
         End If
