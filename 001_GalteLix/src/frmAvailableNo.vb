@@ -103,6 +103,7 @@ Public Class frmAvailableNo
                     End If
                 End If
             End If
+            rsTemp.Close()
 
         Next
 
