@@ -63,10 +63,10 @@ Public Class frmBalancTrnsReference
                         DSLedgerInformation = New DataSet
                         ADP.Fill(DSLedgerInformation)
 
-                        ' A head with no matching row stops the scan of all this unit's remaining
-                        ' heads, not just this head.
+                        ' A head with no matching row is skipped, and the scan moves on to this
+                        ' unit's next head.
                         If DSLedgerInformation.Tables(0).Rows.Count = 0 Then
-                            Exit For
+                            Continue For
                         End If
                         If DSLedgerInformation.Tables(0).Rows(0).Item("LedgerType").ToString.ToUpper() = "R".ToUpper Then
                             Opening_Balance = Val(DSLedgerInformation.Tables(0).Rows(0).Item("Opening_Balance").ToString)
@@ -99,7 +99,7 @@ Public Class frmBalancTrnsReference
                             For j = 0 To dsVouchers.Tables(0).Rows.Count - 1
                                 Total_Debit_Amount = Total_Debit_Amount + Val(dsVouchers.Tables(0).Rows(j).Item("Debit").ToString)
                                 Total_Credit_Amount = Total_Credit_Amount + Val(dsVouchers.Tables(0).Rows(j).Item("Credit").ToString)
-                                Total_Amount = Total_Opening_Balance + Total_Debit_Amount - Total_Credit_Amount
+                                Total_Amount = Opening_Balance + Total_Debit_Amount - Total_Credit_Amount
                             Next
                             If Total_Amount <> 0 Then
                                 GridTrialBalance.Rows.Add()
@@ -111,7 +111,7 @@ Public Class frmBalancTrnsReference
                                 GridTrialBalance.Item("SrNo", GridTrialBalance.RowCount - 1).Value = CountGridRow + 1
                                 GridTrialBalance.Item("GroupCode", GridTrialBalance.RowCount - 1).Value = DSmainHead.Tables(0).Rows(i).Item("CombinedCode")
                                 GridTrialBalance.Item("HeadName", GridTrialBalance.RowCount - 1).Value = DSmainHead.Tables(0).Rows(i).Item("group_name").ToString
-                                If Total_Opening_Balance >= 0 Then GridTrialBalance.Item("OpeningDebit", GridTrialBalance.RowCount - 1).Value = Format(Total_Opening_Balance, "0.00") Else GridTrialBalance.Item("OpeningCredit", GridTrialBalance.RowCount - 1).Value = Format(Math.Abs(Total_Opening_Balance), "0.00")
+                                If Opening_Balance >= 0 Then GridTrialBalance.Item("OpeningDebit", GridTrialBalance.RowCount - 1).Value = Format(Opening_Balance, "0.00") Else GridTrialBalance.Item("OpeningCredit", GridTrialBalance.RowCount - 1).Value = Format(Math.Abs(Opening_Balance), "0.00")
                                 GridTrialBalance.Item("TransactionDebit", GridTrialBalance.RowCount - 1).Value = Format(Total_Debit_Amount, "0.00")
                                 GridTrialBalance.Item("TransactionCredit", GridTrialBalance.RowCount - 1).Value = Format(Total_Credit_Amount, "0.00")
                                 ' Zero never reaches here. For example, debits of 500 and credits
@@ -194,7 +194,7 @@ Public Class frmBalancTrnsReference
                         Cmd = New SqlCommand(sQry, ConnectionName)
                         Cmd.Parameters.AddWithValue("@UnitId", GridTrialBalance.Rows(i).Cells("colUnitId").Value)
                         Cmd.Parameters.AddWithValue("@AccountId", .Cells("GroupId").Value)
-                        Cmd.Parameters.AddWithValue("@OBalance", Math.Abs(Val(.Cells("closingCredit").Value)))
+                        Cmd.Parameters.AddWithValue("@OBalance", -Math.Abs(Val(.Cells("closingCredit").Value)))
                         Cmd.Parameters.AddWithValue("@FYear", FinacialYear)
                         Cmd.ExecuteNonQuery()
                     Else
