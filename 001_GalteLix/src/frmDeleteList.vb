@@ -75,13 +75,14 @@ Public Class frmDeleteList
             Str = "SELECT COUNT(*)"
             Str = Str & " FROM VOUCHER_ENTRY WHERE voucher_unit_id in (" & Report_Unit_ID & ") AND VOUCHER_NO=@voucher_no"
             Str = Str & " and (voucher_date between '" & Format(DateValue(FDateFrom), "yyyy/MM/dd") & "' and '" & Format(DateValue(FDateTo), "yyyy/MM/dd") & "')"
-            Str = Str & " and voucher_type1 in ('" & Vf(0) & "','" & Vf(1) & "','" & Vf(2) & "','" & Vf(3) & "')"
+            Str = Str & " and voucher_type1=@voucher_type1"
 
             ' One COUNT query runs for each distinct deleted voucher found above.
             Cmd = New SqlClient.SqlCommand(Str, ConnectionName)
             Cmd.Parameters.AddWithValue("@voucher_no", dr("voucher_no").ToString)
+            Cmd.Parameters.AddWithValue("@voucher_type1", dr("voucher_type1").ToString)
             ' A voucher is listed only when VOUCHER_ENTRY has no row with that number for the same
-            ' units, dates and types, so vouchers that still exist are skipped.
+            ' units, dates and type, so vouchers that still exist are skipped.
             If Cmd.ExecuteScalar = 0 Then
                 Dim Lst As New ListViewItem(Vtype)
                 Lst.SubItems.Add(dr("voucher_no").ToString)
