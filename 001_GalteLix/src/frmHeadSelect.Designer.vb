@@ -108,9 +108,9 @@ Partial Class frmHeadSelect
         Me.lvHeads.FullRowSelect = True
         Me.lvHeads.GridLines = True
         Me.lvHeads.HideSelection = False
-        Me.lvHeads.Location = New System.Drawing.Point(1, 3)
+        Me.lvHeads.Location = New System.Drawing.Point(1, 44)
         Me.lvHeads.Name = "lvHeads"
-        Me.lvHeads.Size = New System.Drawing.Size(360, 485)
+        Me.lvHeads.Size = New System.Drawing.Size(360, 444)
         Me.lvHeads.TabIndex = 53
         Me.lvHeads.UseCompatibleStateImageBehavior = False
         Me.lvHeads.View = System.Windows.Forms.View.Details
