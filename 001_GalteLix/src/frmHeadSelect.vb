@@ -94,6 +94,9 @@ Public Class frmHeadSelect
         If rdbExp.Checked = True Then gHeadType = rdbExp.Text
         If rdbLib.Checked = True Then gHeadType = rdbLib.Text
         code7 = "" : code8 = ""
+        ' A statement still open from an earlier choice is closed, so that a new one loads the heads, columns and title
+        ' of this choice.
+        If lvHeads.CheckedItems.Count > 0 AndAlso frmHeadStatement.Visible Then frmHeadStatement.Close()
         ' CheckedItems follows list order (combinedcode, then headname), not the order in which
         ' heads were ticked, so column 1 is the earliest ticked head in the list.
         If lvHeads.CheckedItems.Count = 8 Then
