@@ -37,6 +37,12 @@ Public Class frmINcomeHeads
 
 
         ' The ItemChecked guard keeps the count at 4 or less, so no branch above 4 is needed.
+        If lvIncomes.CheckedItems.Count > 0 Then
+            frmPerfRpt.Grid.Columns("colINcome1").Visible = True
+            frmPerfRpt.Grid.Columns("colIncome2").Visible = True
+            frmPerfRpt.Grid.Columns("colIncome3").Visible = True
+            frmPerfRpt.Grid.Columns("colIncome4").Visible = True
+        End If
         If lvIncomes.CheckedItems.Count = 4 Then
 
             ' The title is the first letter uppercased plus the next 8 lowercased, at most 9
