@@ -737,7 +737,7 @@ Public Class frmIncomeExpense
         Dim Page_No As Integer = 1
         ' The same path is used on every run, and it is also handed to the final Pstr call and to
         ' Print_Report.
-        JjStrings = "c:\IncmExpStmt.txt" '--- This is Temporary file path  for print 
+        JjStrings = IO.Path.Combine(IO.Path.GetTempPath(), "IncmExpStmt.txt") '--- This is Temporary file path  for print 
         Dim nol As Integer = 1
         Pstr(nol, 1, Chr(27) + "CH", "Yes", "O", JjStrings)
         nol = nol + 1
