@@ -176,6 +176,7 @@ Public Class frmJournalRegistor
         Else
             MsgBox("No Record To Print", MsgBoxStyle.Information)
         End If
+        RecSet.Close()
 
     End Sub
 
