@@ -159,9 +159,10 @@ Public Class frmPerfRpt
             Exit Sub
         End If
         Grid.Rows.Clear()
-        ' Exit is disabled while DoEvents lets the form handle input between units, so the form
-        ' cannot be closed during the loop.
+        ' Exit and View are disabled while DoEvents lets the form handle input between units, so
+        ' the form cannot be closed and no second run can start during the loop.
         btnExit.Enabled = False
+        btnView.Enabled = False
         Dim sSql As String
         Dim dsVoucher As DataSet
         sSql = "select * from Master_Region_unit order by unit_name"
@@ -413,6 +414,7 @@ Public Class frmPerfRpt
         ' their figures from the grid cells.
         btnPrint.Enabled = True
         btnExit.Enabled = True
+        btnView.Enabled = True
     End Sub
 
     Private Sub dosRpt()
