@@ -118,7 +118,7 @@ Public Class frmRecoverVoucher
                 ' Only these vouchers are listed as recoverable.
                 If Cmd.ExecuteScalar = 0 Then
 
-                    Varitm = New ListViewItem(voucher_type)
+                    Varitm = New ListViewItem(dr("voucher_type1").ToString)
                     Varitm.SubItems.Add(dr("voucher_no").ToString)
 
                     ListView1.Items.Add(Varitm)
