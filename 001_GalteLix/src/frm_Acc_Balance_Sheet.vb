@@ -97,6 +97,7 @@ Public Class frm_Acc_Balance_Sheet
             Income = Val(rsTemp.Fields("Income").Value.ToString)
             PreviousIncome = Val(rsTemp.Fields("LastYearAmount").Value.ToString)
         End If
+        rsTemp.Close()
         sQry = "Select Sum(abs(isnull(Cr_Amount,0))) as Expenditure,sum(abs(isnull(LastYearAmount,0))) as LastYearAmount From Tran_Trading_Account  Where  ( AmountType='E')"
         rsTemp1 = New ADODB.Recordset
         rsTemp1.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
@@ -104,6 +105,7 @@ Public Class frm_Acc_Balance_Sheet
             Expenditure = Val(rsTemp1.Fields("Expenditure").Value.ToString)
             PreviousExpenditure = Val(rsTemp1.Fields("LastYearAmount").Value.ToString)
         End If
+        rsTemp1.Close()
         NetProfitLoss = 0
         ' For example, Income 800 and Expenditure 600 give 200. A negative result is a loss.
         NetProfitLoss = Income - Expenditure
@@ -170,6 +172,7 @@ Public Class frm_Acc_Balance_Sheet
             End If
             rsExpense.MoveNext()
         End While
+        rsExpense.Close()
         SearchGrid.Rows.Add()
         SearchGrid.Item(0, CountRow).Value = "PROFIT/LOSS FOR THE YEAR"
         SearchGrid.Item(2, CountRow).Value = Format(NetProfitLoss, "0.00")
@@ -191,7 +194,7 @@ Public Class frm_Acc_Balance_Sheet
         SearchGrid.Rows.Add()
         ' Sums the opening balance of account 363 over the selected units. The year key is built
         ' the same way as in Show_Account_Group_Wise.
-        sQry = "select sum(OBalance) as OBalance  from   UnitOpeningBalance WHERE  FYear = '" & DateFrom.Value.Year & DateTo.Value.Year & "' AND UnitID in ( " & Report_Unit_ID & ") and accountId='363'"
+        sQry = "select sum(OBalance) as OBalance  from   UnitOpeningBalance WHERE  FYear = '" & CStr(FYearDateFrom.Year) & CStr(FYearDateTo.Year) & "' AND UnitID in ( " & Report_Unit_ID & ") and accountId='363'"
         Adapter_Opening = New SqlClient.SqlDataAdapter(sQry, ConnectionName)
         Table_Opening = New DataTable
         Adapter_Opening.Fill(Table_Opening)
@@ -213,9 +216,9 @@ Public Class frm_Acc_Balance_Sheet
                 SearchGrid.Item(1, CountRow).Value = ScheduleNo
                 ' The match is exact and case-sensitive. Matching signs are added. Opposite signs
                 ' subtract the opening balance, which still grows the magnitude: 500 and -200 give
-                ' 700. When either value is zero, neither branch runs and the cell stays empty.
+                ' 700. When either value is zero, the two are added.
                 If rsIncome.Fields("Group_Name").Value = "CASH & BANK BALANCES" Then
-                    If (rsIncome.Fields("Amount").Value > 0 And Total_Opening > 0) Or (rsIncome.Fields("Amount").Value < 0 And Total_Opening < 0) Then
+                    If (rsIncome.Fields("Amount").Value >= 0 And Total_Opening >= 0) Or (rsIncome.Fields("Amount").Value <= 0 And Total_Opening <= 0) Then
                         SearchGrid.Item(2, CountRow).Value = CDbl(Format(Val(rsIncome.Fields("Amount").Value.ToString), "0.00")) + Total_Opening
                     ElseIf (rsIncome.Fields("Amount").Value > 0 And Total_Opening < 0) Or (rsIncome.Fields("Amount").Value < 0 And Total_Opening > 0) Then
                         SearchGrid.Item(2, CountRow).Value = CDbl(Format(Val(rsIncome.Fields("Amount").Value.ToString), "0.00")) - Total_Opening
@@ -235,6 +238,7 @@ Public Class frm_Acc_Balance_Sheet
             rsIncome.MoveNext()
 
         End While
+        rsIncome.Close()
         ' 1000 is the bar's Maximum. The bar is reset to 0 once the grid is complete.
         PG.Value = 1000
         SearchGrid.Rows.Add()
@@ -944,6 +948,7 @@ Public Class frm_Acc_Balance_Sheet
                 End If
                 rsTemp.MoveNext()
             Loop
+            rsTemp.Close()
         Next J
     End Sub
 
