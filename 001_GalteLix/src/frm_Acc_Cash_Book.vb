@@ -77,7 +77,14 @@ Public Class frm_Acc_Cash_Book
         ' AccountID only gates this step. 0 means no cash account or head was found, and the view
         ' stops without a message.
         If AccountID = 0 Then Exit Sub
-        Call Cash_Book()
+        cmdView.Enabled = False
+        cmdReset.Enabled = False
+        Try
+            Call Cash_Book()
+        Finally
+            cmdView.Enabled = True
+            cmdReset.Enabled = True
+        End Try
         ' The editor opened from the menu depends on this letter (R, P, J or A from "All"), taken
         ' from the filter at View time rather than from the clicked row. With "All" none of the
         ' branches at Modify match, so nothing opens.
@@ -244,6 +251,7 @@ Public Class frm_Acc_Cash_Book
 
         ' Each load and each reset opens a new connection into ConnectionName, which the adapters
         ' in this form use.
+        If ConnectionName IsNot Nothing Then ConnectionName.Dispose()
         ConnectionName = New SqlConnection(Global_DataSet_Connection)
         ConnectionName.Open()
         DateFrom.Value = Common_Variable.FYearDateFrom
@@ -361,7 +369,7 @@ Public Class frm_Acc_Cash_Book
         ' CurrentRow is Nothing when the grid is empty.
         If CashGrid.CurrentRow Is Nothing Then Exit Sub
         Voucher_No = CInt(CashGrid.Item(0, CashGrid.CurrentRow.Index).Value)
-        Voucher_date = CashGrid.Item(1, CashGrid.CurrentRow.Index).Value
+        Voucher_date = Date.ParseExact(CStr(CashGrid.Item(1, CashGrid.CurrentRow.Index).Value), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture)
         vno1 = CashGrid.Item(6, CashGrid.CurrentRow.Index).Value
     End Sub
 
