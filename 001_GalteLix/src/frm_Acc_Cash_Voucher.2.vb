@@ -66,6 +66,7 @@ Partial Public Class frm_Acc_Cash_Voucher
                 lblVoucherType.Text = "Daily Sale Updation"
                 Daily_Updation()
             End If
+            rs.Close()
         End If
         Rpt1 = New rptPotVoucherPrint
         rptName = "rptPotVoucherPrint"
