@@ -55,7 +55,7 @@ Partial Public Class frm_Acc_Cash_Voucher
             MsgBox("Please Enter Working Date", MsgBoxStyle.Information)
         End If
 
-        If Common_Variable.Cash_Balance() > 0 Then
+        If Common_Variable.Bank_Balance() > 0 Then
             Label14.Text = Common_Variable.Bank_Balance() & " ( Dr. ) "
         Else
             Label14.Text = Common_Variable.Bank_Balance() & " ( Cr. ) "
@@ -99,6 +99,7 @@ Partial Public Class frm_Acc_Cash_Voucher
                 MsgBox("Ledger Does Not Exists", MsgBoxStyle.Information)
                 txtAccountCode.Text = ""
             End If
+            RS_Account_Detail.Close()
             RS_Account_Detail = Nothing
         End If
     End Sub
