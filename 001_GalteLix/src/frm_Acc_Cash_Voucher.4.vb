@@ -83,7 +83,7 @@ Partial Public Class frm_Acc_Cash_Voucher
                 ' The column list includes Narration only when a narration value is appended at
                 ' the Trim check below. The two tests must stay in step or the column and value
                 ' counts differ.
-                If lstVoucher.Items(I).SubItems(5).Text = "" Then
+                If Microsoft.VisualBasic.Trim(lstVoucher.Items(I).SubItems(5).Text) = "" Then
                     sQry = sQry & " Voucher_Unit_ID,Voucher_Account_Code,Region_ID,ReferenceID,Voucher_Type1,CostCenterCode,CostCenterName,VNo1) Values ("
                 Else
                     sQry = sQry & " Narration,Voucher_Unit_ID,Voucher_Account_Code,Region_ID,ReferenceID,Voucher_Type1,CostCenterCode,CostCenterName,VNo1) Values ("
@@ -185,7 +185,7 @@ Partial Public Class frm_Acc_Cash_Voucher
                 Voucher_ID = Object_Common_Function.Generate_Unique_No("Voucher_ID", "Voucher_Entry", "")
                 sQry = "Insert Into Voucher_Entry (Voucher_Id,Voucher_No,Voucher_Sr_No,Voucher_Type,Voucher_Date,Voucher_Account_ID,Voucher_Amount,Voucher_Amount_Type,"
 
-                If lstVoucher.Items(I).SubItems(5).Text = "" Then
+                If Microsoft.VisualBasic.Trim(lstVoucher.Items(I).SubItems(5).Text) = "" Then
                     sQry = sQry & " Voucher_Unit_ID,Voucher_Account_Code,Region_ID,ReferenceID,Voucher_Type1,CostCenterCode,CostCenterName) Values ("
                 Else
                     sQry = sQry & " Narration,Voucher_Unit_ID,Voucher_Account_Code,Region_ID,ReferenceID,Voucher_Type1,CostCenterCode,CostCenterName) Values ("
@@ -273,6 +273,7 @@ Partial Public Class frm_Acc_Cash_Voucher
         End If
         ' The account picker is hidden even when no account matched.
         GroupBox5.Visible = False
+        RS_Account_Detail.Close()
         RS_Account_Detail = Nothing
         Fill_Cost_Center()
         cmbCostCenter.Focus()
