@@ -188,6 +188,7 @@ Partial Public Class frm_Acc_Cash_Voucher
         ' database.
         cs = " Provider=SQLOLEDB.1;Data Source=dbserver.example;Password=;User ID=sa;Initial Catalog=accounts" & FinacialYear & "; Timeout=1000"
         cn.Open(cs)
+        Try
 
 
         ' Each CASE yields NULL when VAmtCode does not match, so every row has at most one of the
@@ -219,6 +220,10 @@ Partial Public Class frm_Acc_Cash_Voucher
             rs.MoveNext()
 
         Loop
+        Finally
+            If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+            cn.Close()
+        End Try
         Call Calculate_Total_Amount()
 
     End Sub
