@@ -27,7 +27,7 @@ Partial Public Class frm_Acc_Cash_Voucher
         ' from HeaderMaster, and the left join keeps heads with no matching header.
         sQry = sQry & " Union All "
         sQry = sQry & " select A.combinedCode as CombinedCode,A.HeadName as HeadName1,"
-        sQry = sQry & " B.HeaderName as ParentName ,A.HeadID,A.Parentid as Account_ID From HeadMaster as A "
+        sQry = sQry & " ISNULL(B.HeaderName,'') as ParentName ,A.HeadID,A.Parentid as Account_ID From HeadMaster as A "
         sQry = sQry & " Left join HeaderMaster as B On a.ParentID=b.HeaderCode Where A.HeadType<>'Reference' And A.LedgerType='L' And A.GroupType='M'  "
         sQry = sQry & "" & Qry & ""
         sQry = sQry & " ) as C"
