@@ -222,6 +222,7 @@ Partial Public Class frm_Acc_Cash_Voucher
                 RsFofast.MoveNext()
             Loop
 
+            tempdb.Close()
             RsBill.MoveNext()
         Loop
 
@@ -597,6 +598,7 @@ Partial Public Class frm_Acc_Cash_Voucher
                 RsFofast.MoveNext()
             Loop
 
+            tempdb.Close()
             RsBill.MoveNext()
         Loop
 
@@ -717,6 +719,10 @@ Partial Public Class frm_Acc_Cash_Voucher
             End If
             RsBill.MoveNext()
         Loop
+
+        dbConacc.Close()
+        DbPubConName.Close()
+        DbConName.Close()
 
         txtDate.Text = DateEntry
         lblDebitAmount.Text = DebitTotal
