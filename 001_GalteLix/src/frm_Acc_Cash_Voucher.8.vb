@@ -41,6 +41,7 @@ Partial Public Class frm_Acc_Cash_Voucher
                 lstVoucher.Items.Item(I).SubItems(1).Text = ""
                 lstVoucher.Items.Item(I).SubItems(7).Text = ""
             End If
+            local_rs.Close()
         Next
     End Sub
 
@@ -186,8 +187,11 @@ Partial Public Class frm_Acc_Cash_Voucher
         If cmbCostCenter.Text <> "" Then
             ' SelectedValue reads as "System.Data.DataRowView" while binding has not settled, and
             ' nothing is looked up then.
-            If cmbCostCenter.SelectedValue.ToString <> "System.Data.DataRowView" Then
+            If cmbCostCenter.SelectedValue IsNot Nothing AndAlso cmbCostCenter.SelectedValue.ToString <> "System.Data.DataRowView" Then
                 sQry = "Select * From HeadMaster Where CombinedCode='" & Replace(Trim(cmbCostCenter.SelectedValue), "'", "''") & "' "
+                If RS_Account_Detail IsNot Nothing AndAlso RS_Account_Detail.State = ObjectStateEnum.adStateOpen Then
+                    RS_Account_Detail.Close()
+                End If
                 RS_Account_Detail = Nothing
                 RS_Account_Detail = New ADODB.Recordset
                 RS_Account_Detail.Open(sQry, ConName, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
@@ -196,6 +200,7 @@ Partial Public Class frm_Acc_Cash_Voucher
                     ' of 0 leaves the reference combo unchanged.
                     LinkedId = Val(RS_Account_Detail.Fields("LinkedTo").Value.ToString())
                 End If
+                RS_Account_Detail.Close()
                 If LinkedId = 0 Then
                     Exit Sub
                 End If
