@@ -487,6 +487,7 @@ Public Class frm_Acc_Day_Book
             ' zero.
             Opening_Balance = 0
         End If
+        rsTemp.Close()
         sQry = " Select sum(isnull(Debit_Amount,0))-sum(isnull(Credit_amount,0)) as Opening_Balance "
         sQry = sQry & " From ("
         sQry = sQry & " Select case voucher_Amount_Type when 'C' then sum(isnull(Voucher_Amount,0))  "
@@ -504,6 +505,7 @@ Public Class frm_Acc_Day_Book
         If Not rsTemp.EOF Then
             Opening_Balance = Opening_Balance + Val(rsTemp.Fields("Opening_Balance").Value.ToString)
         End If
+        rsTemp.Close()
     End Sub
     Private Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Common_Variable.FileName = "PrintReport.txt"
