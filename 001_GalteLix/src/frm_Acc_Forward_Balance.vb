@@ -51,6 +51,7 @@ Public Class frm_Acc_Forward_Balance
     'is say os vaqt Form reset hota hay jab pehly to form ka load hona or dosry Reset btn hit krna par
     Private Sub ReSetForm()
         Dim DS As New DataSet
+        If ConnectionName IsNot Nothing Then ConnectionName.Close()
         ConnectionName = New SqlClient.SqlConnection()
         ConnectionName.ConnectionString = Global_DataSet_Connection
         ConnectionName.Open()
@@ -100,6 +101,7 @@ Public Class frm_Acc_Forward_Balance
         Dim DR_BSL As DataSet
         Dim ADA_BSL As SqlDataAdapter
         DR_BSL = New DataSet
+        If ConnectionName IsNot Nothing Then ConnectionName.Close()
         ConnectionName = New SqlClient.SqlConnection()
         ConnectionName.ConnectionString = Global_DataSet_Connection
         ConnectionName.Open()
