@@ -290,7 +290,8 @@ Public Class frm_Acc_Group_Master_Group_Wise
             ' shows a dash, with a longer arrow the deeper the level.
             If Val(txtCode.Text.ToString()) > 0 Then
                 cmdMain = New SqlClient.SqlCommand( _
-"select HeadName from HeadMaster where HeadCode1 = '" & Val(txtCode.Text.ToString()) & "' and HeadCode2='0' and HeadCode3='000' and HeadCode4='0' and HeadCode5='00'", ConnectionName)
+"select HeadName from HeadMaster where HeadCode1 = @Code1 and HeadCode2='0' and HeadCode3='000' and HeadCode4='0' and HeadCode5='00'", ConnectionName)
+                cmdMain.Parameters.AddWithValue("@Code1", txtCode.Text)
                 If cmdMain.ExecuteScalar IsNot Nothing Then
                     ' ExecuteScalar is called a second time to fetch the text, so the query runs
                     ' twice.
@@ -304,7 +305,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
             If Val(txtCode1.Text.ToString()) > 0 Then
 
                 cmdMain = New SqlClient.SqlCommand("select HeadName " & _
-                    "from Headmaster where HeadCode1 = @Code1 and HeadCode2=@Code2 and HeadCode3='000' and HeadCode4='0' ", ConnectionName)
+                    "from Headmaster where HeadCode1 = @Code1 and HeadCode2=@Code2 and HeadCode3='000' and HeadCode4='0' and HeadCode5='00' ", ConnectionName)
                 cmdMain.Parameters.AddWithValue("@Code1", txtCode.Text)
                 cmdMain.Parameters.AddWithValue("@Code2", txtCode1.Text)
                 If cmdMain.ExecuteScalar IsNot Nothing Then
@@ -318,7 +319,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
             If Val(txtCode2.Text.ToString()) > 0 Then
 
                 cmdMain = New SqlClient.SqlCommand("select HeadName " & _
-                    "from Headmaster where HeadCode1 = @Code1 and HeadCode2=@Code2 and HeadCode3=@Code3", ConnectionName)
+                    "from Headmaster where HeadCode1 = @Code1 and HeadCode2=@Code2 and HeadCode3=@Code3 and HeadCode4='0' and HeadCode5='00'", ConnectionName)
                 cmdMain.Parameters.AddWithValue("@Code1", txtCode.Text)
                 cmdMain.Parameters.AddWithValue("@Code2", txtCode1.Text)
                 cmdMain.Parameters.AddWithValue("@Code3", txtCode2.Text)
@@ -335,7 +336,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
             If Val(txtCode3.Text.ToString()) > 0 Then
 
                 cmdMain = New SqlClient.SqlCommand("select HeadName " & _
-                    "from Headmaster where HeadCode1 = @Code1 and HeadCode2=@Code2 and HeadCode3=@Code3 and HeadCode4=@Code4", ConnectionName)
+                    "from Headmaster where HeadCode1 = @Code1 and HeadCode2=@Code2 and HeadCode3=@Code3 and HeadCode4=@Code4 and HeadCode5='00'", ConnectionName)
                 cmdMain.Parameters.AddWithValue("@Code1", txtCode.Text)
                 cmdMain.Parameters.AddWithValue("@Code2", txtCode1.Text)
                 cmdMain.Parameters.AddWithValue("@Code3", txtCode2.Text)
@@ -454,7 +455,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
             ' LinkID.
             If chkOpen.Checked Then
                 sQry = sQry & ",1,1"
-            ElseIf chkLinkedTo.Checked Then
+            Else
                 sQry = sQry & ",0," & cmbLinkedTo.SelectedValue
             End If
             ' cmdSearch lists only AccountType 'G' rows, so this value keeps new heads searchable.
@@ -474,12 +475,14 @@ Public Class frm_Acc_Group_Master_Group_Wise
             CMD.ExecuteNonQuery()
             ' Child is incremented only on an 'S' parent, so adding under a level-1 master leaves
             ' its count unchanged.
-            sQry = "Update HeadMaster Set Child=Child+1 Where headID=" & cmbUnderGroup.SelectedValue
-            sQry = sQry & " And GroupType='S'"
-            CMD = New SqlCommand
-            CMD.CommandText = sQry
-            CMD.Connection = ConnectionName
-            CMD.ExecuteNonQuery()
+            If cmbGroupType.SelectedValue <> 1 Then
+                sQry = "Update HeadMaster Set Child=Child+1 Where headID=" & cmbUnderGroup.SelectedValue
+                sQry = sQry & " And GroupType='S'"
+                CMD = New SqlCommand
+                CMD.CommandText = sQry
+                CMD.Connection = ConnectionName
+                CMD.ExecuteNonQuery()
+            End If
         Else
             sQry = "Update HeadMaster Set "
             sQry = sQry & " HeadName=@HeadName"
@@ -654,8 +657,6 @@ Public Class frm_Acc_Group_Master_Group_Wise
     End Sub
 
     Private Sub Fill_Group_Information()
-        Dim rs As ADODB.Recordset
-        rs = New ADODB.Recordset
 
 
         ' The left join keeps heads that have no UnitOpeningBalance row, and their OpeningBalance
@@ -685,8 +686,6 @@ Public Class frm_Acc_Group_Master_Group_Wise
 
             HeadID = CInt(DS_Common.Tables(0).Rows(0)("HeadID"))
             txtOpenBal.Text = DS_Common.Tables(0).Rows(0)("OpeningBalance").ToString
-
-            rs.Open("Select LinkedTo,Status From HeadMaster Where HeadID=" & HeadID, ConName)
 
             ' Status 1 restores LeaveOpen, and any other value restores the linked choice.
             If DS_Common.Tables(0).Rows(0)("Status").ToString() = "1" Then
@@ -819,11 +818,11 @@ Public Class frm_Acc_Group_Master_Group_Wise
     End Sub
 
     ''' <summary>
-    ''' Only character codes 47 to 57 and Backspace reach the box. Any other key, Enter included, is
+    ''' Only character codes 48 to 57 and Backspace reach the box. Any other key, Enter included, is
     ''' swallowed and moves focus to the name.
     ''' </summary>
     Private Sub txtCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCode.KeyPress
-        If (Asc(e.KeyChar) > 46 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
+        If (Asc(e.KeyChar) > 47 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -832,7 +831,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
     End Sub
 
     Private Sub txtCode1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCode1.KeyPress
-        If (Asc(e.KeyChar) > 46 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
+        If (Asc(e.KeyChar) > 47 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -841,7 +840,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
     End Sub
 
     Private Sub txtCode2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCode2.KeyPress
-        If (Asc(e.KeyChar) > 46 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
+        If (Asc(e.KeyChar) > 47 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -850,7 +849,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
     End Sub
 
     Private Sub txtCode3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCode3.KeyPress
-        If (Asc(e.KeyChar) > 46 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
+        If (Asc(e.KeyChar) > 47 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -859,7 +858,7 @@ Public Class frm_Acc_Group_Master_Group_Wise
     End Sub
 
     Private Sub txtGroupCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtGroupCode.KeyPress
-        If (Asc(e.KeyChar) > 46 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
+        If (Asc(e.KeyChar) > 47 And Asc(e.KeyChar) < 58) Or Asc(e.KeyChar) = Keys.Back Then
             e.Handled = False
         Else
             e.Handled = True
