@@ -14,7 +14,6 @@ Public Class frm_Acc_Ledger_Book
     Dim DSCon As SqlClient.SqlConnection
     Dim Adp As System.Data.SqlClient.SqlDataAdapter
     Dim DSAccountList As DataSet
-    Dim Con As SqlClient.SqlConnection
     Dim RecordCount As Long
     Dim dsTemp As DataSet
     Dim Voucher_No As Integer
@@ -73,10 +72,7 @@ Public Class frm_Acc_Ledger_Book
 
 
     Private Sub frm_Acc_Ledger_Book_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Con = New SqlClient.SqlConnection
-        Con.ConnectionString = Global_DataSet_Connection
-        Con.Open()
-
+        If ConnectionName IsNot Nothing Then ConnectionName.Close()
         ConnectionName = New SqlClient.SqlConnection
         ConnectionName.ConnectionString = Global_DataSet_Connection
         ConnectionName.Open()
@@ -168,14 +164,14 @@ Public Class frm_Acc_Ledger_Book
             sQry = "Select OBalance From UnitOpeningBalance Where fyear=" & FinacialYear & " and AccountID=" & Local_Account_ID & " And UnitID in ( " & Report_Unit_ID & ")"
             Dim DS As New DataSet
             Cmd = New SqlClient.SqlCommand(sQry, ConnectionName)
-            If Cmd.ExecuteScalar() > 0 Then
+            If Cmd.ExecuteScalar() <> 0 Then
                 Call Ledger_Book_All(Local_Account_ID)
             End If
 
         End If
     End Sub
     Private Sub Crystal_Report_Printing()
-        If lvHeads.CheckedItems.Count > 0 Then
+        If lvHeads.CheckedItems.Count > 0 OrElse optSelected.Checked Then
             Dim Report As New rpt_Ledger_Book
             Dim DS As New DS_Cash_Book_Table.LedgerBookDataTable
             Dim DT As DataTable = DS.Copy
@@ -203,7 +199,9 @@ Public Class frm_Acc_Ledger_Book
             Report.SetDataSource(DT)
             Report.SetParameterValue("UnitName", UnitName)
             Report.SetParameterValue("RegionName", RegionName)
-            Report.SetParameterValue("AccountName", lvHeads.CheckedItems(0).SubItems(0).Text)
+            Cmd = New SqlClient.SqlCommand("Select HeadName From HeadMaster Where HeadID=@HeadID", ConnectionName)
+            Cmd.Parameters.AddWithValue("@HeadID", Account_Id)
+            Report.SetParameterValue("AccountName", If(optSelected.Checked, Convert.ToString(Cmd.ExecuteScalar()), lvHeads.CheckedItems(0).SubItems(0).Text))
             Report.SetParameterValue("DateFrom", Format(dateFrom.Value, "dd/MM/yyyy"))
             Report.SetParameterValue("DateTo", Format(dateTo.Value, "dd/MM/yyyy"))
             Report.SetParameterValue("Heading1", Heading1)
@@ -476,7 +474,7 @@ Public Class frm_Acc_Ledger_Book
     Private Sub lvHeads_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lvHeads.KeyPress
 
         If Asc(e.KeyChar) = 13 Then
-            If lvHeads.Items.Count = 0 Then
+            If lvHeads.SelectedItems.Count = 0 Then
                 Exit Sub
             End If
             Account_Id = lvHeads.SelectedItems(0).SubItems(1).Text
@@ -492,7 +490,7 @@ Public Class frm_Acc_Ledger_Book
                 Exit Sub
             End If
             ConName.Execute("Delete From Ledger_Book Where IPAddress='" & GlobalIPAddress & "'")
-            ExecuteProceedure(Val(lvHeads.SelectedItems(0).SubItems(1).Text))
+            ExecuteProceedure(Account_Id)
         Else
             If lvHeads.CheckedItems.Count = 0 Then
                 MessageBox.Show("Please select Account Head first", "Ledger Book Printing...", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -953,6 +951,7 @@ Public Class frm_Acc_Ledger_Book
     End Sub
 
     Private Sub GridLedgerBook_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridLedgerBook.KeyUp
+        If GridLedgerBook.CurrentRow Is Nothing Then Exit Sub
         txtNarration.Text = GridLedgerBook.CurrentRow.Cells(3).Value.ToString
     End Sub
 
