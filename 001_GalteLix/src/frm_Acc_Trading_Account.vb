@@ -464,7 +464,7 @@ Public Class frm_Acc_Trading_Account
                 strData = IIf(IsDBNull(DT.Rows(J)(3)) = True, "", DT.Rows(J)(3))
                 strData = Pad(strData, 12, 2)
             Else
-                If DT.Rows(J)(0).ToString.ToUpper = "TOTAL".ToUpper Then
+                If DT.Rows(J)(0).ToString.ToUpper = "TOTAL INCOME" Or DT.Rows(J)(0).ToString.ToUpper = "TOTAL EXPENSES" Then
                     strData = Format(IIf(IsDBNull(DT.Rows(J)(3)) = True, "", DT.Rows(J)(3)), "0.00")
                     strData = Pad(strData, 12, 2)
                 Else
@@ -518,7 +518,12 @@ Public Class frm_Acc_Trading_Account
             MsgBox("Date Is Out-Of Financial Year", MsgBoxStyle.Information)
             Exit Sub
         End If
-        Call Trading_AccountNew()
+        cmdReset.Enabled = False
+        Try
+            Call Trading_AccountNew()
+        Finally
+            cmdReset.Enabled = True
+        End Try
     End Sub
 
     ''' <summary>
@@ -613,6 +618,7 @@ Public Class frm_Acc_Trading_Account
                         RecordID = RecordID + 1
                         Call Show_Account_Group_Wise(Account_Code)
                     End If
+                    rsTemp.Close()
                 End If
             Next
 
@@ -708,7 +714,7 @@ Public Class frm_Acc_Trading_Account
         Dim ds As New DS_Cash_Book_Table.SubLedgerDataTable
         Dim dt As DataTable = ds.Copy
         rsReport = New Recordset
-        sQry = "Select * From TempHeadNameSchedule Where (Debit<>'' or Credit<>'') Order By RecordID"
+        sQry = "Select * From TempHeadNameSchedule Where (Debit<>'' or Credit<>'' or DebitLastYear<>'' or CreditLastYear<>'') Order By RecordID"
         rsReport.Open(sQry, ConName, 0, 1)
         If rsReport.EOF = False Then
             While rsReport.EOF = False
@@ -770,10 +776,11 @@ Public Class frm_Acc_Trading_Account
     ''' value.
     ''' </summary>
     Private Sub SearchGrid_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles SearchGrid.CellClick
-        If e.ColumnIndex = 0 Then
-            ScheduleName = "Expenses"
-        ElseIf e.ColumnIndex = 2 Then
+        If e.ColumnIndex = 0 Or e.ColumnIndex = 2 Then
             ScheduleName = "Income"
+            For K As Integer = 0 To e.RowIndex
+                If Convert.ToString(SearchGrid.Item(0, K).Value).ToUpper = "EXPENDITURE" Then ScheduleName = "Expenses"
+            Next
         End If
         Account_Name = SearchGrid.Item(0, SearchGrid.CurrentRow.Index).Value
     End Sub
@@ -846,6 +853,7 @@ Public Class frm_Acc_Trading_Account
                 End If
                 rsTemp.MoveNext()
             End While
+            rsTemp.Close()
         Next
     End Sub
 
