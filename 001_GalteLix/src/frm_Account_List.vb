@@ -78,6 +78,7 @@ Public Class frm_Account_List
             dtable.Rows.Add(DR)
             rsTemp.MoveNext()
         End While
+        rsTemp.Close()
     End Sub
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Me.Close()
@@ -179,16 +180,20 @@ Public Class frm_Account_List
                                 ConName.Execute(sQry)
                                 rsFourth.MoveNext()
                             End While
+                            rsFourth.Close()
                             rsThird.MoveNext()
 
                         End While
+                        rsThird.Close()
 
                         rsSecond.MoveNext()
                     End While
+                    rsSecond.Close()
 
 
                     rsFirst.MoveNext()
                 End While
+                rsFirst.Close()
 
                 I = I + 1
                 rsTemp.MoveNext()
@@ -198,7 +203,7 @@ Public Class frm_Account_List
 
     Private Sub frm_Account_List_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        sQry = " Where Child Is Null OR CHILD = 0 "
+        sQry = " Where (Child Is Null OR CHILD = 0) "
         sQry += "  and grouptype='M' "
         sQry += " Order By HeadCode1"
         Object_Common_Function = New Common_Function
