@@ -44,7 +44,7 @@ Public Class frm_Account_Master
         If ActionType = False Then
             If CheckDuplicateValue() = True Then
                 MsgBox("Account Manual Code Already Exists", MsgBoxStyle.Information)
-                txtAccountName.Text = ""
+                txtManualCode.Text = ""
                 Exit Sub
             End If
         Else
@@ -216,6 +216,7 @@ Public Class frm_Account_Master
         Fill_Group_Name()
     End Sub
     Private Sub Generate_Account_Code()
+        Local_Account_type = "S"
         ' When editing and the account type is unchanged, keep the stored code and AutoID so the
         ' account is not renumbered.
         If ActionType = True Then
@@ -254,6 +255,7 @@ Public Class frm_Account_Master
 
     End Sub
     Private Sub GENERATE_REFERENCE_ACCOUNT_CODE(ByVal REFERENCECODE As String)
+        Local_Account_type = "R"
 
 
         ' Same as the account code: an edit that keeps the account type keeps its code and AutoID.
@@ -299,25 +301,31 @@ Public Class frm_Account_Master
         RS.Open(sQry, ConName, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockReadOnly)
         ' With no matching group, the main code stays empty and the save check on it stops the
         ' save.
-        If RS.EOF Then Exit Sub
+        If RS.EOF Then
+            RS.Close()
+            Exit Sub
+        End If
 
         txtAccountMainCode.Text = RS.Fields("Group_Code").Value.ToString
         AccountMainCode = RS.Fields("Group_Code").Value.ToString
+        RS.Close()
 
     End Sub
 
     Private Function CheckDuplicateValue(Optional ByVal Cond As String = "") As Boolean
         ' Duplicates are matched on ManualCode. Cond adds extra conditions, such as excluding the
         ' current HeadId.
+        If txtManualCode.Text.Trim = "" Then Return False
         sQry = "Select * From HeadMaster Where ManualCode='" & Replace(txtManualCode.Text.Trim, "'", "''") & "'"
         If Cond <> "" Then sQry = sQry & " " & Cond
 
         RS_Region_Duplicate = Nothing
         RS_Region_Duplicate = New ADODB.Recordset
         RS_Region_Duplicate.Open(sQry, ConName, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic)
-        If RS_Region_Duplicate.EOF = False Then Return True
+        Dim Found As Boolean = (RS_Region_Duplicate.EOF = False)
+        RS_Region_Duplicate.Close()
 
-        Return False
+        Return Found
     End Function
     Private Function CheckDuplicateAccountCode(Optional ByVal Cond As String = "") As Boolean
         sQry = "Select * From HeadMaster Where HeadName='" & Replace(txtAccountCode.Text, "'", "''") & "'"
@@ -326,9 +334,10 @@ Public Class frm_Account_Master
         RS_Region_Duplicate = Nothing
         RS_Region_Duplicate = New ADODB.Recordset
         RS_Region_Duplicate.Open(sQry, ConName, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic)
-        If RS_Region_Duplicate.EOF = False Then Return True
+        Dim Found As Boolean = (RS_Region_Duplicate.EOF = False)
+        RS_Region_Duplicate.Close()
 
-        Return False
+        Return Found
     End Function
 
     Private Sub DateCST_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateCST.LostFocus
@@ -386,9 +395,9 @@ Public Class frm_Account_Master
             DA = New SqlClient.SqlDataAdapter(sQry, ConnectionName)
             DA.Fill(DS_HeadMaster, "headmaster")
             If DS_HeadMaster.Tables(0).Rows.Count > 0 Then
-                ' A group row with a non-empty status was listed with an 'O' suffix. Otherwise
+                ' A group row with status 1 was listed with an 'O' suffix. Otherwise
                 ' select its parent LinkMaster entry with 'L'.
-                If DS_HeadMaster.Tables(0).Rows.Item(0).Item("status").ToString <> "" Then
+                If DS_HeadMaster.Tables(0).Rows.Item(0).Item("status").ToString <> "" AndAlso Convert.ToInt32(DS_HeadMaster.Tables(0).Rows.Item(0).Item("status")) = 1 Then
                     cmbUnderGroup.SelectedValue = DS_HeadMaster.Tables(0).Rows.Item(0).Item("HeadId").ToString & "O"
                 Else
                     cmbUnderGroup.SelectedValue = DS_HeadMaster.Tables(0).Rows.Item(0).Item("ParentId").ToString & "L"
@@ -438,6 +447,7 @@ Public Class frm_Account_Master
         txtAccountMainCode.Text = ""
         ' While the list is still binding, SelectedValue can be a DataRowView rather than a key,
         ' so no code is built from it.
+        If cmbUnderGroup.SelectedValue Is Nothing Then Exit Sub
         If cmbUnderGroup.SelectedValue.ToString.Trim = "System.Data.DataRowView" Then Exit Sub
         If Mid(cmbUnderGroup.SelectedValue, Len(cmbUnderGroup.SelectedValue), 1) = "O" Then
             Fill_Group_Code(Convert.ToInt16(Mid(cmbUnderGroup.SelectedValue, 1, Len(cmbUnderGroup.SelectedValue) - 1)))
@@ -485,7 +495,7 @@ Public Class frm_Account_Master
         If ActionType = False Then Exit Sub
         If MsgBox("Do You Want To Delete This Reference", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' Deletion is refused while any voucher references this account.
-            sQry = "Select * From Voucher_Entry Where ReferenceID=" & Account_Id
+            sQry = "Select Count(*) From Voucher_Entry Where ReferenceID=" & Account_Id
             Cmd = New SqlClient.SqlCommand(sQry, ConnectionName)
             If Cmd.ExecuteScalar > 0 Then
                 MsgBox("You Cannot Delete This Reference,It Has Some Voucher", MsgBoxStyle.Information)
