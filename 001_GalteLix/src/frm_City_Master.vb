@@ -37,7 +37,10 @@ Public Class frm_City_Master
         RS_City_Duplicate = New ADODB.Recordset
         RS_City_Duplicate.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        If Not (RS_City_Duplicate.EOF) Then
+        Dim IsDuplicate As Boolean = Not (RS_City_Duplicate.EOF)
+        RS_City_Duplicate.Close()
+
+        If IsDuplicate Then
             Return True
         Else
             Return False
@@ -133,7 +136,9 @@ Public Class frm_City_Master
     ''' </summary>
     Private Sub frm_City_Master_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
+        Dim SelectedState As Object = cmbState.SelectedValue
         Fill_State_List()
+        If SelectedState IsNot Nothing Then cmbState.SelectedValue = SelectedState
 
     End Sub
 
@@ -202,6 +207,7 @@ Public Class frm_City_Master
                 ResetForm()
             End If
         End If
+        RS_City_Temp.Close()
         RS_City_Temp = Nothing
 
     End Sub
@@ -236,7 +242,10 @@ Public Class frm_City_Master
         RS_City_List = New ADODB.Recordset
         RS_City_List.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        If RS_City_List.EOF Then Exit Sub
+        If RS_City_List.EOF Then
+            RS_City_List.Close()
+            Exit Sub
+        End If
 
         City_Id = RS_City_List.Fields("City_ID").Value
         ' The field names used below are the column aliases in this query and must change with it.
@@ -246,6 +255,7 @@ Public Class frm_City_Master
         ' State_Name values must match the combo's entries exactly.
         cmbState.Text = RS_City_List.Fields("State Name").Value.ToString
         txtRemarks.Text = RS_City_List.Fields("Remarks").Value.ToString
+        RS_City_List.Close()
 
         cmdSaveUpdate.Text = "&Update"
         ActionType = True
