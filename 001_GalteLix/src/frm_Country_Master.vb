@@ -18,7 +18,7 @@ Public Class frm_Country_Master
         ' Single quotes are doubled so a name such as an apostrophe-bearing one stays one SQL
         ' literal. Cond is appended raw, so callers must pass a complete clause starting with "
         ' And".
-        sQry = "Select * From Master_Country Where Country_Name='" & Replace(txtCountryName.Text, "'", "''") & "'"
+        sQry = "Select * From Master_Country Where Country_Name='" & Replace(Trim(txtCountryName.Text), "'", "''") & "'"
         If Cond <> "" Then
             sQry = sQry & " " & Cond
         End If
@@ -121,8 +121,12 @@ Public Class frm_Country_Master
                 txtRemarks.Text = RS_Country_Temp.Fields("Country_Remarks").Value
                 cmdSaveUpdate.Text = "&Update"
                 ActionType = True
+            Else
+                txtCountryCode.Text = ""
+                txtCountryCode.Focus()
             End If
         End If
+        RS_Country_Temp.Close()
     End Sub
     Private Sub Fill_Country_Information()
         sQry = "Select Country_Id,0,Country_Code as [Country Code],1" & _
@@ -132,6 +136,7 @@ Public Class frm_Country_Master
         RS_Country_List.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         ' No matching row leaves the form as it was.
         If RS_Country_List.EOF Then
+            RS_Country_List.Close()
             Exit Sub
         End If
         Country_Id = RS_Country_List.Fields("Country_ID").Value
@@ -142,6 +147,7 @@ Public Class frm_Country_Master
         txtRemarks.Text = RS_Country_List.Fields("Remarks").Value
         cmdSaveUpdate.Text = "&Update"
         ActionType = True
+        RS_Country_List.Close()
     End Sub
     Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
         ' Cleared first so a value still 0 after the dialog means nothing was picked.
