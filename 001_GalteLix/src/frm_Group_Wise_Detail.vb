@@ -119,7 +119,7 @@ Public Class frm_Group_Wise_Detail
                 sQry = sQry & " And Voucher_Date Between '" & Format(DateValue(FDateFrom), "MM/dd/yyyy") & "' And '" & Format(DateValue(FYearDateTo), "MM/dd/yyyy") & "'"
                 sQry = sQry & " Group by voucher_amount_type ) as C "
                 Cmd = New SqlClient.SqlCommand(sQry, ConnectionName)
-                SchedulePrinting = SchedulePrinting + Cmd.ExecuteScalar()
+                SchedulePrinting = SchedulePrinting + Val(Cmd.ExecuteScalar.ToString())
             End If
 
             sQry = "Select sum(isnull(debit,0))-sum(isnull(credit,0)) from ("
@@ -209,6 +209,7 @@ Public Class frm_Group_Wise_Detail
                 rsTemp.MoveNext()
 
             Loop
+            rsTemp.Close()
 
         Next
 
@@ -281,8 +282,10 @@ Public Class frm_Group_Wise_Detail
                 rsTemp.MoveNext()
 
             Loop
+            rsTemp.Close()
         Else
             MsgBox("No Record To Print", MsgBoxStyle.Information)
+            rsTemp.Close()
             Exit Sub
         End If
 
