@@ -22,14 +22,14 @@ Public Class frm_Log_In
         SetDateFormat()
         ReSetform()
         If GETMAC() = "000000000000" Then
-            txtUserName.Text = "devuser"
-            txtUserPwd.Text = "<password>"
+            txtUserName.Text = ""
+            txtUserPwd.Text = ""
         End If
         FDateFrom = ""
         FDateTo = ""
 
-        FDateFrom = "01/04/" & Year(Now)
-        FDateTo = "31/03/" & Year(Now.AddYears(1))
+        FDateFrom = "01/04/" & Year(Now.AddMonths(-3))
+        FDateTo = "31/03/" & Year(Now.AddMonths(9))
 
         DateFrom.Value = CDate(FDateFrom)
         DateTo.Value = CDate(FDateTo)
@@ -90,6 +90,7 @@ Public Class frm_Log_In
 
         IPAddress()
 
+        If ConnectionName IsNot Nothing Then ConnectionName.Close()
         ConnectionName = New SqlConnection()
         ConnectionName.ConnectionString = Global_DataSet_Connection
         ConnectionName.Open()
@@ -396,6 +397,7 @@ Public Class frm_Log_In
             Heading2 = ""
             Heading3 = ""
         End If
+        RS_Temp.Close()
 
     End Sub
 
@@ -416,7 +418,7 @@ Public Class frm_Log_In
 
         sQry = "Insert into Master_Region (Region_Id,Region_Name,Region_Code,Region_Company_ID) Values ("
         sQry = sQry & Region_Id & ",'"
-        sQry = sQry & Replace(Trim(txtRegionName.Text), "'", "''") & "',' "
+        sQry = sQry & Replace(Trim(txtRegionName.Text), "'", "''") & "','"
         sQry = sQry & Replace(Trim(txtRegionCode.Text), "'", "''") & "', "
         sQry = sQry & Global_Company_ID & ")"
 
@@ -485,6 +487,7 @@ Public Class frm_Log_In
         sQry = sQry & " Where Unit_ID = " & Current_Unit_ID
 
 
+        If ConnectionName IsNot Nothing Then ConnectionName.Close()
         ConnectionName = New SqlConnection()
         ConnectionName.ConnectionString = Global_DataSet_Connection
         ConnectionName.Open()
