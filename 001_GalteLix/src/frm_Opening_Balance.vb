@@ -137,7 +137,13 @@ Public Class frm_Opening_Balance
 
     Private Sub cmdUnit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUnit.Click
         Global_Query = "Select Unit_Id,0,Unit_Code,1,Unit_Name,1,Region_Name,1,Unit_Remarks,1 From Master_Region_Unit "
-        Global_Query &= " Inner Join Master_Region On  Master_Region.Region_ID=Master_Region_Unit.Unit_Region_ID Where Unit_Id<>0  order by Unit_code,Unit_name "
+        Global_Query &= " Inner Join Master_Region On  Master_Region.Region_ID=Master_Region_Unit.Unit_Region_ID Where Unit_Id<>0 "
+        If Company_Type = False Then
+            Global_Query &= " And Unit_Id=" & Current_Unit_ID
+        Else
+            Global_Query &= " And Unit_Id In ( Select UnitID From UserUnitInformation Where UserID=" & Global_User_Id & " )"
+        End If
+        Global_Query &= " order by Unit_code,Unit_name "
         Global_Return_Value = 0
         Object_Search_Information = New frm_Search_Information
         Object_Search_Information.ShowDialog()
