@@ -65,7 +65,7 @@ Public Class frm_Parameter_Initilization
 
         ' The values appended below must follow this column order. Note that PaymentVoucherNo
         ' (txtPNo) comes before ReceiptVoucherNo (txtRNo).
-        sQry = "Insert into Master_Parameter  (Parameter_ID,Region_Id,Unit_Id,ChangeTimeCash,ChangeTimeJournal,CashVoucherNo,JournalVoucherNo,CashAccountCode,WorkingDate,ChangeTimeReceipt,ChangeTimePayment,PaymentVoucherNo,ReceiptVoucherNo) Values ("
+        sQry = "Insert into Master_Parameter  (Parameter_ID,Region_Id,Unit_Id,ChangeTimeCash,ChangeTimeJournal,CashVoucherNo,JournalVoucherNo,CashAccountCode,WorkingDate,ChangeTimeReceipt,ChangeTimePayment,PaymentVoucherNo,ReceiptVoucherNo,MonthlyDateCash,MonthlyDateJournal) Values ("
         sQry = sQry & " " & Parameter_ID & ","
         sQry = sQry & " " & Region_Id & ","
         sQry &= " " & cmbUnit.SelectedValue & ","
@@ -112,7 +112,17 @@ Public Class frm_Parameter_Initilization
         End If
 
         sQry = sQry & " " & Val(txtPNo.Text) & ","
-        sQry = sQry & " " & Val(txtRNo.Text) & ")"
+        sQry = sQry & " " & Val(txtRNo.Text) & ","
+        If optMonthly.Checked = True Then
+            sQry = sQry & " '" & Format(DateCashMonthly.Value, "MM/dd/yyyy") & "',"
+        Else
+            sQry = sQry & " Null,"
+        End If
+        If optJournalMonthly.Checked = True Then
+            sQry = sQry & " '" & Format(DateJournalMonthly.Value, "MM/dd/yyyy") & "')"
+        Else
+            sQry = sQry & " Null)"
+        End If
 
         ConName.Execute(sQry)
         MsgBox("Information Saved Successfully", MsgBoxStyle.Information)
@@ -214,6 +224,7 @@ Public Class frm_Parameter_Initilization
                 Flag_Record_Exists = True
             Else
                 Flag_Record_Exists = False
+                ActionType = False
                 txtRegionName.Text = ""
             End If
         End If
