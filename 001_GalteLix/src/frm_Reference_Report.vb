@@ -84,7 +84,12 @@ Public Class frm_Reference_Report
         ' Party-wise grouping is handled separately; from here on rows are grouped by account
         ' head.
         If optEmployeeWise.Checked = True Then
-            Employee_Wise()
+            cmdShow.Enabled = False
+            Try
+                Employee_Wise()
+            Finally
+                cmdShow.Enabled = True
+            End Try
             Exit Sub
         End If
 
@@ -108,6 +113,9 @@ Public Class frm_Reference_Report
             End If
             sQry = sQry & ") And ReferenceID>0  And Voucher_Date Between '" & Format(dateFrom.Value, "MM/dd/yyyy") & "' And '" & Format(dateTo.Value, "MM/dd/yyyy") & "'"
             sQry = sQry & " And Voucher_Unit_Id in (" & Report_Unit_ID & ")"
+            If optSelectedEmployee.Checked = True Then
+                sQry = sQry & " And ReferenceID=@ReferenceID"
+            End If
             sQry = sQry & " Group By HeadID,HeadName,Opening_Balance,Voucher_Amount_Type,CombinedCode)  as C "
             sQry = sQry & " Group By HeadID,HeadName,Opening_Balance,CombinedCode"
         Else
@@ -129,6 +137,7 @@ Public Class frm_Reference_Report
         Dim SerialNo As Integer = 1
         Dim j As Int16
         ADP = New SqlClient.SqlDataAdapter(sQry, ConnectionName)
+        ADP.SelectCommand.Parameters.AddWithValue("@ReferenceID", Val(cmbEmployee.SelectedValue))
         ADP.Fill(rehead, "voucher_entry")
         CountRow = 0
         GridReferenceReport.Rows.Clear()
@@ -256,8 +265,8 @@ Public Class frm_Reference_Report
         Dim Unit_Name As String
         For j = 0 To rehead.Tables(0).Rows.Count - 1
             rw = rehead.Tables(0).Rows(j)
-            ' Pumps the message queue so the form repaints between parties. Clicks are handled
-            ' too, so pressing Show now starts another fill of the same grid.
+            ' Pumps the message queue so the form repaints between parties. Show is disabled by
+            ' the caller while this fill runs.
             Application.DoEvents()
             GridReferenceReport.Rows.Add()
             GridReferenceReport.Rows(CountRow).DefaultCellStyle.BackColor = Color.AliceBlue
