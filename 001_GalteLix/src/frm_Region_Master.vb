@@ -24,11 +24,9 @@ Public Class frm_Region_Master
         RS_Region_Duplicate = New ADODB.Recordset
         RS_Region_Duplicate.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         ' Any matching row counts as a duplicate.
-        If RS_Region_Duplicate.EOF = False Then
-            Return True
-        Else
-            Return False
-        End If
+        Dim Found As Boolean = (RS_Region_Duplicate.EOF = False)
+        RS_Region_Duplicate.Close()
+        Return Found
     End Function
     Private Sub cmdSaveUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveUpdate.Click
         ' Code and name are required, while remarks may be left empty.
@@ -97,8 +95,8 @@ Public Class frm_Region_Master
         txtRegionCode.BackColor = Color.WhiteSmoke
     End Sub
     Private Sub txtRegionCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRegionCode.KeyPress
-        ' Keys outside the 47 to 57 range are swallowed.
-        If Asc(e.KeyChar) < 47 Or Asc(e.KeyChar) > 57 Then
+        ' Keys outside the 48 to 57 range are swallowed.
+        If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             ' Backspace (8) lies outside that range, so it is let through or the box could not be
             ' edited.
             If Asc(e.KeyChar) = 8 Then Exit Sub
@@ -110,6 +108,7 @@ Public Class frm_Region_Master
         sQry = "Select * From Master_Region Where Region_Code='" & Replace(txtRegionCode.Text, "'", "''") & "'"
         ' When Company_Type is True, the lookup matches only the row with Region_Id 1.
         If Company_Type = True Then sQry = sQry & " And Region_Id=1"
+        If RS_Region_Temp IsNot Nothing AndAlso RS_Region_Temp.State = ADODB.ObjectStateEnum.adStateOpen Then RS_Region_Temp.Close()
         RS_Region_Temp = New ADODB.Recordset
         RS_Region_Temp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If RS_Region_Temp.EOF = False Then
@@ -119,7 +118,7 @@ Public Class frm_Region_Master
                 Region_Id = RS_Region_Temp.Fields("Region_Id").Value
                 txtRegionCode.Text = RS_Region_Temp.Fields("Region_Code").Value
                 txtRegionName.Text = RS_Region_Temp.Fields("Region_Name").Value
-                txtRemarks.Text = RS_Region_Temp.Fields("Region_Remarks").Value
+                txtRemarks.Text = RS_Region_Temp.Fields("Region_Remarks").Value.ToString
                 cmdSaveUpdate.Text = "&Update"
                 ActionType = True
             Else
@@ -140,16 +139,17 @@ Public Class frm_Region_Master
     End Sub
     Private Sub Fill_Region_Information()
         sQry = "Select * From Master_Region Where Region_ID=" & Global_Return_Value
-        Region_Id = Global_Return_Value
         RS_Region_Temp = New ADODB.Recordset
         RS_Region_Temp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If RS_Region_Temp.EOF = False Then
+            Region_Id = Global_Return_Value
             txtRegionCode.Text = RS_Region_Temp.Fields("Region_Code").Value.ToString
             txtRegionName.Text = RS_Region_Temp.Fields("Region_Name").Value.ToString
             txtRemarks.Text = RS_Region_Temp.Fields("Region_Remarks").Value.ToString
             cmdSaveUpdate.Text = "&Update"
             ActionType = True
         End If
+        RS_Region_Temp.Close()
     End Sub
 
     Private Sub txtRegionCode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRegionCode.TextChanged
