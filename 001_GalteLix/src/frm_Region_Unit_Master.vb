@@ -26,6 +26,7 @@ Public Class frm_Region_Unit_Master
             sQry = sQry & " " & Cond
         End If
 
+        If RS_Region_Duplicate IsNot Nothing AndAlso RS_Region_Duplicate.State = ADODB.ObjectStateEnum.adStateOpen Then RS_Region_Duplicate.Close()
         RS_Region_Duplicate = New ADODB.Recordset
         RS_Region_Duplicate.Open(sQry, ConName, 1, 2)
         If Not RS_Region_Duplicate.EOF Then
@@ -118,11 +119,12 @@ Public Class frm_Region_Unit_Master
     Private Sub ResetForm()
         FDateFrom = ""
         FDateTo = ""
-        ' FDateTo is built here but only DateFrom is assigned. The string becomes 1 April only
+        ' FDateFrom and FDateTo are built here and assigned to both pickers. The string becomes 1 April only
         ' under a day/month culture.
         FDateFrom = "01/04/" & Year(Date.Now())
         FDateTo = "31/03/" & Year(Date.Now().AddYears(1))
         DateFrom.Value = FDateFrom
+        DateTo.Value = FDateTo
         ' Flag_Unit_List stays False while the fields and the city list are refilled.
         Flag_Unit_List = False
         Unit_Id = 0
@@ -183,17 +185,23 @@ Public Class frm_Region_Unit_Master
             sQry &= " And Unit_Id=1"
         End If
 
+        If RS_Region_Temp IsNot Nothing AndAlso RS_Region_Temp.State = ADODB.ObjectStateEnum.adStateOpen Then RS_Region_Temp.Close()
         RS_Region_Temp = New ADODB.Recordset
         RS_Region_Temp.Open(sQry, ConName, 1, 2)
         If Not RS_Region_Temp.EOF Then
-            ' Yes switches to update mode for the found row. Only the code, name, remarks and
-            ' region are loaded. The address, city and dates keep whatever the form already holds.
+            ' Yes switches to update mode for the found row and loads its code, name, remarks,
+            ' region, address, city and dates.
             If MsgBox("Unit Code Already Exists,Want To Modify", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Unit_Id = RS_Region_Temp.Fields("Unit_Id").Value
                 txtUnitCode.Text = RS_Region_Temp.Fields("Unit_Code").Value.ToString
                 txtUnitName.Text = RS_Region_Temp.Fields("Unit_Name").Value.ToString
                 txtRemarks.Text = RS_Region_Temp.Fields("Unit_Remarks").Value.ToString
                 cmbRegion.SelectedValue = RS_Region_Temp.Fields("Unit_Region_ID").Value.ToString
+                txtAddress1.Text = IIf(IsDBNull(RS_Region_Temp.Fields("Address1").Value), "", RS_Region_Temp.Fields("Address1").Value)
+                txtAddress2.Text = IIf(IsDBNull(RS_Region_Temp.Fields("Address2").Value), "", RS_Region_Temp.Fields("Address2").Value)
+                cmbCity.SelectedValue = IIf(IsDBNull(RS_Region_Temp.Fields("CityID").Value), 0, RS_Region_Temp.Fields("CityID").Value)
+                DateFrom.Value = IIf(IsDBNull(RS_Region_Temp.Fields("DateFrom").Value), Date.Now, RS_Region_Temp.Fields("DateFrom").Value)
+                DateTo.Value = IIf(IsDBNull(RS_Region_Temp.Fields("DateTo").Value), Date.Now, RS_Region_Temp.Fields("DateTo").Value)
                 cmdSaveUpdate.Text = "&Update"
                 ActionType = True
             Else
@@ -203,15 +211,16 @@ Public Class frm_Region_Unit_Master
         End If
     End Sub
     Private Sub Fill_Unit_Information()
-        Unit_Id = Global_Return_Value
         sQry = "Select Unit_Id,Unit_Code,Unit_Name,Region_Name,Unit_Remarks,Address1,Address2,CityID,DateFrom,DateTo From Master_Region_Unit "
         ' The inner join means a unit whose region row is missing is not loaded, and the form
         ' keeps its current mode.
-        sQry &= " Inner Join Master_Region On  Master_Region.Region_ID=Master_Region_Unit.Unit_Region_ID Where Unit_Id=" & Unit_Id
+        sQry &= " Inner Join Master_Region On  Master_Region.Region_ID=Master_Region_Unit.Unit_Region_ID Where Unit_Id=" & Global_Return_Value
+        If RS_Region_Temp IsNot Nothing AndAlso RS_Region_Temp.State = ADODB.ObjectStateEnum.adStateOpen Then RS_Region_Temp.Close()
         RS_Region_Temp = Nothing
         RS_Region_Temp = New ADODB.Recordset
         RS_Region_Temp.Open(sQry, ConName, 1, 2)
         If Not RS_Region_Temp.EOF Then
+            Unit_Id = Global_Return_Value
             txtUnitCode.Text = RS_Region_Temp.Fields("Unit_Code").Value
             txtUnitName.Text = RS_Region_Temp.Fields("Unit_Name").Value
             cmbRegion.Text = RS_Region_Temp.Fields("Region_Name").Value

@@ -50,7 +50,7 @@ Public Class MasterTests
                  main.UnitMaster.PerformClick()
                  Dim form = Program.My.MyProject.Forms.frm_Region_Unit_Master
                  form.cmdSaveUpdate.PerformClick()
-                 Assert.Equal("Please Select Proper Financial Year", Messages.Last())
+                 Assert.Equal("Please Enter Unit Code", Messages.Last())
                  Raise(form, "DateFrom_LostFocus")
                  form.cmdSaveUpdate.PerformClick()
                  Assert.Equal("Please Enter Unit Code", Messages.Last())
