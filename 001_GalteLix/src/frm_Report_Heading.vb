@@ -6,16 +6,23 @@ Public Class frm_Report_Heading
     Private Sub cmdSaveUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveUpdate.Click
         'Delete From ReportHeading
         sQry = "Delete From ReportHeading"
-        ' The table is emptied before the insert so that it holds one heading row at most, and
-        ' both loaders read only the first row.
-        ConName.Execute(sQry)
-        sQry = "Insert Into ReportHeading Values (?,?,?)"
-        Dim cmdInsert As New ADODB.Command
-        cmdInsert.ActiveConnection = ConName
-        cmdInsert.CommandText = sQry
-        ' The values are bound by position, in the table's column order. Concatenating with ""
-        ' turns an empty cell into an empty string.
-        cmdInsert.Execute(, New Object() {"" & SearchGrid(1, 0).Value, "" & SearchGrid(1, 1).Value, "" & SearchGrid(1, 2).Value})
+        ConName.BeginTrans()
+        Try
+            ' The table is emptied before the insert so that it holds one heading row at most, and
+            ' both loaders read only the first row.
+            ConName.Execute(sQry)
+            sQry = "Insert Into ReportHeading Values (?,?,?)"
+            Dim cmdInsert As New ADODB.Command
+            cmdInsert.ActiveConnection = ConName
+            cmdInsert.CommandText = sQry
+            ' The values are bound by position, in the table's column order. Concatenating with ""
+            ' turns an empty cell into an empty string.
+            cmdInsert.Execute(, New Object() {"" & SearchGrid(1, 0).Value, "" & SearchGrid(1, 1).Value, "" & SearchGrid(1, 2).Value})
+            ConName.CommitTrans()
+        Catch
+            ConName.RollbackTrans()
+            Throw
+        End Try
         MsgBox("Report Heading Saved Successfully", MsgBoxStyle.Information)
         Fill_Heading()
         ' This refreshes the shared Heading1-3 values so that reports use the new text without
@@ -26,7 +33,9 @@ Public Class frm_Report_Heading
         Me.Dispose()
     End Sub
     Private Sub cmdClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear.Click
-        SearchGrid.RowCount = 1
+        For iRow As Integer = 0 To 2
+            SearchGrid(1, iRow).Value = ""
+        Next
     End Sub
     Private Sub frm_Report_Heading_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Fill_Heading()
@@ -48,6 +57,7 @@ Public Class frm_Report_Heading
             SearchGrid(1, 1).Value = rsTemp.Fields("Heading2").Value.ToString
             SearchGrid(1, 2).Value = rsTemp.Fields("Heading3").Value.ToString
         End If
+        rsTemp.Close()
         'Report Heading End
     End Sub
     Private Sub Set_Report_Heading()
@@ -63,5 +73,6 @@ Public Class frm_Report_Heading
             Heading2 = ""
             Heading3 = ""
         End If
+        rsTemp.Close()
     End Sub
 End Class

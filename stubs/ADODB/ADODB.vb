@@ -82,6 +82,19 @@ Public Class Connection
         m_Db = Nothing
     End Sub
 
+    ' A transaction is begun, committed or rolled back by its T-SQL statement, which SQLite takes as well.
+    Public Sub BeginTrans()
+        Execute("BEGIN TRANSACTION")
+    End Sub
+
+    Public Sub CommitTrans()
+        Execute("COMMIT TRANSACTION")
+    End Sub
+
+    Public Sub RollbackTrans()
+        Execute("ROLLBACK TRANSACTION")
+    End Sub
+
     Public Function Execute(ByVal CommandText As String) As Recordset
         Using cmd = CreateCommand(CommandText)
             cmd.ExecuteNonQuery()
