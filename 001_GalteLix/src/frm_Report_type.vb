@@ -124,7 +124,7 @@ Public Class frm_Report_Type
 
                 Common_Variable.Cmd = New SqlCommand(Common_Variable.sQry, Common_Variable.ConnectionName)
 
-                GalteLix.Text = Common_Variable.Global_Unit_Name & " ( " & Common_Variable.Cmd.ExecuteScalar().ToString() & " )" & "   Working Date:- " & Common_Variable.Global_Working_Date
+                GalteLix.Text = Common_Variable.Global_Unit_Name & " ( " & Convert.ToString(Common_Variable.Cmd.ExecuteScalar()) & " )" & "   Working Date:- " & Common_Variable.Global_Working_Date
 
             Else
                 Common_Variable.Global_Unit_Name = ""
