@@ -30,10 +30,15 @@ Public Class frm_Search_Information
         If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Then
         Else
             Timer1.Enabled = True
-            ' KeyCode.ToString gives the key's enum name, such as "A" for the A key.
-            Search_Value = Search_Value + e.KeyCode.ToString
-            findDataGridRow(Search_Value.ToUpper)
+            ' The typed character itself is appended in SearchGrid_KeyPress.
         End If
+    End Sub
+
+    Private Sub SearchGrid_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SearchGrid.KeyPress
+        If Char.IsControl(e.KeyChar) Then Exit Sub
+        Timer1.Enabled = True
+        Search_Value = Search_Value + e.KeyChar
+        findDataGridRow(Search_Value.ToUpper)
     End Sub
     Private Sub scrollGrid()
 
@@ -170,6 +175,7 @@ Public Class frm_Search_Information
                 End If
             Next
         End If
+        Con.Close()
     End Sub
 
     Private Sub txtEnterText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEnterText.TextChanged
