@@ -93,6 +93,7 @@ Public Class frm_Search_Voucher
         sQry = sQry & " From HeadMaster Inner Join Voucher_Entry On HeadMaster.HeadID=Voucher_entry.Voucher_Account_ID "
 
         If Me.cmbSearch.Text = "Voucher_Date" Then
+            If txtEnterText.Text = "" Then Call Add_Columns_To_ListView() : Return
             ' Text that DateValue cannot parse raises an error, which jumps to L0 and shows the
             ' dd/MM/yyyy hint.
             If IsDate(DateValue(Me.txtEnterText.Text)) Then
@@ -302,14 +303,14 @@ L0:
             ' hTime is not zero-padded: 9:05 is stored as "9:5". The copy runs before the delete
             ' so the rows still exist.
             sQry = "insert into History select Voucher_Entry.*,'" & Replace(gUserName, "'", "''") & "','" & Format(Now.Date, "yyyy/MM/dd") & "','" & Now.Hour & ":" & Now.Minute & "','D' From Voucher_Entry "
-            sQry = sQry & " Where Voucher_No=" & Voucher_No & " And Voucher_Date='" & Format(Voucher_Date, "MM/dd/yyyy") & "'"
-            sQry = sQry & " And Voucher_Type1='" & Mid(Voucher_Type, 1, 1) & "'"
+            sQry = sQry & " Where Voucher_No=" & Voucher_No & " and vNo1='" & Replace(VNO1, "'", "''") & "' And Voucher_Date='" & Format(Voucher_Date, "MM/dd/yyyy") & "'"
+            sQry = sQry & " And Voucher_Type1='" & IIf(Mid(Voucher_Type, 1, 1) = "D", "S", Mid(Voucher_Type, 1, 1)) & "'"
             sQry = sQry & " And Voucher_Unit_Id=" & Current_Unit_ID
             ConName.Execute(sQry)
             'Delete Main
             sQry = "Delete From Voucher_Entry "
             sQry = sQry & " Where Voucher_No=" & Voucher_No & " and vNo1='" & Replace(VNO1, "'", "''") & "' And Voucher_Date='" & Format(Voucher_Date, "MM/dd/yyyy") & "'"
-            sQry = sQry & " And Voucher_Type1='" & Mid(Voucher_Type, 1, 1) & "'"
+            sQry = sQry & " And Voucher_Type1='" & IIf(Mid(Voucher_Type, 1, 1) = "D", "S", Mid(Voucher_Type, 1, 1)) & "'"
             sQry = sQry & " And Voucher_Unit_Id=" & Current_Unit_ID
 
             ConName.Execute(sQry)
