@@ -23,6 +23,7 @@ Public Class frm_State_Master
         Else
             CheckDuplicateValue = False
         End If
+        RS_State_Duplicate.Close()
     End Function
     Private Sub cmdSaveUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveUpdate.Click
         If Trim(txtStateCode.Text) = "" Then
@@ -155,6 +156,7 @@ Public Class frm_State_Master
             cmdSaveUpdate.Text = "&Update"
             ActionType = True
         End If
+        RS_State_Temp.Close()
     End Sub
     Private Sub Fill_State_List()
 
@@ -177,6 +179,7 @@ Public Class frm_State_Master
         cmdSaveUpdate.Text = "&Update"
         ActionType = True
 EventExitSub:
+        RS_State_List.Close()
     End Sub
 
     Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
