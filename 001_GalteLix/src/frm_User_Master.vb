@@ -19,6 +19,7 @@ Public Class frm_User_Master
 
     Private Sub ReSetform()
 
+        If ConnectionName IsNot Nothing Then ConnectionName.Close()
         ConnectionName = New SqlClient.SqlConnection(Global_DataSet_Connection)
         ConnectionName.Open()
 
@@ -193,7 +194,7 @@ Public Class frm_User_Master
         sQry = sQry & " " & Cond
         DS_Common = New DataSet
         ADP = New SqlClient.SqlDataAdapter(sQry, ConnectionName)
-        ADP.SelectCommand.Parameters.AddWithValue("@UserName", txtUserName.Text)
+        ADP.SelectCommand.Parameters.AddWithValue("@UserName", Trim(txtUserName.Text))
         ADP.Fill(DS_Common)
 
         If DS_Common.Tables(0).Rows.Count > 0 Then Return True Else Return False
