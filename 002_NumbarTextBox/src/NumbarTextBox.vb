@@ -133,9 +133,8 @@ Public Class NumbarTextBox
     Private Sub txtNumbar_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNumbar.KeyPress
         e.Handled = True
         ' MaxLength here is this control's own property, not the inner TextBox's. Left at its
-        ' default of 0, every digit is rejected and only backspace and an allowed leading minus
-        ' get through.
-        If Len(Trim(txtNumbar.Text)) >= MaxLength Then
+        ' default of 0, no length limit applies.
+        If MaxLength > 0 And Len(Trim(txtNumbar.Text)) >= MaxLength Then
             e.Handled = True
         Else
             e.Handled = False
@@ -176,8 +175,8 @@ Public Class NumbarTextBox
         ' 5, "123" plus "." gives MaxLength 5, so "123.4" fits.
         If AllowDecimal = "1" Then
             maxi = txtNumbar.TextLength
-            If txtNumbar.Text = "" Then
-                ' An empty box restores the limit captured at Load, undoing any earlier widening
+            If txtNumbar.Text.IndexOf(".") < 0 Then
+                ' A box without a point restores the limit captured at Load, undoing any earlier widening
                 ' for a decimal point.
                 MaxLength = max
             End If
@@ -198,7 +197,7 @@ Public Class NumbarTextBox
         ' MaxLength becomes 6, so only "1234.5" fits.
         If AllowDecimal = "2" Then
             longi = txtNumbar.TextLength
-            If txtNumbar.Text = "" Then
+            If txtNumbar.Text.IndexOf(".") < 0 Then
                 MaxLength = max
             End If
             If (ui = 46 And txtNumbar.Text.IndexOf(".") < 0 And Not longi = MaxLength) Then
@@ -223,7 +222,7 @@ Public Class NumbarTextBox
         ' decimal places fit.
         If AllowDecimal.ToString.Trim = "3" Then
             idx = txtNumbar.TextLength
-            If txtNumbar.Text = "" Then
+            If txtNumbar.Text.IndexOf(".") < 0 Then
                 MaxLength = max
             End If
             If (ui = 46 And txtNumbar.Text.IndexOf(".") < 0 And Not idx = MaxLength) Then
