@@ -167,9 +167,9 @@ Public Class frm_City_Master
 
     Private Sub txtCityCode_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCityCode.KeyPress
 
-        ' Only character codes 47 to 57 and backspace (8) reach the box; any other key is
+        ' Only character codes 48 to 57 and backspace (8) reach the box; any other key is
         ' swallowed by setting Handled.
-        If Asc(e.KeyChar) < 47 Or Asc(e.KeyChar) > 57 Then
+        If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
             If Asc(e.KeyChar) = 8 Then Exit Sub
             e.Handled = True
         End If

@@ -121,9 +121,9 @@ Public Class frm_State_Master
     End Sub
 
     Private Sub txtCountryCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStateCode.KeyPress
-        ' Only character codes 47 to 57 and backspace (8) get through; every other key press is
+        ' Only character codes 48 to 57 and backspace (8) get through; every other key press is
         ' swallowed.
-        If ((Asc(e.KeyChar) < 47) Or (Asc(e.KeyChar) > 57)) Then
+        If ((Asc(e.KeyChar) < 48) Or (Asc(e.KeyChar) > 57)) Then
             If Asc(e.KeyChar) = 8 Then
                 Exit Sub
             End If
