@@ -121,8 +121,8 @@ Public Class frm_Region_Unit_Master
         FDateTo = ""
         ' FDateFrom and FDateTo are built here and assigned to both pickers. The string becomes 1 April only
         ' under a day/month culture.
-        FDateFrom = "01/04/" & Year(Date.Now())
-        FDateTo = "31/03/" & Year(Date.Now().AddYears(1))
+        FDateFrom = "01/04/" & Year(Date.Now().AddMonths(-3))
+        FDateTo = "31/03/" & Year(Date.Now().AddMonths(9))
         DateFrom.Value = FDateFrom
         DateTo.Value = FDateTo
         ' Flag_Unit_List stays False while the fields and the city list are refilled.
