@@ -294,7 +294,7 @@ Module Common_Variable
         Dim CurPage As Integer = 1
         Dim y1 As Integer
 
-        Fname = "c:\Voucher.txt"
+        Fname = IO.Path.Combine(IO.Path.GetTempPath(), "Voucher.txt")
         pStr(CurPage, 1, Chr(27) & "CH", "Yes", "O", Fname)
         CurPage = CurPage + 1
         pStr(CurPage, 1, Heading1, "Yes")

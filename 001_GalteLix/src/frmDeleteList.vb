@@ -111,7 +111,7 @@ Public Class frmDeleteList
         End If
     End Sub
     Private Sub dosRpt()
-        Fname = "c:\DeleteHistory.txt"
+        Fname = IO.Path.Combine(IO.Path.GetTempPath(), "DeleteHistory.txt")
         Dim row As Integer = 1
         Call pStr(row, 1, Chr(27) & "CH", "Yes", "O", Fname)
         row = row + 1

@@ -419,7 +419,7 @@ Public Class frmPerfRpt
 
     Private Sub dosRpt()
         Dim RowNo As Integer = 0
-        Dim Filename As String = "c:\performance.txt"
+        Dim Filename As String = IO.Path.Combine(IO.Path.GetTempPath(), "performance.txt")
         Dim J As Integer
         Dim ctr As Integer
         ctr = 1

@@ -69,7 +69,7 @@ Public Class frmWorkingStatus
         End If
     End Sub
     Private Sub dosRpt()
-        Fname = "c:\WorkStatus.txt"
+        Fname = IO.Path.Combine(IO.Path.GetTempPath(), "WorkStatus.txt")
         Dim PN As Integer
         PN = 1
         Call pStr(PN, 1, Chr(27) + "CH", "Yes", "O", Fname)

@@ -3,11 +3,9 @@
 # GalteLix.exe with a line "Type FILE > PRN" (or "Type FILE >\\server\printer") and starts Print.bat, which on
 # Linux is this file. It carries out that line: FILE's text is appended to the spool file Spool/<target>.txt
 # beside the program (Spool/PRN.txt, or Spool/server_printer.txt), where what would have been printed can be read.
-# A drive path such as c:\Voucher.txt is read from the folder named c: in the working folder.
 here=$(cd "$(dirname "$0")" && pwd)
 line=$(tr -d '\r' < "$here/Print.Bat" | grep -i '^Type ' | head -n 1)
 file=$(printf '%s\n' "$line" | sed -e 's/^[Tt][Yy][Pp][Ee] *//' -e 's/ *>.*$//' | tr '\\' '/')
 target=$(printf '%s\n' "$line" | sed -e 's/^[^>]*> *//' -e 's/ *$//' -e 's/^[\\\/]*//' | tr '\\/:' '___')
-case "$file" in [A-Za-z]:/*) file="$(printf '%s' "$file" | cut -c1 | tr 'A-Z' 'a-z'):${file#??}" ;; esac
 mkdir -p "$here/Spool"
 cat "$file" >> "$here/Spool/${target:-PRN}.txt"
