@@ -35,6 +35,7 @@ Public Class LoginTests
                  SetUpUnit(login)
                  Assert.Equal("SetUp Completed", Messages.Last())
                  Assert.Equal("Main Hotel", Scalar("Select Unit_Name From Master_Region_Unit Where Unit_Code='101'"))
+                 Assert.Equal("1", Scalar("Select Region_Code From Master_Region Where Region_Name='North'"))
                  Assert.Equal("Region", Scalar("Select SetupType From CompanyType"))
                  Assert.Equal(1, CInt(Scalar("Select Count(*) From Master_Parameter Where Unit_ID=1")))
                  Assert.True(login.GroupBox1.Visible)

@@ -29,8 +29,7 @@ Public Class MasterTests
                  form.cmdSaveUpdate.PerformClick()
                  Assert.Equal("Region Information Updated Successfully", Messages.Last())
                  Assert.Equal(1, CInt(Scalar("Select Count(*) From Master_Region Where Region_Name='South Coast'")))
-                 ' At a head office an existing code offers region 1 (the set-up's, whose code it stored with a
-                 ' leading space until changed here) for changing.
+                 ' At a head office an existing code offers region 1 (the set-up's) for changing.
                  PickInSearch("North")
                  form.cmdSearch.PerformClick()
                  form.txtRegionCode.Text = "1"
@@ -162,6 +161,12 @@ Public Class MasterTests
                  form.txtGroupName.Text = "OTHER DEPOSIT"
                  form.cmdSave.PerformClick()
                  Assert.Equal("Group Code Already Exists", Messages.Last())
+                 ' A head with neither Leave Open nor Linked To ticked is saved with the chosen link.
+                 form.txtCode2.Text = "002"
+                 form.chkOpen.Checked = False
+                 form.chkLinkedTo.Checked = False
+                 form.cmdSave.PerformClick()
+                 Assert.Equal("Information Saved Successfully", Messages.Last())
                  ' The group has the ledger under it.
                  Dim grid = form.AccountGrid
                  form.cmbGroupType.SelectedValue = "2"
@@ -198,6 +203,12 @@ Public Class MasterTests
                  Assert.Equal("41.3.000.0.00", ledger("AccountMainCode"))
                  Assert.Equal("S", ledger("AccountType"))
                  Assert.Equal(2500D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where AccountID=" & ledger("HeadID").ToString)))
+                 ' A second ledger without a manual code is no duplicate of the first.
+                 form.cmbUnderGroup.SelectedValue = "3O"
+                 Raise(form, "cmbUnderGroup_Leave")
+                 form.txtAccountName.Text = "CANARA BANK"
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Account Information Saved Successfully", Messages.Last())
                  form.cmbUnderGroup.SelectedValue = "3O"
                  Raise(form, "cmbUnderGroup_Leave")
                  form.cmdSaveUpdate.PerformClick()

@@ -17,6 +17,11 @@ Public Class UtilityTests
                  Assert.Equal("GALTE HOTELS", Scalar("Select Heading1 From ReportHeading"))
                  Assert.Equal("GALTE HOTELS", Program.Common_Variable.Heading1)
                  Assert.Equal("Main Road", Program.Common_Variable.Heading2)
+                 ' Reset empties the three headings, which then save.
+                 form.cmdClear.PerformClick()
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("Report Heading Saved Successfully", Messages.Last())
+                 Assert.Equal("", Program.Common_Variable.Heading1)
              End Sub)
     End Sub
 
@@ -109,6 +114,12 @@ Public Class UtilityTests
                  access.Close()
                  form.cmdView.PerformClick()
                  Assert.Equal("Data already exported for the specified period", Messages.Last())
+                 ' So is a range that lies inside the exported period.
+                 form.DateFrom.Value = form.DateFrom.Value.AddDays(1)
+                 form.dtpTo.Value = form.dtpTo.Value.AddDays(-1)
+                 Messages.Clear()
+                 form.cmdView.PerformClick()
+                 Assert.Equal("Data already exported for the specified period", Messages.Single())
                  ' Import puts a deleted voucher back; a line whose head is unknown here is listed instead.
                  Dim day = CDate(Scalar("Select Voucher_Date From Voucher_Entry Where Narration='room sales'"))
                  Scalar("Delete From Voucher_Entry Where Narration='room sales'")
@@ -184,12 +195,17 @@ Public Class UtilityTests
                  Scalar("Insert Into HeadMaster (HeadID, HeadName, HeadType, ParentID, GroupType, CombinedCode, AccountType, UnitID, LedgerType) Values (9, 'RAVI', 'Reference', 2, 'S', 'E00001', 'R', 1, 'R')")
                  Scalar("Insert Into Voucher_Entry (Voucher_Id, Voucher_No, Voucher_Sr_No, Voucher_Type, Voucher_Date, Voucher_Account_Id, Voucher_Amount, Voucher_Amount_Type, Voucher_Unit_ID, Voucher_Account_Code, ReferenceID, Voucher_Type1, VNo1) " &
                         "Values (1, 1, 1, 'J', '" & Format(Program.Common_Variable.FYearDateFrom.AddMonths(-2), "MM/dd/yyyy") & "', 4, 150, 'D', 1, '41.3.001.0.00', 9, 'J', '')")
+                 ' A head left in credit keeps its credit side.
+                 Scalar("Insert Into HeadMaster (HeadID, HeadName, HeadType, ParentID, GroupType, CombinedCode, AccountType, UnitID, LedgerType) Values (10, 'SITA', 'Reference', 2, 'S', 'E00002', 'R', 1, 'R')")
+                 Scalar("Insert Into Voucher_Entry (Voucher_Id, Voucher_No, Voucher_Sr_No, Voucher_Type, Voucher_Date, Voucher_Account_Id, Voucher_Amount, Voucher_Amount_Type, Voucher_Unit_ID, Voucher_Account_Code, ReferenceID, Voucher_Type1, VNo1) " &
+                        "Values (2, 1, 2, 'J', '" & Format(Program.Common_Variable.FYearDateFrom.AddMonths(-2), "MM/dd/yyyy") & "', 4, 80, 'C', 1, '41.3.001.0.00', 10, 'J', '')")
                  main.BalanceTransferReferenceToolStripMenuItem.PerformClick()
                  Dim form = Program.My.MyProject.Forms.frmBalancTrnsReference
                  form.btnView.PerformClick()
                  form.btnSelectall.PerformClick()
                  form.btnTransfer.PerformClick()
                  Assert.Equal(150D, Math.Abs(CDec(Scalar("Select OBalance From UnitOpeningBalance Where AccountID=9 And FYear='" & Program.Common_Variable.FinacialYear & "'"))))
+                 Assert.Equal(-80D, CDec(Scalar("Select OBalance From UnitOpeningBalance Where AccountID=10 And FYear='" & Program.Common_Variable.FinacialYear & "'")))
              End Sub)
     End Sub
 End Class

@@ -114,6 +114,8 @@ Public Class VoucherTests
                  Assert.Equal("Voucher Saved Successfully", Messages.Last())
                  Assert.Equal(3, CInt(Scalar("Select Count(*) From Voucher_Entry Where Voucher_Type='J' And Voucher_Type1='J'")))
                  Assert.Equal(300D, CDec(Scalar("Select Sum(Voucher_Amount) From Voucher_Entry Where Voucher_Amount_Type='C'")))
+                 ' The bank took the debit, so its balance is in debit.
+                 Assert.Equal("300 ( Dr. ) ", form.Label14.Text)
              End Sub)
     End Sub
 
