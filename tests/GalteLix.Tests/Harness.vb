@@ -103,7 +103,7 @@ Public Module Harness
         If m_Server Is Nothing Then
             Dim data = Path.Combine(Path.GetTempPath(), "galtelix-tests-" & Process.GetCurrentProcess().Id)
             If Directory.Exists(data) Then Directory.Delete(data, True)
-            Dim script = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "001_GalteLix", "src", "Database", "GalteLix.sql")
+            Dim script = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "GalteLix", "src", "Database", "GalteLix.sql")
             m_Server = New SqlServer.TdsServer(0, data, script)
         End If
         CloseAll()
