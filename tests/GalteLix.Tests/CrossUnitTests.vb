@@ -1,6 +1,6 @@
 Imports Program = GalteLix
 
-''' <summary>Statements across units, lists and checks (jobs R10-R15, U4, U14, U15).</summary>
+''' <summary>Statements across units, lists and checks.</summary>
 Public Class CrossUnitTests
     ''' <summary>The books of ReportTests for unit 1, and a second unit, Lake Hotel, with 400 of room sales.</summary>
     Private Shared Function StartWithTwoUnits() As Program.GalteLix
@@ -13,7 +13,7 @@ Public Class CrossUnitTests
         Return main
     End Function
 
-    ''' <summary>R10: the performance report gives each unit its room sales, on the Laser and Dot Matrix paths.</summary>
+    ''' <summary>The performance report gives each unit its room sales, on the Laser and Dot Matrix paths.</summary>
     <Fact>
     Public Sub PerformanceReportPerUnit()
         OnUi(Sub()
@@ -38,7 +38,7 @@ Public Class CrossUnitTests
              End Sub)
     End Sub
 
-    ''' <summary>R11: a head-wise income statement needs a head; with ROOM SALES it gives one row per unit; the assets statement gives cash and bank.</summary>
+    ''' <summary>A head-wise income statement needs a head; with ROOM SALES it gives one row per unit; the assets statement gives cash and bank.</summary>
     <Fact>
     Public Sub HeadWiseStatementPerUnit()
         OnUi(Sub()
@@ -67,7 +67,7 @@ Public Class CrossUnitTests
              End Sub)
     End Sub
 
-    ''' <summary>R12: the income and expenditure statement gives each unit its lodging income and prints.</summary>
+    ''' <summary>The income and expenditure statement gives each unit its lodging income and prints.</summary>
     <Fact>
     Public Sub IncomeExpenditurePerUnit()
         OnUi(Sub()
@@ -87,7 +87,7 @@ Public Class CrossUnitTests
              End Sub)
     End Sub
 
-    ''' <summary>R13: the working status lists each unit with its working date, and prints.</summary>
+    ''' <summary>The working status lists each unit with its working date, and prints.</summary>
     <Fact>
     Public Sub WorkingStatusListsEachUnit()
         OnUi(Sub()
@@ -105,7 +105,7 @@ Public Class CrossUnitTests
              End Sub)
     End Sub
 
-    ''' <summary>R14 and U14: a deleted payment and a changed receipt show in the deleted list and the voucher history.</summary>
+    ''' <summary>A deleted payment and a changed receipt show in the deleted list and the voucher history.</summary>
     <Fact>
     Public Sub DeletedListAndHistoryShowTheChanges()
         OnUi(Sub()
@@ -127,7 +127,7 @@ Public Class CrossUnitTests
              End Sub)
     End Sub
 
-    ''' <summary>R15: the reference head list of a link lists its heads and prints.</summary>
+    ''' <summary>The reference head list of a link lists its heads and prints.</summary>
     <Fact>
     Public Sub ReferenceHeadListListsTheLinksHeads()
         OnUi(Sub()
@@ -142,7 +142,7 @@ Public Class CrossUnitTests
              End Sub)
     End Sub
 
-    ''' <summary>U4: the account list prints the chart of accounts.</summary>
+    ''' <summary>The account list prints the chart of accounts.</summary>
     <Fact>
     Public Sub AccountListPrintsTheChart()
         OnUi(Sub()
@@ -156,7 +156,7 @@ Public Class CrossUnitTests
              End Sub)
     End Sub
 
-    ''' <summary>U15: auditing finds a journal whose debits and credits differ.</summary>
+    ''' <summary>Auditing finds a journal whose debits and credits differ.</summary>
     <Fact>
     Public Sub AuditingFindsAnUnbalancedJournal()
         OnUi(Sub()

@@ -1,6 +1,6 @@
 Imports Program = GalteLix
 
-''' <summary>Daily Sale Updation (job V5), with the hotel's outside databases made on the SQL Server stand-in.</summary>
+''' <summary>Daily Sale Updation, with the hotel's outside databases made on the SQL Server stand-in.</summary>
 Public Class DailySaleTests
     Private Shared Sub Run(ByVal database As String, ByVal ParamArray statements() As String)
         Using connection As New SqlClient.SqlConnection("data source=127.0.0.1," & ServerPort & ";initial catalog=" & database & ";user id=sa;password=x")
@@ -48,7 +48,7 @@ Public Class DailySaleTests
         Next
     End Sub
 
-    ''' <summary>V5: the day's sales fill the voucher, Save posts them as type C/S and prints them, and a second run says the sale is in.</summary>
+    ''' <summary>The day's sales fill the voucher, Save posts them as type C/S and prints them, and a second run says the sale is in.</summary>
     <Fact>
     Public Sub DailySaleIsPostedOnce()
         OnUi(Sub()

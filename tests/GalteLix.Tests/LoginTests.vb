@@ -1,9 +1,9 @@
 Imports System.IO
 Imports Program = GalteLix
 
-''' <summary>First run, set-up and login (jobs S1-S3).</summary>
+''' <summary>First run, set-up and login.</summary>
 Public Class LoginTests
-    ''' <summary>S1: with no connection files, frm_DataBaseSetUp writes them; ReSetform reads them back and both connections open.</summary>
+    ''' <summary>With no connection files, frm_DataBaseSetUp writes them; ReSetform reads them back and both connections open.</summary>
     <Fact>
     Public Sub FirstRunWritesTheConnectionFilesThatTheLoginReadsBack()
         OnUi(Sub()
@@ -25,7 +25,7 @@ Public Class LoginTests
              End Sub)
     End Sub
 
-    ''' <summary>S2: the set-up panel saves the unit and region, then the login panel shows.</summary>
+    ''' <summary>The set-up panel saves the unit and region, then the login panel shows.</summary>
     <Fact>
     Public Sub SetUpSavesTheUnitThenShowsTheLogin()
         OnUi(Sub()
@@ -43,7 +43,7 @@ Public Class LoginTests
              End Sub)
     End Sub
 
-    ''' <summary>S3: the administrator logs in; the main window opens with MasterHistory made and the menus of rights A.</summary>
+    ''' <summary>The administrator logs in; the main window opens with MasterHistory made and the menus of rights A.</summary>
     <Fact>
     Public Sub AdministratorLogsInToTheMainWindow()
         OnUi(Sub()

@@ -1,8 +1,8 @@
 Imports Program = GalteLix
 
-''' <summary>Masters (jobs M1-M10), each started from its menu item in the main window.</summary>
+''' <summary>Masters, each started from its menu item in the main window.</summary>
 Public Class MasterTests
-    ''' <summary>M1: a region is saved through Save_Region_Information, found again by its code and changed.</summary>
+    ''' <summary>A region is saved through Save_Region_Information, found again by its code and changed.</summary>
     <Fact>
     Public Sub RegionIsSavedFoundByCodeAndChanged()
         OnUi(Sub()
@@ -41,7 +41,7 @@ Public Class MasterTests
              End Sub)
     End Sub
 
-    ''' <summary>M2: a unit is saved under a region with its financial year dates, and changed.</summary>
+    ''' <summary>A unit is saved under a region with its financial year dates, and changed.</summary>
     <Fact>
     Public Sub UnitIsSavedWithItsYearAndChanged()
         OnUi(Sub()
@@ -75,7 +75,7 @@ Public Class MasterTests
              End Sub)
     End Sub
 
-    ''' <summary>M3-M5: a country, a state in it and a city in that state, each saved and then changed.</summary>
+    ''' <summary>A country, a state in it and a city in that state, each saved and then changed.</summary>
     <Fact>
     Public Sub CountryStateAndCityAreSavedAndChanged()
         OnUi(Sub()
@@ -129,7 +129,7 @@ Public Class MasterTests
              End Sub)
     End Sub
 
-    ''' <summary>M6: a group under CURRENT ASSETS and a ledger under it are saved; the group can't go while it has the ledger; the ledger goes to MasterHistory.</summary>
+    ''' <summary>A group under CURRENT ASSETS and a ledger under it are saved; the group can't go while it has the ledger; the ledger goes to MasterHistory.</summary>
     <Fact>
     Public Sub GroupAndLedgerAreSavedAndOnlyTheEmptyOneDeleted()
         OnUi(Sub()
@@ -186,7 +186,7 @@ Public Class MasterTests
              End Sub)
     End Sub
 
-    ''' <summary>M7: a ledger under an open group gets its generated code and its opening balance for the unit and year, and takes a receipt line.</summary>
+    ''' <summary>A ledger under an open group gets its generated code and its opening balance for the unit and year, and takes a receipt line.</summary>
     <Fact>
     Public Sub LedgerGetsItsCodeAndOpeningBalance()
         OnUi(Sub()
@@ -233,7 +233,7 @@ Public Class MasterTests
              End Sub)
     End Sub
 
-    ''' <summary>M7: a reference head under a link gets the link's letter code, and is deleted into MasterHistory.</summary>
+    ''' <summary>A reference head under a link gets the link's letter code, and is deleted into MasterHistory.</summary>
     <Fact>
     Public Sub ReferenceHeadIsSavedAndDeleted()
         OnUi(Sub()
@@ -257,7 +257,7 @@ Public Class MasterTests
              End Sub)
     End Sub
 
-    ''' <summary>M9: a unit's opening balance for a ledger and year is saved, and read back when they are chosen again.</summary>
+    ''' <summary>A unit's opening balance for a ledger and year is saved, and read back when they are chosen again.</summary>
     <Fact>
     Public Sub UnitOpeningBalanceIsSavedAndReadBack()
         OnUi(Sub()
@@ -284,7 +284,7 @@ Public Class MasterTests
              End Sub)
     End Sub
 
-    ''' <summary>M10: the next financial year is offered, its balances viewed, and Create adds it to FYear and closes the main window.</summary>
+    ''' <summary>The next financial year is offered, its balances viewed, and Create adds it to FYear and closes the main window.</summary>
     <Fact>
     Public Sub NextFinancialYearIsCreated()
         OnUi(Sub()

@@ -1,6 +1,6 @@
 Imports Program = GalteLix
 
-''' <summary>Books and statements (jobs R1-R9), over a small set of vouchers and opening balances.</summary>
+''' <summary>Books and statements, over a small set of vouchers and opening balances.</summary>
 Public Class ReportTests
     ''' <summary>
     ''' Heads for income and expenditure, the unit's cash account, opening balances (cash 1000, bank 5000) and, in the
@@ -52,7 +52,7 @@ Public Class ReportTests
         Return grid.Rows.Cast(Of DataGridViewRow)().SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Convert.ToString(c.Value))).ToList()
     End Function
 
-    ''' <summary>R1: the cash book runs from the opening 1000 through receipts and payments; it prints on both paths.</summary>
+    ''' <summary>The cash book runs from the opening 1000 through receipts and payments; it prints on both paths.</summary>
     <Fact>
     Public Sub CashBookShowsOpeningReceiptsPaymentsAndClosing()
         OnUi(Sub()
@@ -85,7 +85,7 @@ Public Class ReportTests
         Return row.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Convert.ToString(c.Value).Trim()).ToList()
     End Function
 
-    ''' <summary>R2: the day book lists the vouchers of each type, opens one for changing, and prints on Laser and Dot Matrix.</summary>
+    ''' <summary>The day book lists the vouchers of each type, opens one for changing, and prints on Laser and Dot Matrix.</summary>
     <Fact>
     Public Sub DayBookListsEachVoucherType()
         OnUi(Sub()
@@ -121,7 +121,7 @@ Public Class ReportTests
              End Sub)
     End Sub
 
-    ''' <summary>R3: the trial balance of the year's transactions agrees on both sides; with opening balances cash closes at 1500, from any date; it shows and prints a ledger, and prints.</summary>
+    ''' <summary>The trial balance of the year's transactions agrees on both sides; with opening balances cash closes at 1500, from any date; it shows and prints a ledger, and prints.</summary>
     <Fact>
     Public Sub TrialBalanceAgrees()
         OnUi(Sub()
@@ -167,7 +167,7 @@ Public Class ReportTests
              End Sub)
     End Sub
 
-    ''' <summary>R4: the ledger book of the bank runs from its opening 5000 to 4700, and prints on both paths.</summary>
+    ''' <summary>The ledger book of the bank runs from its opening 5000 to 4700, and prints on both paths.</summary>
     <Fact>
     Public Sub LedgerBookRunsTheBalance()
         OnUi(Sub()
@@ -195,7 +195,7 @@ Public Class ReportTests
              End Sub)
     End Sub
 
-    ''' <summary>R5: profit and loss shows the income 700, the expenses 500 and the result 200, prints, and prints its schedules.</summary>
+    ''' <summary>Profit and loss shows the income 700, the expenses 500 and the result 200, prints, and prints its schedules.</summary>
     <Fact>
     Public Sub ProfitAndLossShowsIncomeAndExpense()
         OnUi(Sub()
@@ -217,7 +217,7 @@ Public Class ReportTests
              End Sub)
     End Sub
 
-    ''' <summary>R6: the balance sheet shows the assets and the year's result, in both layouts (portrait, then landscape), and prints each side's schedules.</summary>
+    ''' <summary>The balance sheet shows the assets and the year's result, in both layouts (portrait, then landscape), and prints each side's schedules.</summary>
     <Fact>
     Public Sub BalanceSheetShowsAssetsAndResult()
         OnUi(Sub()
@@ -254,7 +254,7 @@ Public Class ReportTests
              End Sub)
     End Sub
 
-    ''' <summary>R8: journal printing reports the journal's two lines for the year.</summary>
+    ''' <summary>Journal printing reports the journal's two lines for the year.</summary>
     <Fact>
     Public Sub JournalPrintingReportsTheJournal()
         OnUi(Sub()
@@ -269,7 +269,7 @@ Public Class ReportTests
              End Sub)
     End Sub
 
-    ''' <summary>R7: the reference report lists a voucher line made for an employee's reference head, and prints it.</summary>
+    ''' <summary>The reference report lists a voucher line made for an employee's reference head, and prints it.</summary>
     <Fact>
     Public Sub ReferenceReportListsTheEmployeesVoucher()
         OnUi(Sub()
@@ -288,7 +288,7 @@ Public Class ReportTests
              End Sub)
     End Sub
 
-    ''' <summary>R9: the group information of STAFF COST shows its ledger's 500 in the schedule report.</summary>
+    ''' <summary>The group information of STAFF COST shows its ledger's 500 in the schedule report.</summary>
     <Fact>
     Public Sub GroupInformationShowsTheGroupsLedgers()
         OnUi(Sub()

@@ -1,6 +1,6 @@
 Imports Program = GalteLix
 
-''' <summary>Users and their rights (job U1, and the rights and company-type branches of the login).</summary>
+''' <summary>Users and their rights, and the rights and company-type branches of the login.</summary>
 Public Class RightsTests
     ''' <summary>Adds a second unit through the Unit Master.</summary>
     Private Shared Sub AddUnit(ByVal main As Program.GalteLix, ByVal code As String, ByVal name As String)
@@ -13,7 +13,7 @@ Public Class RightsTests
         units.Close()
     End Sub
 
-    ''' <summary>U1: creates a user with those rights for that unit through the User Master.</summary>
+    ''' <summary>Creates a user with those rights for that unit through the User Master.</summary>
     Private Shared Sub AddUser(ByVal main As Program.GalteLix, ByVal name As String, ByVal rights As String, ByVal unit As String)
         main.UserMasterToolStripMenuItem.PerformClick()
         Dim users = Program.My.MyProject.Forms.frm_User_Master
@@ -27,7 +27,7 @@ Public Class RightsTests
         users.Close()
     End Sub
 
-    ''' <summary>U1: users with rights U and D are saved with their units, and each then logs in with the menus of its rights.</summary>
+    ''' <summary>Users with rights U and D are saved with their units, and each then logs in with the menus of its rights.</summary>
     <Fact>
     Public Sub UsersLogInWithTheMenusOfTheirRights()
         OnUi(Sub()

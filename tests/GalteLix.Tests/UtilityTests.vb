@@ -1,9 +1,9 @@
 Imports System.IO
 Imports Program = GalteLix
 
-''' <summary>Utilities (jobs U5-U13).</summary>
+''' <summary>Utilities.</summary>
 Public Class UtilityTests
-    ''' <summary>U5: the report heading is saved and reaches the reports' Heading1-3.</summary>
+    ''' <summary>The report heading is saved and reaches the reports' Heading1-3.</summary>
     <Fact>
     Public Sub ReportHeadingReachesTheReports()
         OnUi(Sub()
@@ -25,7 +25,7 @@ Public Class UtilityTests
              End Sub)
     End Sub
 
-    ''' <summary>U6: the report scope is all regions, one region or one unit.</summary>
+    ''' <summary>The report scope is all regions, one region or one unit.</summary>
     <Fact>
     Public Sub ReportTypeSetsTheScope()
         OnUi(Sub()
@@ -44,7 +44,7 @@ Public Class UtilityTests
              End Sub)
     End Sub
 
-    ''' <summary>U7: the backup writes a copy of the database that holds its rows.</summary>
+    ''' <summary>The backup writes a copy of the database that holds its rows.</summary>
     <Fact>
     Public Sub BackUpWritesTheDatabase()
         OnUi(Sub()
@@ -61,7 +61,7 @@ Public Class UtilityTests
              End Sub)
     End Sub
 
-    ''' <summary>U8: the control form opens only for the right password; it saves the unit's numbering, cash account and working date.</summary>
+    ''' <summary>The control form opens only for the right password; it saves the unit's numbering, cash account and working date.</summary>
     <Fact>
     Public Sub ControlFormSavesTheUnitsParameters()
         OnUi(Sub()
@@ -95,7 +95,7 @@ Public Class UtilityTests
              End Sub)
     End Sub
 
-    ''' <summary>U9/U10: the period's vouchers go to ExportImport.mdb; a period already exported is refused; Import puts them back.</summary>
+    ''' <summary>The period's vouchers go to ExportImport.mdb; a period already exported is refused; Import puts them back.</summary>
     <Fact>
     Public Sub ExportWritesTheVouchersOnce()
         OnUi(Sub()
@@ -138,7 +138,7 @@ Public Class UtilityTests
              End Sub)
     End Sub
 
-    ''' <summary>U11: last year's closing balances, cash in hand included, become this year's openings; only an administrator may transfer.</summary>
+    ''' <summary>Last year's closing balances, cash in hand included, become this year's openings; only an administrator may transfer.</summary>
     <Fact>
     Public Sub BalanceTransferCarriesLastYearsClosing()
         OnUi(Sub()
@@ -161,7 +161,7 @@ Public Class UtilityTests
              End Sub)
     End Sub
 
-    ''' <summary>U13: the password changes only when the old one is right and the new one is typed twice alike.</summary>
+    ''' <summary>The password changes only when the old one is right and the new one is typed twice alike.</summary>
     <Fact>
     Public Sub PasswordChanges()
         OnUi(Sub()
@@ -187,7 +187,7 @@ Public Class UtilityTests
              End Sub)
     End Sub
 
-    ''' <summary>U12: a reference head's closing balance of last year becomes its opening this year.</summary>
+    ''' <summary>A reference head's closing balance of last year becomes its opening this year.</summary>
     <Fact>
     Public Sub ReferenceBalanceTransferCarriesLastYearsClosing()
         OnUi(Sub()

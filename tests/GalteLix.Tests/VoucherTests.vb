@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Program = GalteLix
 
-''' <summary>Vouchers (jobs V1-V3, V6, U2, U3), entered from the main window.</summary>
+''' <summary>Vouchers, entered from the main window.</summary>
 Public Class VoucherTests
     ''' <summary>Picks an account in a voucher form's search panel, as the arrow keys and Enter do.</summary>
     Friend Shared Sub PickAccount(ByVal form As Form, ByVal account As String)
@@ -19,7 +19,7 @@ Public Class VoucherTests
         CType(form.Controls.Find("cmdAddEntry", True)(0), Button).PerformClick()
     End Sub
 
-    ''' <summary>V1: a receipt is added line by line and saved as Voucher_Entry rows of type C/R, numbered from 1.</summary>
+    ''' <summary>A receipt is added line by line and saved as Voucher_Entry rows of type C/R, numbered from 1.</summary>
     <Fact>
     Public Sub ReceiptIsSaved()
         OnUi(Sub()
@@ -51,7 +51,7 @@ Public Class VoucherTests
              End Sub)
     End Sub
 
-    ''' <summary>V1 printing: after saving, the Laser print shows the receipt in the viewer and the Dot Matrix print reaches the printer.</summary>
+    ''' <summary>A receipt's printing: after saving, the Laser print shows the receipt in the viewer and the Dot Matrix print reaches the printer.</summary>
     <Fact>
     Public Sub ReceiptPrintsOnLaserAndDotMatrix()
         OnUi(Sub()
@@ -74,7 +74,7 @@ Public Class VoucherTests
              End Sub)
     End Sub
 
-    ''' <summary>V2: a payment of two lines is saved as type C/P debits, and the toolbar opens the same form.</summary>
+    ''' <summary>A payment of two lines is saved as type C/P debits, and the toolbar opens the same form.</summary>
     <Fact>
     Public Sub PaymentIsSaved()
         OnUi(Sub()
@@ -95,7 +95,7 @@ Public Class VoucherTests
              End Sub)
     End Sub
 
-    ''' <summary>V3: a journal must balance; a balanced one is saved as type J.</summary>
+    ''' <summary>A journal must balance; a balanced one is saved as type J.</summary>
     <Fact>
     Public Sub JournalMustBalance()
         OnUi(Sub()
@@ -140,7 +140,7 @@ Public Class VoucherTests
              End Sub)
     End Sub
 
-    ''' <summary>U2/V6: Search Voucher finds a receipt, prints it and the list, modifies it (History M) and deletes it (History D).</summary>
+    ''' <summary>Search Voucher finds a receipt, prints it and the list, modifies it (History M) and deletes it (History D).</summary>
     <Fact>
     Public Sub SearchFindsPrintsModifiesAndDeletes()
         OnUi(Sub()
@@ -187,7 +187,7 @@ Public Class VoucherTests
              End Sub)
     End Sub
 
-    ''' <summary>U3: only "Yes Please" closes the day: the working date moves one day on.</summary>
+    ''' <summary>Only "Yes Please" closes the day: the working date moves one day on.</summary>
     <Fact>
     Public Sub CloseDayMovesTheWorkingDate()
         OnUi(Sub()
