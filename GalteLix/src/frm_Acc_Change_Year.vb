@@ -474,7 +474,7 @@ Public Class frm_Acc_Change_Year
         ' the first returned row is read below.
         Common_Variable.sQry = Common_Variable.sQry & " And UnitID iN ( " & Common_Variable.Report_Unit_ID & ") And Fyear=" & CStr(Common_Variable.FYearDateFrom.Year) & CStr(Common_Variable.FYearDateTo.Year)
         rsTemp = New ADODB.Recordset
-        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, 1, 2)
+        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         If rsTemp.EOF = False Then
             Opening_Balance = IIf(IsDBNull(rsTemp.Fields("Account_Opening_Balance").Value), 0, rsTemp.Fields("Account_Opening_Balance").Value)
         Else
@@ -492,7 +492,7 @@ Public Class frm_Acc_Change_Year
         Common_Variable.sQry = Common_Variable.sQry & " Group By Voucher_Amount_Type "
         Common_Variable.sQry = Common_Variable.sQry & " ) as c"
         rsTemp = New ADODB.Recordset
-        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, 1, 2)
+        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         If rsTemp.EOF = False Then
             Transaction_Balance = IIf(IsDBNull(rsTemp.Fields("OpenBal").Value), 0, rsTemp.Fields("OpenBal").Value)
         End If
@@ -524,7 +524,7 @@ Public Class frm_Acc_Change_Year
         ' server returns. SerialNo then fixes that order in Ledger_Book.
         Common_Variable.sQry = Common_Variable.sQry & " ) as C  Order By Voucher_Date"
         rsTemp = New ADODB.Recordset
-        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, 1, 2)
+        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         Do While rsTemp.EOF = False
             SerialNo = SerialNo + 1
             Debit = IIf(IsDBNull(rsTemp.Fields("Debit").Value), 0, rsTemp.Fields("Debit").Value)
@@ -593,7 +593,7 @@ Public Class frm_Acc_Change_Year
 
         Common_Variable.sQry = "Select  CombinedCode as Account_Code From HeadMaster Where HeadId=" & AccountID
         rsTemp = New ADODB.Recordset
-        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, 1, 2)
+        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         If rsTemp.EOF = False Then
             LedgerAccountCode = rsTemp.Fields(0).Value
         End If
@@ -610,7 +610,7 @@ Public Class frm_Acc_Change_Year
         ' Debit and Credit are compared as text, so only rows with a non-empty amount on either
         ' side are printed.
         Common_Variable.sQry = "Select * From TempHeadNameSchedule Where (Debit <>'' or Credit <>'') Order By RecordID"
-        rsReportData.Open(Common_Variable.sQry, Common_Variable.ConName, 1, 2)
+        rsReportData.Open(Common_Variable.sQry, Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         If rsReportData.EOF = False Then
             Do While rsReportData.EOF = False
                 Dr = dtable.NewRow
@@ -712,7 +712,7 @@ Public Class frm_Acc_Change_Year
             Common_Variable.sQry = Common_Variable.sQry & " From Voucher_entry Where  Voucher_Type='C' And Voucher_Date <'" & Format(DateFrom.Value, "MM/dd/yyyy") & "' And Voucher_Unit_Id in (" & Common_Variable.Report_Unit_ID & ")"
             Common_Variable.sQry = Common_Variable.sQry & " Group By Voucher_Amount_type ) as Temp1"
             Dim rsTemp As New ADODB.Recordset
-            rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, 1, 2)
+            rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
             If rsTemp.EOF = False Then
                 AOpen = AOpen + IIf(IsDBNull(rsTemp.Fields(0).Value), 0, rsTemp.Fields(0).Value)
             End If
@@ -731,7 +731,7 @@ Public Class frm_Acc_Change_Year
             Common_Variable.sQry = Common_Variable.sQry & "From Voucher_entry Where  Voucher_Account_Id=" & ACID & " And Voucher_Date<'" & Format(DateFrom.Value, "MM/dd/yyyy") & "'  And Voucher_Unit_Id in (" & Common_Variable.Report_Unit_ID & ")"
             Common_Variable.sQry = Common_Variable.sQry & "Group By Voucher_Amount_type ) as Temp1"
             Dim rsTemp As New ADODB.Recordset
-            rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, 1, 2)
+            rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
             If rsTemp.EOF = False Then
                 AOpen = AOpen + IIf(IsDBNull(rsTemp.Fields(0).Value), 0, rsTemp.Fields(0).Value)
             End If
@@ -745,7 +745,7 @@ Public Class frm_Acc_Change_Year
         End If
 
         rs = New ADODB.Recordset
-        rs.Open(Common_Variable.sQry, Common_Variable.ConName, 1, 1)
+        rs.Open(Common_Variable.sQry, Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
 
         If rs.EOF = False Then
             ATDebit = IIf(IsDBNull(rs.Fields("Debit").Value), 0, rs.Fields("Debit").Value)
@@ -807,7 +807,7 @@ Public Class frm_Acc_Change_Year
             rsLedgerBook = Nothing
             rsLedgerBook = New ADODB.Recordset
             ' Unlike Fill_Account_Details, this read is not filtered by IPAddress.
-            rsLedgerBook.Open("Select * From Ledger_Book Order By VoucherID", Common_Variable.ConName, 1, 2)
+            rsLedgerBook.Open("Select * From Ledger_Book Order By VoucherID", Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
             Do While rsLedgerBook.EOF = False
                 Dr = dtable.NewRow
                 ' Nulls are replaced with placeholder text so that every typed column gets a
@@ -866,7 +866,7 @@ Public Class frm_Acc_Change_Year
         End If
         Common_Variable.sQry = "Select  CombinedCode as Account_Code From HeadMaster Where HeadId=" & AccountID
         rsTemp = New ADODB.Recordset
-        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, 1, 2)
+        rsTemp.Open(Common_Variable.sQry, Common_Variable.ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         If rsTemp.EOF = False Then
             LedgerAccountCode = rsTemp.Fields(0).Value
         End If

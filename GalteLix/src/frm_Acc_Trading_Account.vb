@@ -140,7 +140,7 @@ Public Class frm_Acc_Trading_Account
         sQry += " Where  (AmountType='I' ) "
         rsExpense = Nothing
         rsExpense = New Recordset
-        rsExpense.Open(sQry, ConName, 1, 2)
+        rsExpense.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         ' SUM over no rows gives NULL, and its ToString is empty, so Val returns 0 and an empty
         ' category totals 0.00.
         RsIncome_Last_Year = Val(rsExpense.Fields("LastYearAmount").Value.ToString)
@@ -150,7 +150,7 @@ Public Class frm_Acc_Trading_Account
         sQry += " Where (AmountType='E' ) "
         rsIncome = Nothing
         rsIncome = New Recordset
-        rsIncome.Open(sQry, ConName, 1, 2)
+        rsIncome.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         RsExpense_Last_Year = Val(rsIncome.Fields("LastYearAmount").Value.ToString)
         TotalExpenses = Val(rsIncome.Fields("Amount").Value.ToString)
         ' The net result is income minus expenditure, and a positive figure is a profit. For
@@ -164,13 +164,13 @@ Public Class frm_Acc_Trading_Account
         sQry += " Where  ( AmountType='E') Order By RecordID "
         rsExpense = Nothing
         rsExpense = New Recordset
-        rsExpense.Open(sQry, ConName, 1, 2)
+        rsExpense.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         I = 0
         sQry = "Select Cr_Group_ID as GroupID,Cr_Group_Name as Group_Name,(Cr_Amount) as Amount,abs(LastYearAmount) as LastYearAmount From Tran_Trading_Account  "
         sQry += " Where  ( AmountType='I') Order By RecordID "
         rsIncome = Nothing
         rsIncome = New Recordset
-        rsIncome.Open(sQry, ConName, 1, 2)
+        rsIncome.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         ' Schedule numbers run on from income into expenditure. With three income heads those get
         ' 1-3, and the first expense head gets 4.
         ScheduleNo = 1
@@ -269,7 +269,7 @@ Public Class frm_Acc_Trading_Account
         sQry += " Where  (AmountType='I' ) "
         rsExpense = Nothing
         rsExpense = New Recordset
-        rsExpense.Open(sQry, ConName, 1, 2)
+        rsExpense.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         RsIncome_Last_Year = Val(rsExpense.Fields("LastYearAmount").Value.ToString)
         TotalExpenses = Val(rsExpense.Fields("Amount").Value.ToString)
         I = 0
@@ -277,7 +277,7 @@ Public Class frm_Acc_Trading_Account
         sQry += " Where (AmountType='E' ) "
         rsIncome = Nothing
         rsIncome = New Recordset
-        rsIncome.Open(sQry, ConName, 1, 2)
+        rsIncome.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         RsExpense_Last_Year = Val(rsIncome.Fields("LastYearAmount").Value.ToString)
         TotalIncome = Val(rsIncome.Fields("Amount").Value.ToString)
         NetProfitLoss = TotalIncome - TotalExpenses
@@ -287,13 +287,13 @@ Public Class frm_Acc_Trading_Account
         sQry += " Where  ( AmountType='E') Order By RecordID "
         rsExpense = Nothing
         rsExpense = New Recordset
-        rsExpense.Open(sQry, ConName, 1, 2)
+        rsExpense.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         I = 0
         sQry = "Select Cr_Group_ID as GroupID,Cr_Group_Name as Group_Name,abs(Cr_Amount) as Amount,abs(LastYearAmount) as LastYearAmount From Tran_Trading_Account  "
         sQry += " Where  ( AmountType='I') Order By RecordID "
         rsIncome = Nothing
         rsIncome = New Recordset
-        rsIncome.Open(sQry, ConName, 1, 2)
+        rsIncome.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         ScheduleNo = 1
         CountRow = 0
 
@@ -609,7 +609,7 @@ Public Class frm_Acc_Trading_Account
                 If SearchGrid.Item(0, I).Value IsNot Nothing Then
                     sQry = "Select HeadCode1 From HeadMaster Where HeadName='" & Replace(SearchGrid.Item(0, I).Value.ToString, "'", "''") & "'"
                     rsTemp = New Recordset
-                    rsTemp.Open(sQry, ConName, 0, 1)
+                    rsTemp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
                     If rsTemp.EOF = False Then
                         Account_Code = rsTemp.Fields(0).Value.ToString
                         sQry = "Insert into TempHeadNameSchedule (RecordID,Code1,Debit,sno) Values ("
@@ -627,7 +627,7 @@ Public Class frm_Acc_Trading_Account
             ' current grid row.
             sQry = "Select HeadCode1 From HeadMaster Where HeadName='" & Replace(Account_Name, "'", "''") & "'"
             rsTemp = New Recordset
-            rsTemp.Open(sQry, ConName, 0, 1)
+            rsTemp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
             If rsTemp.EOF = False Then
                 Account_Code = rsTemp.Fields(0).Value.ToString
                 sQry = "Insert into TempHeadNameSchedule (RecordID,Code1,Debit,sno) Values ("
@@ -654,7 +654,7 @@ Public Class frm_Acc_Trading_Account
                 If SearchGrid.Item(0, I).Value IsNot Nothing Then
                     sQry = "Select HeadCode1 From HeadMaster Where HeadName='" & Replace(SearchGrid.Item(0, I).Value.ToString, "'", "''") & "'"
                     rsTemp = New Recordset
-                    rsTemp.Open(sQry, ConName, 0, 1)
+                    rsTemp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
                     ' The scan stops at the first name with no matching head. In this layout that
                     ' is TOTAL EXPENSES.
                     If rsTemp.EOF = True Then
@@ -688,7 +688,7 @@ Public Class frm_Acc_Trading_Account
                 If SearchGrid.Item(0, I).Value IsNot Nothing Then
                     sQry = "Select HeadCode1 From HeadMaster Where HeadName='" & Replace(SearchGrid.Item(0, I).Value.ToString, "'", "''") & "'"
                     rsTemp = New Recordset
-                    rsTemp.Open(sQry, ConName, 0, 1)
+                    rsTemp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
                     If rsTemp.EOF = True Then
                         Exit For
                     Else
@@ -715,7 +715,7 @@ Public Class frm_Acc_Trading_Account
         Dim dt As DataTable = ds.Copy
         rsReport = New Recordset
         sQry = "Select * From TempHeadNameSchedule Where (Debit<>'' or Credit<>'' or DebitLastYear<>'' or CreditLastYear<>'') Order By RecordID"
-        rsReport.Open(sQry, ConName, 0, 1)
+        rsReport.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
         If rsReport.EOF = False Then
             While rsReport.EOF = False
                 Dr = dt.NewRow

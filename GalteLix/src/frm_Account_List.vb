@@ -59,7 +59,7 @@ Public Class frm_Account_List
         ' under its parent.
         sQry = "Select * From TempHeadName Order By RecordID"
         rsTemp = New Recordset
-        rsTemp.Open(sQry, ConName, 2, 3)
+        rsTemp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         While rsTemp.EOF = False
             DR = dtable.NewRow
             ' Only top-level rows carry SrNo and Code1/Name1; other columns come back as DBNull,
@@ -118,7 +118,7 @@ Public Class frm_Account_List
 
 
         rsTemp = New Recordset
-        rsTemp.Open(sQry, ConName, 2, 3)
+        rsTemp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rsTemp.EOF = True Then
             MsgBox("No Record Found", MsgBoxStyle.Information)
         Else
@@ -137,7 +137,7 @@ Public Class frm_Account_List
                 sQry = "Select * From HeadMaster Where ParentID=" & rsTemp("HeadID").Value & " and HeadType<>'Reference' "
                 sQry += " And GroupType='S' order by combinedcode"
                 rsFirst = New Recordset
-                rsFirst.Open(sQry, ConName, 2, 3)
+                rsFirst.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 While rsFirst.EOF = False
                     SrNo = SrNo + 1
@@ -149,7 +149,7 @@ Public Class frm_Account_List
                     sQry = "Select * From HeadMaster Where ParentID=" & rsFirst("HeadID").Value & " and HeadType<>'Reference' "
                     sQry += " And GroupType='S' order by combinedcode"
                     rsSecond = New Recordset
-                    rsSecond.Open(sQry, ConName, 2, 3)
+                    rsSecond.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     While rsSecond.EOF = False
                         SrNo = SrNo + 1
@@ -161,7 +161,7 @@ Public Class frm_Account_List
                         sQry = "Select * From HeadMaster Where ParentID=" & rsSecond("HeadID").Value & " and HeadType<>'Reference' "
                         sQry += " And GroupType='S' order by combinedcode"
                         rsThird = New Recordset
-                        rsThird.Open(sQry, ConName, 2, 3)
+                        rsThird.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                         While rsThird.EOF = False
                             SrNo = SrNo + 1
                             sQry = "Insert into TempHeadName (Code4,Name4,RecordID) Values ('" & rsThird("CombinedCode").Value.ToString.Replace("'", "''") & "',"
@@ -172,7 +172,7 @@ Public Class frm_Account_List
                             sQry = "Select * From HeadMaster Where ParentID=" & rsThird("HeadID").Value & " and HeadType<>'Reference' "
                             sQry += " And GroupType='S' order by combinedcode"
                             rsFourth = New Recordset
-                            rsFourth.Open(sQry, ConName, 2, 3)
+                            rsFourth.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                             While rsFourth.EOF = False
                                 SrNo = SrNo + 1
                                 sQry = "Insert into TempHeadName (Code5,Name5,RecordID) Values ('" & rsFourth("CombinedCode").Value.ToString.Replace("'", "''") & "',"

@@ -83,7 +83,7 @@ Public Class frm_Log_In
             frm_DataBaseSetUp.ShowDialog()
         End If
 
-        If ConName.State = 0 Then
+        If ConName.State = ADODB.ObjectStateEnum.adStateClosed Then
             Object_Common_Function = New Common_Function
             Object_Common_Function.Open_Connection()
         End If

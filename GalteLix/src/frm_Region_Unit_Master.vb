@@ -28,7 +28,7 @@ Public Class frm_Region_Unit_Master
 
         If RS_Region_Duplicate IsNot Nothing AndAlso RS_Region_Duplicate.State = ADODB.ObjectStateEnum.adStateOpen Then RS_Region_Duplicate.Close()
         RS_Region_Duplicate = New ADODB.Recordset
-        RS_Region_Duplicate.Open(sQry, ConName, 1, 2)
+        RS_Region_Duplicate.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         If Not RS_Region_Duplicate.EOF Then
             CheckDuplicateValue = True
             Exit Function
@@ -187,7 +187,7 @@ Public Class frm_Region_Unit_Master
 
         If RS_Region_Temp IsNot Nothing AndAlso RS_Region_Temp.State = ADODB.ObjectStateEnum.adStateOpen Then RS_Region_Temp.Close()
         RS_Region_Temp = New ADODB.Recordset
-        RS_Region_Temp.Open(sQry, ConName, 1, 2)
+        RS_Region_Temp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         If Not RS_Region_Temp.EOF Then
             ' Yes switches to update mode for the found row and loads its code, name, remarks,
             ' region, address, city and dates.
@@ -218,7 +218,7 @@ Public Class frm_Region_Unit_Master
         If RS_Region_Temp IsNot Nothing AndAlso RS_Region_Temp.State = ADODB.ObjectStateEnum.adStateOpen Then RS_Region_Temp.Close()
         RS_Region_Temp = Nothing
         RS_Region_Temp = New ADODB.Recordset
-        RS_Region_Temp.Open(sQry, ConName, 1, 2)
+        RS_Region_Temp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockPessimistic)
         If Not RS_Region_Temp.EOF Then
             Unit_Id = Global_Return_Value
             txtUnitCode.Text = RS_Region_Temp.Fields("Unit_Code").Value
