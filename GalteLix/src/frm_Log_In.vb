@@ -21,10 +21,6 @@ Public Class frm_Log_In
     Private Sub frm_Log_In_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetDateFormat()
         ReSetform()
-        If GETMAC() = "000000000000" Then
-            txtUserName.Text = ""
-            txtUserPwd.Text = ""
-        End If
         FDateFrom = ""
         FDateTo = ""
 
