@@ -10,7 +10,7 @@ Public Class frmBalancTrnsReference
     Dim DSmainHead As DataSet
     Dim DSLedgerInformation As DataSet
     Dim dsVouchers As DataSet
-    Dim Total_Opening_Balance, Total_Debit_Amount, Total_Credit_Amount, Total_Amount As Decimal
+    Dim Total_Debit_Amount, Total_Credit_Amount, Total_Amount As Decimal
     Dim i, j As Integer
     Dim Opening_Balance As Decimal
 

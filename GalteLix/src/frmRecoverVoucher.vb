@@ -5,7 +5,6 @@
 Public Class frmRecoverVoucher
 
     Dim CountCol As Integer
-    Dim voucher_type As String
     Dim ds As DataSet
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
