@@ -194,7 +194,7 @@ Public Class frm_Acc_Balance_Sheet
         SearchGrid.Rows.Add()
         ' Sums the opening balance of account 363 over the selected units. The year key is built
         ' the same way as in Show_Account_Group_Wise.
-        sQry = "select sum(OBalance) as OBalance  from   UnitOpeningBalance WHERE  FYear = '" & CStr(FYearDateFrom.Year) & CStr(FYearDateTo.Year) & "' AND UnitID in ( " & Report_Unit_ID & ") and accountId='363'"
+        sQry = "select sum(OBalance) as OBalance  from   UnitOpeningBalance WHERE  FYear = '" & FYearDateFrom.Year & FYearDateTo.Year & "' AND UnitID in ( " & Report_Unit_ID & ") and accountId='363'"
         Adapter_Opening = New SqlClient.SqlDataAdapter(sQry, ConnectionName)
         Table_Opening = New DataTable
         Adapter_Opening.Fill(Table_Opening)

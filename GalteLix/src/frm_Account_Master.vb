@@ -397,7 +397,7 @@ Public Class frm_Account_Master
             If DS_HeadMaster.Tables(0).Rows.Count > 0 Then
                 ' A group row with status 1 was listed with an 'O' suffix. Otherwise
                 ' select its parent LinkMaster entry with 'L'.
-                If DS_HeadMaster.Tables(0).Rows.Item(0).Item("status").ToString <> "" AndAlso Convert.ToInt32(DS_HeadMaster.Tables(0).Rows.Item(0).Item("status")) = 1 Then
+                If DS_HeadMaster.Tables(0).Rows.Item(0).Item("status").ToString = "1" Then
                     cmbUnderGroup.SelectedValue = DS_HeadMaster.Tables(0).Rows.Item(0).Item("HeadId").ToString & "O"
                 Else
                     cmbUnderGroup.SelectedValue = DS_HeadMaster.Tables(0).Rows.Item(0).Item("ParentId").ToString & "L"
