@@ -189,9 +189,6 @@ Partial Public Class frm_Acc_Cash_Voucher
             ' nothing is looked up then.
             If cmbCostCenter.SelectedValue IsNot Nothing AndAlso cmbCostCenter.SelectedValue.ToString <> "System.Data.DataRowView" Then
                 sQry = "Select * From HeadMaster Where CombinedCode='" & Replace(Trim(cmbCostCenter.SelectedValue), "'", "''") & "' "
-                If RS_Account_Detail IsNot Nothing AndAlso RS_Account_Detail.State = ObjectStateEnum.adStateOpen Then
-                    RS_Account_Detail.Close()
-                End If
                 RS_Account_Detail = Nothing
                 RS_Account_Detail = New ADODB.Recordset
                 RS_Account_Detail.Open(sQry, ConName, CursorTypeEnum.adOpenForwardOnly, LockTypeEnum.adLockReadOnly)
