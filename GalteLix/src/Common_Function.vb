@@ -27,7 +27,6 @@ Public Class Common_Function
         RsCommon = Nothing : RsCommon = New ADODB.Recordset
         RsCommon.Open(Qry, ConName, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         cmbTable = New DataTable
-        I = 0
         For I = 0 To RsCommon.Fields.Count - 1
             cmbTable.Columns.Add(RsCommon.Fields(I).Name)
         Next
