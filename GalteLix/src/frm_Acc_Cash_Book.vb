@@ -251,7 +251,7 @@ Public Class frm_Acc_Cash_Book
 
         ' Each load and each reset opens a new connection into ConnectionName, which the adapters
         ' in this form use.
-        If ConnectionName IsNot Nothing Then ConnectionName.Dispose()
+        If ConnectionName IsNot Nothing Then ConnectionName.Close()
         ConnectionName = New SqlConnection(Global_DataSet_Connection)
         ConnectionName.Open()
         DateFrom.Value = Common_Variable.FYearDateFrom
