@@ -298,19 +298,21 @@ L0:
         End If
         If MsgBox("Do You Want To Delete This Voucher", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
+            ' The stored type code: a Daily Sale's label begins with D, its rows carry S.
+            Dim Type1 As String = IIf(Mid(Voucher_Type, 1, 1) = "D", "S", Mid(Voucher_Type, 1, 1))
             ' The insert has no column list, so Voucher_Entry's columns must line up with the
             ' first HISTORY columns created in Load, followed by Staff, HDate, hTime and Flag 'D'.
             ' hTime is not zero-padded: 9:05 is stored as "9:5". The copy runs before the delete
             ' so the rows still exist.
             sQry = "insert into History select Voucher_Entry.*,'" & Replace(gUserName, "'", "''") & "','" & Format(Now.Date, "yyyy/MM/dd") & "','" & Now.Hour & ":" & Now.Minute & "','D' From Voucher_Entry "
             sQry = sQry & " Where Voucher_No=" & Voucher_No & " and vNo1='" & Replace(VNO1, "'", "''") & "' And Voucher_Date='" & Format(Voucher_Date, "MM/dd/yyyy") & "'"
-            sQry = sQry & " And Voucher_Type1='" & IIf(Mid(Voucher_Type, 1, 1) = "D", "S", Mid(Voucher_Type, 1, 1)) & "'"
+            sQry = sQry & " And Voucher_Type1='" & Type1 & "'"
             sQry = sQry & " And Voucher_Unit_Id=" & Current_Unit_ID
             ConName.Execute(sQry)
             'Delete Main
             sQry = "Delete From Voucher_Entry "
             sQry = sQry & " Where Voucher_No=" & Voucher_No & " and vNo1='" & Replace(VNO1, "'", "''") & "' And Voucher_Date='" & Format(Voucher_Date, "MM/dd/yyyy") & "'"
-            sQry = sQry & " And Voucher_Type1='" & IIf(Mid(Voucher_Type, 1, 1) = "D", "S", Mid(Voucher_Type, 1, 1)) & "'"
+            sQry = sQry & " And Voucher_Type1='" & Type1 & "'"
             sQry = sQry & " And Voucher_Unit_Id=" & Current_Unit_ID
 
             ConName.Execute(sQry)
