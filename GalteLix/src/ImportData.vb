@@ -152,10 +152,9 @@ Public Class ImportData
                     InsertParams.Add(New SqlParameter("@VoucherSrNo", GridVoucher.Item(2, I).Value))
                     sSql = sSql & ",@VoucherType"
                     InsertParams.Add(New SqlParameter("@VoucherType", Convert.ToString(GridVoucher.Item(3, I).Value)))
-                    ' Column 4 holds text written as dd/MM/yyyy by cmdView_Click.
-                    ' Convert.ToDateTime reads it with the current culture, and it is rewritten as
-                    ' MM/dd/yyyy inside the SQL literal.
-                    sSql = sSql & ",'" & Format(Convert.ToDateTime(GridVoucher.Item(4, I).Value), "MM/dd/yyyy") & "'"
+                    ' Column 4 holds text written as dd/MM/yyyy by cmdView_Click. It is read back
+                    ' with that format and rewritten as MM/dd/yyyy inside the SQL literal.
+                    sSql = sSql & ",'" & Format(Date.ParseExact(CStr(GridVoucher.Item(4, I).Value), "dd/MM/yyyy", System.Globalization.CultureInfo.CurrentCulture), "MM/dd/yyyy") & "'"
                     sSql = sSql & ", " & DSExport.Tables(0).Rows(0)("HeadID")
                     ' Val turns text that does not start with a number into 0.
                     sSql = sSql & ", " & Val(GridVoucher.Item(5, I).Value)

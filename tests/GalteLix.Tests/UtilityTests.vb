@@ -120,7 +120,8 @@ Public Class UtilityTests
                  Messages.Clear()
                  form.cmdView.PerformClick()
                  Assert.Equal("Data already exported for the specified period", Messages.Single())
-                 ' Import puts a deleted voucher back; a line whose head is unknown here is listed instead.
+                 ' Import puts a deleted voucher back, on its own day where dates are read month first too; a
+                 ' line whose head is unknown here is listed instead.
                  Dim day = CDate(Scalar("Select Voucher_Date From Voucher_Entry Where Narration='room sales'"))
                  Scalar("Delete From Voucher_Entry Where Narration='room sales'")
                  access.Open()
@@ -128,10 +129,16 @@ Public Class UtilityTests
                  access.Close()
                  main.ImportDataToolStripMenuItem.PerformClick()
                  Dim import = Program.My.MyProject.Forms.ImportData
-                 import.cmdView.PerformClick()
-                 Assert.Equal("Main Hotel", import.Label2.Text)
-                 Assert.Equal(Format(day, "dd/MM/yyyy"), ReportTests.RowWith(import.GridVoucher, "room sales")(4))
-                 import.cmdSave.PerformClick()
+                 Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                 Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                 Try
+                     import.cmdView.PerformClick()
+                     Assert.Equal("Main Hotel", import.Label2.Text)
+                     Assert.Equal(Format(day, "dd/MM/yyyy"), ReportTests.RowWith(import.GridVoucher, "room sales")(4))
+                     import.cmdSave.PerformClick()
+                 Finally
+                     Threading.Thread.CurrentThread.CurrentCulture = culture
+                 End Try
                  Assert.Equal("Data Imported Completed", Messages.Last())
                  Assert.Equal(day, CDate(Scalar("Select Voucher_Date From Voucher_Entry Where Narration='room sales' And Voucher_Amount=700")))
                  Assert.Equal("GONE", ReportTests.RowWith(import.GridCode, "GONE")(0))
