@@ -10,7 +10,7 @@ Public Class NumbarTextBox
     Private m_GotFoucsColor As Color = Color.Ivory
     Private m_LostFoucsColor As Color
     Private m_Maxlength As Long
-    Private m_Max As Decimal
+    Private m_Max As Decimal = Decimal.MaxValue
     Private m_Min As Long
     Dim max As Integer
 
@@ -251,8 +251,7 @@ Public Class NumbarTextBox
     End Sub
 
     Private Sub txtNumbar_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNumbar.KeyUp
-        ' MaxValue defaults to 0, so unless it is set, any positive entry shows the message and is
-        ' replaced by 0.
+        ' An entry above MaxValue (no limit unless it is set) shows the message and is replaced by it.
         If System.Convert.ToDouble(m_Max) < Val(txtNumbar.Text) Then
             MsgBox("Value can't be greater then " & m_Max.ToString, MsgBoxStyle.Information, "Maximum value...")
             txtNumbar.Text = m_Max
