@@ -59,6 +59,8 @@ Partial Public Class frm_Acc_Cash_Voucher
         ' Subitem order is code, name, debit, credit, narration, Voucher_Id, account id,
         ' ReferenceID, cost centre code, cost centre name.
         txtVNo1.Text = RsTemp.Fields("VNo1").Value.ToString()
+        Local_Vno1 = txtVNo1.Text
+        CountCol = 0
         Do While RsTemp.EOF = False
             With lstVoucher
                 lstVoucher.Items.Add(I)

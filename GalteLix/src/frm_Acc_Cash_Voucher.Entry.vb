@@ -28,10 +28,6 @@ Partial Public Class frm_Acc_Cash_Voucher
         Flag_Count_Entry = False
         ActionRowType = False
 
-        ' Fill_Voucher_No parses txtDate.Text, so the box must already hold a date that
-        ' Convert.ToDateTime accepts; the working date is only loaded into it further down.
-        Call Fill_Voucher_No()
-
         CountCol = 0
         GroupBox5.Visible = False
         cmdSearch.Focus()
@@ -54,6 +50,8 @@ Partial Public Class frm_Acc_Cash_Voucher
         Else
             MsgBox("Please Enter Working Date", MsgBoxStyle.Information)
         End If
+        ' The voucher is numbered for the date now in txtDate.
+        Call Fill_Voucher_No()
 
         If Common_Variable.Bank_Balance() > 0 Then
             Label14.Text = Common_Variable.Bank_Balance() & " ( Dr. ) "

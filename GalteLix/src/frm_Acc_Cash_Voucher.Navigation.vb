@@ -220,7 +220,9 @@ Partial Public Class frm_Acc_Cash_Voucher
 
         ' This counts 'J' vouchers in the current unit that have the same number and VNo1 between
         ' FDateFrom and FDateTo. Any hit resets the form and sends focus back to the voucher
-        ' number.
+        ' number. A voucher loaded for edit that keeps its number and VNo1 is not checked against
+        ' itself.
+        If ActionType = True And Val(txtVoucherNo.Text) = Local_Voucher_No And Trim(txtVNo1.Text) = Trim(Local_Vno1) Then Exit Sub
         sQry = "Select count(*) From Voucher_Entry "
         sQry = sQry & " Where Voucher_No=@VoucherNo "
         sQry = sQry & " And Voucher_Type1='J'"

@@ -301,8 +301,13 @@ Partial Public Class frm_Acc_Cash_Voucher
     End Sub
 
     Private Sub lstVoucher_ItemSelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles lstVoucher.ItemSelectionChanged
-        ' This event also fires on deselection. Rows without a numeric SrNo are ignored.
+        ' This event also fires on deselection, which leaves edit mode. Rows without a numeric SrNo
+        ' are ignored.
         If Val(e.Item.Text) = 0 Then Exit Sub
+        If e.IsSelected = False Then
+            ActionRowType = False
+            Exit Sub
+        End If
         If e.Item.SubItems(1).Text <> "" Then
             Local_Account_ID = Val(e.Item.SubItems(7).Text)
             txtAccountCode.Text = e.Item.SubItems(1).Text

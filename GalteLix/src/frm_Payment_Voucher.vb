@@ -45,8 +45,8 @@ Public Class frm_Payment_Voucher
     End Sub
     Private Sub frm_Acc_Cash_Entry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' txtDate must hold a date before ResetForm runs, because ResetForm calls Fill_Voucher_No,
-        ' which reads txtDate.
+        ' txtDate shows the working date before ResetForm runs; ResetForm raises it to FDateFrom
+        ' when it is earlier and numbers the voucher for that date.
         sQry = "Select WorkingDate From Master_Parameter Where Unit_Id=" & Current_Unit_ID
         cmdMain = New System.Data.SqlClient.SqlCommand(sQry, ConnectionName)
         If cmdMain.ExecuteScalar <> Nothing Then
@@ -81,7 +81,6 @@ Public Class frm_Payment_Voucher
         Flag_Count_Entry = False
         cmbReferenceHead.DataSource = Nothing
         ActionRowType = False
-        Fill_Voucher_No()
         CountCol = 0
         GroupBox5.Visible = False
         cmdSearch.Focus()
@@ -104,6 +103,7 @@ Public Class frm_Payment_Voucher
         Else
             MsgBox("Please Enter Working Date", MsgBoxStyle.Information)
         End If
+        Fill_Voucher_No()
 
         cmbCostCenter.DataSource = Nothing
         cmbReferenceHead.DataSource = Nothing
@@ -350,8 +350,8 @@ Public Class frm_Payment_Voucher
             cmdMain.ExecuteNonQuery()
 
 
-            ' The delete matches on Local_Vno1 and the financial-year range. Only
-            ' Fill_Voucher_Detail_OnLeave sets Local_Vno1, and it is blank otherwise.
+            ' The delete matches on Local_Vno1, the loaded voucher's Vno1, and the financial-year
+            ' range.
             sQry = "Delete From Voucher_Entry Where Voucher_no=" & Local_Voucher_No & " and Vno1='" & Replace(Trim(Local_Vno1), "'", "''") & "' And Voucher_Type1='P' And Voucher_Unit_ID=" & Current_Unit_ID & ""
             sQry += " and Voucher_date between '" & Format(DateValue(FDateFrom), "MM/dd/yyyy") & "' And '" & Format(DateValue(FDateTo), "MM/dd/yyyy") & "'"
 
@@ -511,6 +511,7 @@ Public Class frm_Payment_Voucher
     Private Sub Add_Columns_To_Grid()
         lstVoucher.Columns.Clear()
         lstVoucher.Items.Clear()
+        CountCol = 0
         lstVoucher.Columns.Add("SrNo", 40, HorizontalAlignment.Left)
         lstVoucher.Columns.Add("Account Code", 120, HorizontalAlignment.Left)
         lstVoucher.Columns.Add("Account Name", 200, HorizontalAlignment.Left)
@@ -526,12 +527,16 @@ Public Class frm_Payment_Voucher
     End Sub
 
     ''' <summary>
-    ''' Selecting a row copies it into the entry fields and switches Add to overwrite mode. The
-    ''' debit or credit type is inferred from whichever amount column is above 0. Rows with SrNo 0
-    ''' are ignored.
+    ''' Selecting a row copies it into the entry fields and switches Add to overwrite mode;
+    ''' deselecting it switches Add back. The debit or credit type is inferred from whichever amount
+    ''' column is above 0. Rows with SrNo 0 are ignored.
     ''' </summary>
     Private Sub lstVoucher_ItemSelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles lstVoucher.ItemSelectionChanged
         If Val(e.Item.Text) = 0 Then Exit Sub
+        If e.IsSelected = False Then
+            ActionRowType = False
+            Exit Sub
+        End If
 
         If e.Item.SubItems(1).Text <> "" Then
             Local_Account_ID = Val(e.Item.SubItems(7).Text)
@@ -603,8 +608,8 @@ Public Class frm_Payment_Voucher
         RsTemp = New ADODB.Recordset
         RsTemp.Open(sQry, ConName, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockReadOnly)
 
-        ' Add_Columns_To_Grid empties the list, but rows are addressed through CountCol. CountCol
-        ' must therefore be 0 here, as ResetForm leaves it.
+        ' Add_Columns_To_Grid empties the list and sets CountCol, through which rows are
+        ' addressed, back to 0.
         Add_Columns_To_Grid()
         If RsTemp.EOF Then Exit Sub
         I = 1
@@ -613,6 +618,7 @@ Public Class frm_Payment_Voucher
         txtVoucherNo.Text = RsTemp.Fields("Voucher_No").Value
         txtDate.Text = Format(RsTemp.Fields("Voucher_Date").Value, "dd/MM/yyyy")
         txtVNo1.Text = RsTemp.Fields("VNo1").Value.ToString
+        Local_Vno1 = txtVNo1.Text
         While Not RsTemp.EOF
             With lstVoucher
                 Dim item = lstVoucher.Items.Add(I)
@@ -983,9 +989,11 @@ Public Class frm_Payment_Voucher
     End Sub
     ''' <summary>
     ''' A number is a duplicate only when voucher number, 'P', unit, Vno1 and a date inside
-    ''' FDateFrom..FDateTo all match. On a duplicate, ResetForm issues the next free number.
+    ''' FDateFrom..FDateTo all match; a voucher loaded for edit that keeps its number and Vno1 is
+    ''' not checked against itself. On a duplicate, ResetForm issues the next free number.
     ''' </summary>
     Private Sub chkVoucherExist()
+        If ActionType = True And Val(txtVoucherNo.Text) = Local_Voucher_No And Trim(txtVNo1.Text) = Trim(Local_Vno1) Then Exit Sub
         sQry = "Select count(*) From Voucher_Entry "
         sQry = sQry & " Where Voucher_No=" & Val(txtVoucherNo.Text) & ""
         sQry = sQry & " And Voucher_Type1='P'"
@@ -1002,6 +1010,10 @@ Public Class frm_Payment_Voucher
     End Sub
 
     Private Sub txtDate_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDate.Leave
+        ' Text that is not a date is left to LostFocus.
+        If Not IsDate(txtDate.Text) Then
+            Exit Sub
+        End If
         If Check_Financial_Date() = False Then
             MsgBox("Date Is Out-Of Financial Year", MsgBoxStyle.Information)
             txtDate.Focus()

@@ -54,10 +54,6 @@ Public Class frm_Receipt_Voucher
     End Sub
 
     Private Sub frm_Acc_Cash_Entry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' txtDate must hold a date before ResetForm runs, because ResetForm calls Fill_Voucher_No,
-        ' which reads txtDate (as in the payment and journal forms).
-        Cmd = New SqlCommand("Select WorkingDate From Master_Parameter Where Unit_Id=" & Current_Unit_ID, ConnectionName)
-        If Cmd.ExecuteScalar <> Nothing Then txtDate.Text = Format(Cmd.ExecuteScalar, "dd/MM/yyyy")
         ResetForm()
         Add_Columns_To_Grid()
         Local_Voucher_Type = "C"
@@ -87,7 +83,6 @@ Public Class frm_Receipt_Voucher
         cmbAmounttype.Text = "Credit"
         Flag_Count_Entry = False
         ActionRowType = False
-        Fill_Voucher_No()
         CountCol = 0
         GroupBox5.Visible = False
 
@@ -106,6 +101,7 @@ Public Class frm_Receipt_Voucher
         Else
             MsgBox("Please Enter Working Date", MsgBoxStyle.Information)
         End If
+        Fill_Voucher_No()
         cmbCostCenter.DataSource = Nothing
         cmbReferenceHead.DataSource = Nothing
 
@@ -438,6 +434,7 @@ Public Class frm_Receipt_Voucher
 
         lstVoucher.Columns.Clear()
         lstVoucher.Items.Clear()
+        CountCol = 0
         lstVoucher.Columns.Add("SrNo", 50, HorizontalAlignment.Left)
         lstVoucher.Columns.Add("Account Code", 120, HorizontalAlignment.Left)
         lstVoucher.Columns.Add("Account Name", 200, HorizontalAlignment.Left)
@@ -457,6 +454,10 @@ Public Class frm_Receipt_Voucher
     Private Sub lstVoucher_ItemSelectionChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ListViewItemSelectionChangedEventArgs) Handles lstVoucher.ItemSelectionChanged
 
         If Val(e.Item.Text) = 0 Then Exit Sub
+        If e.IsSelected = False Then
+            ActionRowType = False
+            Exit Sub
+        End If
 
         If e.Item.SubItems(1).Text <> "" Then
             Local_Account_ID = Val(e.Item.SubItems(7).Text)
@@ -528,6 +529,7 @@ Public Class frm_Receipt_Voucher
         txtVoucherNo.Text = RsTemp.Fields("Voucher_No").Value
         txtDate.Text = Format(RsTemp.Fields("Voucher_Date").Value, "dd/MM/yyyy")
         txtVNo1.Text = RsTemp.Fields("VNo1").Value.ToString
+        Local_Vno1 = txtVNo1.Text
         Do While RsTemp.EOF = False
             With lstVoucher
                 Dim lvi As ListViewItem = lstVoucher.Items.Add(I)
@@ -840,6 +842,7 @@ Public Class frm_Receipt_Voucher
     End Sub
 
     Private Sub chkVoucherExist()
+        If ActionType = True And Val(txtVoucherNo.Text) = Local_Voucher_No And Trim(txtVNo1.Text) = Trim(Local_Vno1) Then Exit Sub
         sQry = "Select count(*) From Voucher_Entry "
         sQry = sQry & " Where Voucher_No=@VoucherNo  "
         sQry = sQry & " And Voucher_Type1='R'"
@@ -857,6 +860,10 @@ Public Class frm_Receipt_Voucher
     End Sub
 
     Private Sub txtDate_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDate.Leave
+        ' Text that is not a date is left to LostFocus.
+        If Not IsDate(txtDate.Text) Then
+            Exit Sub
+        End If
         If Check_Financial_Date() = False Then
             MsgBox("Date Is Out-Of Financial Year", MsgBoxStyle.Information)
             txtDate.Focus()

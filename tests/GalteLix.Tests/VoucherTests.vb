@@ -19,6 +19,36 @@ Public Class VoucherTests
         CType(form.Controls.Find("cmdAddEntry", True)(0), Button).PerformClick()
     End Sub
 
+    ''' <summary>Clicks the first line and then empty space in the list, then presses Add.</summary>
+    Friend Shared Sub AddAfterClickingAway(ByVal form As Form)
+        Dim list = CType(form.Controls.Find("lstVoucher", True)(0), ListView)
+        list.Items(0).Selected = True
+        list.Items(0).Selected = False
+        CType(form.Controls.Find("cmdAddEntry", True)(0), Button).PerformClick()
+    End Sub
+
+    ''' <summary>Leaves the date box holding no date: its LostFocus check, not its Leave, answers.</summary>
+    Friend Shared Sub LeaveDateWithNoDate(ByVal form As Form)
+        Dim box = form.Controls.Find("txtDate", True)(0), day = box.Text
+        box.Text = "31/02/2020"
+        Raise(form, "txtDate_Leave")
+        Raise(form, "txtDate_LostFocus")
+        Assert.Equal("Date Is Not Valid", Messages.Last())
+        box.Text = day
+    End Sub
+
+    ''' <summary>Finds a voucher by its narration in Search Voucher and chooses Modify.</summary>
+    Friend Shared Sub ModifyFromSearch(ByVal main As Program.GalteLix, ByVal narration As String)
+        main.SearchVoucherToolStripMenuItem.PerformClick()
+        Dim search = Program.My.MyProject.Forms.frm_Search_Voucher
+        search.cmbSearch.Text = "Narration"
+        search.txtEnterText.Text = narration
+        search.btnSearch.PerformClick()
+        search.lstSearchVoucher.Items(0).Selected = True
+        Raise(search, "lstSearchVoucher_Click")
+        Raise(search, "ToolStripMenuItem1_Click")
+    End Sub
+
     ''' <summary>A receipt is added line by line and saved as Voucher_Entry rows of type C/R, numbered from 1.</summary>
     <Fact>
     Public Sub ReceiptIsSaved()
@@ -38,6 +68,10 @@ Public Class VoucherTests
                  form.txtAmount.Value = "700"
                  form.cmdAddEntry.PerformClick()
                  Assert.Equal(1, form.lstVoucher.Items.Count)
+                 ' A line clicked and then clicked away from is no longer overwritten: Add appends.
+                 AddAfterClickingAway(form)
+                 Assert.Equal(2, form.lstVoucher.Items.Count)
+                 LeaveDateWithNoDate(form)
                  form.cmdSaveUpdate.PerformClick()
                  Assert.Equal("Voucher Saved Successfully", Messages.Last())
                  Dim line = Rows("Select * From Voucher_Entry")(0)
@@ -92,6 +126,19 @@ Public Class VoucherTests
                                                           Assert.Equal("D", r("Voucher_Amount_Type"))
                                                       End Sub)
                  Assert.Equal(350.5D, CDec(Scalar("Select Sum(Voucher_Amount) From Voucher_Entry")))
+                 ' A line clicked and then clicked away from is no longer overwritten: Add appends.
+                 AddLine(form, "BANK", "cheque three", "5")
+                 AddAfterClickingAway(form)
+                 Assert.Equal(2, form.lstVoucher.Items.Count)
+                 LeaveDateWithNoDate(form)
+                 ' Modify from Search Voucher with those lines still in the form: the saved payment replaces
+                 ' them, is not taken for a duplicate of itself on leaving its number, and is saved in place.
+                 ModifyFromSearch(main, "CHEQUE ONE")
+                 Assert.Equal(2, form.lstVoucher.Items.Count)
+                 Raise(form, "txtVoucherNo_Leave")
+                 Assert.DoesNotContain(Messages, Function(m) m.Contains("already exist"))
+                 form.cmdSaveUpdate.PerformClick()
+                 Assert.Equal(2, CInt(Scalar("Select Count(*) From Voucher_Entry")))
              End Sub)
     End Sub
 
@@ -116,6 +163,15 @@ Public Class VoucherTests
                  Assert.Equal(300D, CDec(Scalar("Select Sum(Voucher_Amount) From Voucher_Entry Where Voucher_Amount_Type='C'")))
                  ' The bank took the debit, so its balance is in debit.
                  Assert.Equal("300 ( Dr. ) ", form.Label14.Text)
+                 ' A line clicked and then clicked away from is no longer overwritten: Add appends.
+                 AddLine(form, "BANK", "spare", "5")
+                 AddAfterClickingAway(form)
+                 Assert.Equal(2, form.lstVoucher.Items.Count)
+                 ' Modify from Search Voucher: leaving the journal's number doesn't find it as a duplicate of itself.
+                 ModifyFromSearch(main, "TRANSFER")
+                 Assert.Equal(3, Program.Form_Objects.Object_Acc_Journal_Voucher.lstVoucher.Items.Count)
+                 Raise(Program.Form_Objects.Object_Acc_Journal_Voucher, "txtVoucherNo_Leave")
+                 Assert.DoesNotContain(Messages, Function(m) m.Contains("already exist"))
              End Sub)
     End Sub
 
@@ -128,8 +184,31 @@ Public Class VoucherTests
                  Scalar("Insert Into Voucher_Entry (Voucher_Id, Voucher_No, Voucher_Date, Voucher_Unit_ID, Voucher_Type, Voucher_Type1) Values (1, 7, '" & Format(working.AddDays(-1), "MM/dd/yyyy") & "', 1, 'C', 'R')")
                  Scalar("Update Master_Parameter Set ChangeTimeReceipt=0")
                  main.ReceiptVoucherToolStripMenuItem.PerformClick()
-                 Assert.Equal("1", Program.My.MyProject.Forms.frm_Receipt_Voucher.txtVoucherNo.Text)
-                 Program.My.MyProject.Forms.frm_Receipt_Voucher.Close()
+                 Dim receipt = Program.My.MyProject.Forms.frm_Receipt_Voucher
+                 Assert.Equal("1", receipt.txtVoucherNo.Text)
+                 ' After a voucher saved on another day the next number is the working date's again, in
+                 ' each voucher form.
+                 receipt.txtDate.Text = Format(working.AddDays(-1), "dd/MM/yyyy")
+                 AddLine(receipt, "BANK", "yesterday's", "10")
+                 receipt.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("1", receipt.txtVoucherNo.Text)
+                 receipt.Close()
+                 Scalar("Update Master_Parameter Set ChangeTimePayment=0, ChangeTimeCash=0")
+                 main.pAYMENTToolStripButton1.PerformClick()
+                 Dim payment = Program.My.MyProject.Forms.frm_Payment_Voucher
+                 payment.txtDate.Text = Format(working.AddDays(-1), "dd/MM/yyyy")
+                 AddLine(payment, "BANK", "yesterday's", "10")
+                 payment.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("1", payment.txtVoucherNo.Text)
+                 main.JOURNALStripMenuItem.PerformClick()
+                 Dim journal = Program.Form_Objects.Object_Acc_Journal_Voucher
+                 journal.txtDate.Text = Format(working.AddDays(-1), "dd/MM/yyyy")
+                 journal.cmbAmounttype.Text = "Debit"
+                 AddLine(journal, "BANK", "yesterday's", "10")
+                 journal.cmbAmounttype.Text = "Credit"
+                 AddLine(journal, "CASH IN HAND", "yesterday's", "10")
+                 journal.cmdSaveUpdate.PerformClick()
+                 Assert.Equal("1", journal.txtVoucherNo.Text)
                  Scalar("Update Master_Parameter Set ChangeTimeReceipt=2")
                  main.ReceiptVoucherToolStripMenuItem.PerformClick()
                  Assert.Equal("8", Program.My.MyProject.Forms.frm_Receipt_Voucher.txtVoucherNo.Text)
@@ -166,9 +245,13 @@ Public Class VoucherTests
                  search.Button1.PerformClick()
                  Dim list = CType(Program.My.MyProject.Forms.frm_Crystal_Report_Viewer.CrystalReportViewer1.ReportSource, Program.rptSearchVoucherList)
                  Assert.Equal(1, list.DataSource.Rows.Count)
-                 ' Modify: the receipt opens in its editor; Save rewrites it and keeps the old lines in History.
+                 ' Modify: the receipt opens in its editor in place of a line still being entered; leaving its
+                 ' number doesn't find it as a duplicate of itself; Save rewrites it and keeps the old lines in History.
+                 AddLine(receipt, "BANK", "not kept", "5")
                  Raise(search, "ToolStripMenuItem1_Click")
                  Assert.Equal(1, receipt.lstVoucher.Items.Count)
+                 Raise(receipt, "txtVoucherNo_Leave")
+                 Assert.DoesNotContain(Messages, Function(m) m.Contains("already exist"))
                  receipt.lstVoucher.Items(0).Selected = True
                  receipt.txtNarration.Text = "rent received in full"
                  receipt.txtAmount.Value = "950"
