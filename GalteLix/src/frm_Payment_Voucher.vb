@@ -45,14 +45,6 @@ Public Class frm_Payment_Voucher
     End Sub
     Private Sub frm_Acc_Cash_Entry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' txtDate shows the working date before ResetForm runs; ResetForm raises it to FDateFrom
-        ' when it is earlier and numbers the voucher for that date.
-        sQry = "Select WorkingDate From Master_Parameter Where Unit_Id=" & Current_Unit_ID
-        cmdMain = New System.Data.SqlClient.SqlCommand(sQry, ConnectionName)
-        If cmdMain.ExecuteScalar <> Nothing Then
-            txtDate.Text = Format(cmdMain.ExecuteScalar(), "dd/MM/yyyy")
-        End If
-
         ResetForm()
         Local_Voucher_Type = "C"
         Rpt1 = New rptPaymentVoucherPrint
